@@ -1,0 +1,6 @@
+''' <summary>
+''' Marquee progress window; all its layout lives in the designer file.
+''' </summary>
+Public Class frmDownload
+
+End Class

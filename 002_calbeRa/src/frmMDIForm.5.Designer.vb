@@ -1,0 +1,53 @@
+Partial Class frmMDIForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents stbMain As System.Windows.Forms.StatusStrip
+    Friend WithEvents SplitMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents TimePlotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DistanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XYPlotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HistogramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents stbHelp As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents stbHelp2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuOuting As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddOuting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplaceOuting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAddGlobalOuting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplaceGlobalOuting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOutingColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUndoOutingColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOutingProperties As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOutingHidden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDeleteOuting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCheckForUpdates As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuLap As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddLap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplaceLap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddNextLap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAddPreviousLap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReplaceNextLap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplacePrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSetLapColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUndoLapColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDeleteLap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFolder As System.Windows.Forms.ContextMenuStrip
+End Class

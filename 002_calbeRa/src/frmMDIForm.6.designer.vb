@@ -1,0 +1,57 @@
+Partial Class frmMDIForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuInsertBeacon As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRestoreAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCloseAllWindows As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SplitCursor As System.Windows.Forms.SplitContainer
+    Friend WithEvents picGraph As System.Windows.Forms.PictureBox
+    Friend WithEvents DGFolder As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lstMessages As System.Windows.Forms.ListBox
+    Friend WithEvents tabFolder As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents mnuCurrentAxis As System.Windows.Forms.ContextMenuStrip
+    Public WithEvents mnuNextAxis As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPreviousAxis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAxisScale As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAxisParameters As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAxisColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAxisEvents As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuAxisDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuRecentFiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuXYPlot As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSelectXAxis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuXYLineFit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuXYCurveFit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuXYConnect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHistoAxis As System.Windows.Forms.ContextMenuStrip
+    Public WithEvents mnuNextHisto As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHistoBins As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHistoScale As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHistoTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuHistoScalings As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHistoParameters As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHistoColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuHistoDelete As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPreviousHisto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMDIForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuR8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuR9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphs As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuGraphPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator46 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGraphClose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphCloseAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator47 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Messages As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCopyMessage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSelectMessage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuClearMessage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator48 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpMessage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSBGotoStart As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBGotoEnd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator49 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator50 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSaveNewGroup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator51 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuBump As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBumpLeft As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBumpRight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator52 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuLicenseStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPurchaseProduct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton23 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton24 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton25 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator53 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExportToServer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGoogleRemote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator55 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton26 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuCANCalibration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDiagnostics As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tvwAvailable As System.Windows.Forms.TreeView
+    Friend WithEvents tabDetails As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents mnuAvailable As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddToAvail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddGlobalAvail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplaceCurrentAvail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator57 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator56 As ToolStripSeparator
+    Friend WithEvents ScalingsToolStripMenuItem As ToolStripMenuItem
+    Public WithEvents mnuEditSetup As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator58 As ToolStripSeparator
+End Class

@@ -1,0 +1,86 @@
+Partial Class frmSetupSheet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tabLogger As System.Windows.Forms.TabControl
+    Public WithEvents cmdHelp As System.Windows.Forms.Button
+
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Public WithEvents txtComment1 As System.Windows.Forms.TextBox
+    Public WithEvents txtComment0 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Public WithEvents txtCar As System.Windows.Forms.TextBox
+    Public WithEvents txtDriver As System.Windows.Forms.TextBox
+    Public WithEvents lblCar As System.Windows.Forms.Label
+    Public WithEvents lblDriver As System.Windows.Forms.Label
+    Public WithEvents _fraTrack_1 As System.Windows.Forms.GroupBox
+    Public WithEvents txtLength As System.Windows.Forms.TextBox
+    Public WithEvents txtMask As System.Windows.Forms.TextBox
+    Public WithEvents txtName As System.Windows.Forms.TextBox
+    Public WithEvents lblTrack As System.Windows.Forms.Label
+    Public WithEvents lblMask As System.Windows.Forms.Label
+    Public WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents txtConditions As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents txtWind As System.Windows.Forms.TextBox
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents txtTemp As System.Windows.Forms.TextBox
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents txtHumidity As System.Windows.Forms.TextBox
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents txtBarometer As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPv As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtDensity As System.Windows.Forms.TextBox
+    Friend WithEvents txtPd As System.Windows.Forms.TextBox
+    Friend WithEvents txtCorr As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents txtDew As System.Windows.Forms.TextBox
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents txtWater As System.Windows.Forms.TextBox
+    Public WithEvents cmdImport As System.Windows.Forms.Button
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents txtWheelbase As System.Windows.Forms.TextBox
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents txtTrack As System.Windows.Forms.TextBox
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents txtChassis As System.Windows.Forms.TextBox
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents txtWeight As System.Windows.Forms.TextBox
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents txtTireSet As System.Windows.Forms.TextBox
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents txtTires As System.Windows.Forms.TextBox
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents txtRear As System.Windows.Forms.TextBox
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents txtFront As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents txtRR As System.Windows.Forms.TextBox
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents txtLR As System.Windows.Forms.TextBox
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents txtRF As System.Windows.Forms.TextBox
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents txtLF As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents cboSession As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmMDIForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CMDialog1Save As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents CMDialog1Open As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CMDialog1Print As System.Windows.Forms.PrintDialog
+    Friend WithEvents SplitMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents stbMain As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents SplitGraph As System.Windows.Forms.SplitContainer
+    Friend WithEvents lstMessages As System.Windows.Forms.ListBox
+    Friend WithEvents ssMessages As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tvwChannels As System.Windows.Forms.TreeView
+    Friend WithEvents cboCar As System.Windows.Forms.ComboBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Download As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDownloadLogger As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStopDownload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutoDownload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSendSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExtractSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSessionData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuResetLogbook As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPreserveQMT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Program As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoadHexFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReadHexFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReadWriteData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInitializeLCU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLCUConfiguration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuProtectData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuStartLogger As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel7 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel8 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents CMDialog1Color As System.Windows.Forms.ColorDialog
+    Friend WithEvents mnuOscilloscope As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOBMath As System.Windows.Forms.ToolStripMenuItem
+
+End Class
