@@ -43,7 +43,7 @@ Module USBComm
                 ' Eight passes of eight ids fill DataBuffer 0–63. The ids start at the tab index ×
                 ' 64, so tab 1 asks for channels 64–127.
                 For k = 0 To 7
-                    If dev.CmdWrite(UsbDevice.Command.CMD_WRITE16, CHANNELIDBLOCK, 0, Nothing) Then
+                    If dev.CmdWrite(UsbDevice.Command.BulkWrite, CHANNELIDBLOCK, 0, Nothing) Then
                         For i = 0 To 15 Step 2
                             ' Each id goes out low byte first, two bytes per id, in WriteBuffer
                             ' 0–15.
@@ -52,7 +52,7 @@ Module USBComm
                             j = j + 1
                         Next i
                         dev.Write(WriteBuffer)
-                        ReadBuffer = dev.CmdRead(UsbDevice.Command.CMD_READ17, 0, 0, 64)
+                        ReadBuffer = dev.CmdRead(UsbDevice.Command.RdChan, 0, 0, 64)
                         For i = 0 To 7
                             ' Replies come in 4-byte slots. Only the first two bytes of each slot
                             ' are kept, read little-endian, so every value is 0 to 65535.
@@ -84,7 +84,7 @@ Module USBComm
         Dim Ldata As Byte
         Dim txtLine As String
 
-        ReadBuffer = dev.CmdRead(UsbDevice.Command.CMD_READ8, ReadAddress, 0, 64)
+        ReadBuffer = dev.CmdRead(UsbDevice.Command.Read, ReadAddress, 0, 64)
         txtLine = "Address" & vbTab & "Dec" & vbTab & "Hex" & vbTab & "Binary" & vbTab & vbTab & "Ascii"
         frmAddress.lstData.Items.Clear()
         frmAddress.lstData.Items.Add(txtLine)
@@ -272,7 +272,7 @@ Module USBComm
 
 
             'use read version 2 instruction to download more than 32K
-            dev.CmdWrite(UsbDevice.Command.CMD_READ18, myEFIHDR.logChannel(logIndex).startAddress, myEFIHDR.logChannel(logIndex).startExtAddress, Nothing)
+            dev.CmdWrite(UsbDevice.Command.BulkRead, myEFIHDR.logChannel(logIndex).startAddress, myEFIHDR.logChannel(logIndex).startExtAddress, Nothing)
 
             'read channel data
             'this loop is too fast for the USB controller resulting in data errors
@@ -571,23 +571,23 @@ DownLoadError:
 
     Public Sub StartLogger()
 
-        ReadBuffer = dev.CmdRead(UsbDevice.Command.CMD_READ8, USB_FLAGS_ADDR, 0, 2)
+        ReadBuffer = dev.CmdRead(UsbDevice.Command.Read, USB_FLAGS_ADDR, 0, 2)
 
         ' Any nonzero flag byte counts as logging. Stopping writes 0 and starting writes 80H, so
         ' each call toggles the state.
         If ReadBuffer(0) And &HFF Then
             'Logging in progress
-            dev.CmdWrite(UsbDevice.Command.CMD_WRITE8, USB_FLAGS_ADDR, 0, Nothing)
+            dev.CmdWrite(UsbDevice.Command.Wr2Bytes, USB_FLAGS_ADDR, 0, Nothing)
             frmMDIForm.mnuStartLogger.Checked = False
         Else
-            dev.CmdWrite(UsbDevice.Command.CMD_WRITE8, USB_FLAGS_ADDR, &H80, Nothing)
+            dev.CmdWrite(UsbDevice.Command.Wr2Bytes, USB_FLAGS_ADDR, &H80, Nothing)
             frmMDIForm.mnuStartLogger.Checked = True
         End If
 
     End Sub
 
     Public Sub ByteWriteData(Address As Integer, Data As Byte)
-        dev.CmdWrite(UsbDevice.Command.CMD_WRITE8, Address, Data, Nothing)
+        dev.CmdWrite(UsbDevice.Command.Wr2Bytes, Address, Data, Nothing)
     End Sub
 
 
@@ -599,7 +599,7 @@ DownLoadError:
         Msg = ">Initializing Logger "
         frmMDIForm.lstMessages.Items.Add(Msg)
         frmMDIForm.lstMessages.TopIndex = frmMDIForm.lstMessages.Items.Count - 1
-        If dev.CmdWrite(UsbDevice.Command.CMD_WRITE16, &H8000, 0, Nothing) Then
+        If dev.CmdWrite(UsbDevice.Command.BulkWrite, &H8000, 0, Nothing) Then
 
             For i = 0 To 63
                 WriteBuffer(i) = 0
@@ -688,7 +688,7 @@ DownLoadError:
 
         'write address $2000 20_130 to enable loading
         'unlock command
-        dev.CmdWrite(UsbDevice.Command.CMD_WRITE_WORD, &H2000, &H55AA, Nothing)
+        dev.CmdWrite(UsbDevice.Command.Wr2Bytes, &H2000, &H55AA, Nothing)
 
         'only write high and low values (no length)
         For j = 0 To 23
@@ -698,7 +698,7 @@ DownLoadError:
             ' on to the next one.
             Array.Copy(tempbuf, j * HEXLOADBLOCK, newbuf, 0, HEXLOADBLOCK)
 
-            If (dev.CmdWrite(UsbDevice.Command.CMD_WRITE16, &H2000 + (j * HEXLOADBLOCK), 0, Nothing)) Then
+            If (dev.CmdWrite(UsbDevice.Command.BulkWrite, &H2000 + (j * HEXLOADBLOCK), 0, Nothing)) Then
                 dev.Write(newbuf)
                 Threading.Thread.Sleep(50)
             Else
@@ -725,7 +725,7 @@ DownLoadError:
             Exit Sub
         End If
 
-        dev.CmdWrite(UsbDevice.Command.CMD_READ18, 0, 0, Nothing)
+        dev.CmdWrite(UsbDevice.Command.BulkRead, 0, 0, Nothing)
         BlockBuffer = dev.Read(BLOCKSIZE * 2)
         If BlockBuffer IsNot Nothing Then
             Array.Copy(BlockBuffer, tempBuff, Math.Min(BlockBuffer.Length, tempBuff.Length))
