@@ -45,7 +45,7 @@ Public Function InitializeSend(FileName As String, ByRef threadId As Integer) As
     Dim FTime As Single, tmpTime As Single
     Dim tmpName As String
 
-    FTime = Timer
+    FTime = DateAndTime.Timer
     If modGlobals.FileExists(FileName) = True Then
         tmpName = ExtractName(FileName)
 
@@ -57,7 +57,7 @@ Public Function InitializeSend(FileName As String, ByRef threadId As Integer) As
             If My.Computer.Network.Ping("www.google.com") = True Then
 
                 My.Computer.Network.UploadFile(FileName, "ftp://files.example/httpdocs/downloads/Data/" & tmpName, "ftpuser", "YOUR_FTP_PASSWORD", False, 15000)
-                tmpTime = Timer - FTime
+                tmpTime = DateAndTime.Timer - FTime
                 txt = "File Transfer Complete"
                 InitializeSend = True
             Else

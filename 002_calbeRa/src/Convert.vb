@@ -234,7 +234,7 @@ Module Convert
         ' Arrays must exist at their fixed sizes before FileGet fills them.
         TempRec.Initialize()
         ' File positions are 1-based, so 1 is the first byte.
-        FileSeek(FileNumber, 1)
+        Seek(FileNumber, 1)
         FileGet(FileNumber, TempRec)
         ' Closed after reading and reopened for writing with the same caller-supplied file number.
         FileClose(FileNumber)
@@ -283,7 +283,7 @@ Module Convert
         LoggerHeader.SetupVersion = AnalysisVersion
 
         FileOpen(FileNumber, FileName, OpenMode.Binary)
-        FileSeek(FileNumber, 1)
+        Seek(FileNumber, 1)
         ' Writes the whole new header from byte 1 over the old one. Bytes past the new header's
         ' length are left untouched.
         FilePut(FileNumber, LoggerHeader)

@@ -333,7 +333,7 @@ ValidateError:
         ' Validating first stores the current channel's text before another channel's text
         ' replaces it in txtMath.
         If ValidateString() = True Then
-            If frmChlMath.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            If frmChlOBMath.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 CurrentMathChannel = SelectedChannel
                 txtMath.Text = TempMathData(CurrentMathChannel).MathString
                 UpdateStatusBar()
@@ -785,7 +785,7 @@ CancelError:
 
     Public Sub mnuSelectChannel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSelectChannel.Click
         If ValidateString() = True Then
-            frmChlMath.ShowDialog()
+            frmChlOBMath.ShowDialog()
             ' -1 means the selection dialog returned no channel, so the current one is kept.
             If Not (SelectedChannel = -1) Then
                 CurrentMathChannel = SelectedChannel

@@ -699,4 +699,12 @@ ErrorHandler:
         ChannelTag = e.Node.Tag
     End Sub
 
+    Public Function GetPaletteColor(ByRef OldColor As System.Drawing.Color) As System.Drawing.Color
+        If CMDialog1Color.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            GetPaletteColor = CMDialog1Color.Color
+        Else
+            GetPaletteColor = OldColor
+        End If
+    End Function
+
 End Class

@@ -481,7 +481,7 @@ CalErr1:
         If frmTrackData.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' Everything from the first dot on is dropped, and .MAP is always added.
             If InStr(TrackName, ".") <> 0 Then
-                TrackName = Left(TrackName, InStr(TrackName, ".") - 1)
+                TrackName = Strings.Left(TrackName, InStr(TrackName, ".") - 1)
             End If
             TrackFile = TrackDirectory & "\" & RTrim(TrackName) & ".MAP"
             FileNum = FreeFile()

@@ -2007,8 +2007,8 @@ err_calread:
         'analysis version 7
         If Folder(FID).File(CID).SerialNumber = 9999 Then
             'its a pritatia, use header start time
-            Folder(FID).File(CID).FileDate = LoggerHeader.PritatiaStartTime
-            Folder(FID).File(CID).LongFileDate = LoggerHeader.PritatiaStartTime
+            Folder(FID).File(CID).FileDate = LoggerHeader.HolleyStartTime
+            Folder(FID).File(CID).LongFileDate = LoggerHeader.HolleyStartTime
         Else
             Folder(FID).File(CID).FileDate = DownloadDate(FileName, LoggerHeader.SetupVersion, LoggerHeader.HighEndTime, LoggerHeader.LowEndTime, False) 'add short and long date function, use long date when opening the file
             Folder(FID).File(CID).LongFileDate = DownloadDate(FileName, LoggerHeader.SetupVersion, LoggerHeader.HighEndTime, LoggerHeader.LowEndTime, True)

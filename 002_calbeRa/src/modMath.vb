@@ -271,7 +271,7 @@ ErrorHandler:
         For i = 0 To MathChannels - 1
             ' Every math slot starts at 0.001, which is above zero. This way a math channel with
             ' no "$" references still has a rate when another formula refers to it with "@".
-            Folder(FID).File(ID).Channel(Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).DalbebexChannels + 2 + i).Frequency = 0.001
+            Folder(FID).File(ID).Channel(Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).RacepakChannels + 2 + i).Frequency = 0.001
         Next i
 
         ' Pass 0 reads "$" references to recorded channels. Pass 1 reads "@" references to math
@@ -304,12 +304,12 @@ nextChannel:
                         If Folder(FID).File(ID).Channel(mch).Frequency < Folder(FID).File(ID).MathFn(i).SampleRate Then
                             Folder(FID).File(ID).MathFn(i).SampleRate = Folder(FID).File(ID).Channel(mch).Frequency
                         End If
-                        Folder(FID).File(ID).Channel(Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).DalbebexChannels + 2 + i).Frequency = Folder(FID).File(ID).MathFn(i).SampleRate
+                        Folder(FID).File(ID).Channel(Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).RacepakChannels + 2 + i).Frequency = Folder(FID).File(ID).MathFn(i).SampleRate
 
                     Else
                         ' A referenced channel with no rate sets this math channel's rate to 0 and
                         ' stops scanning it.
-                        Folder(FID).File(ID).Channel(Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).DalbebexChannels + 2 + i).Frequency = 0
+                        Folder(FID).File(ID).Channel(Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).RacepakChannels + 2 + i).Frequency = 0
                         GoTo NextMath
                     End If
                     mch = channel + 4
@@ -924,7 +924,7 @@ ErrorHandler:
     ''' <summary>
     ''' Evaluates the postfix form of math channel mch for one lap into MathCV and returns the index
     ''' of the top column: 0 for a well-formed formula, -1 on error or for an empty formula. mch
-    ''' maps to MathFn(mch - StandardChannels - DalbebexChannels - 2), the same layout
+    ''' maps to MathFn(mch - StandardChannels - RacepakChannels - 2), the same layout
     ''' CreateMathChannels uses.
     ''' </summary>
     Public Function CalibrateMathValue(ByVal ID As Short, ByVal lap As Short, ByVal mch As Short, ByVal s As Integer) As Short
@@ -943,7 +943,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = mch - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = mch - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' StackIndex is reset only here; the NestedMathChannel functions continue on the same
         ' stack.
@@ -1034,7 +1034,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1108,7 +1108,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1182,7 +1182,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1257,7 +1257,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1331,7 +1331,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1406,7 +1406,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1480,7 +1480,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1553,7 +1553,7 @@ ErrorHandler:
         ' Calculate math postfix functions to produce a value
 
         ' Add used as an accumulator
-        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).DalbebexChannels - 2
+        r = Channel - Folder(FID).File(ID).StandardChannels - Folder(FID).File(ID).RacepakChannels - 2
 
         ' Process all postfix instructions within math channel
         For j = 0 To Folder(FID).File(ID).MathFn(r).Dimensions - 1
@@ -1748,9 +1748,9 @@ ErrorHandler:
 
 
         For i = 0 To MathChannels - 1
-            ' Math slots follow the standard and Dalbebex channels plus two. Their ChannelID is
+            ' Math slots follow the standard and Racepak channels plus two. Their ChannelID is
             ' 1026 + i, which ReplaceChannels uses to tag them "@".
-            r = Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).DalbebexChannels + 2 + i
+            r = Folder(FID).File(ID).StandardChannels + Folder(FID).File(ID).RacepakChannels + 2 + i
             Folder(FID).File(ID).Channel(r).ChannelID = IDMATHCHANNEL + 1025 + i
             ' Fn must be allocated before PostfixConversion writes into it.
             Folder(FID).File(ID).MathFn(i).Initialize()

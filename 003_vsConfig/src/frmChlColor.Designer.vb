@@ -475,7 +475,7 @@ Partial Class frmChlColor
         '
         'Label1
         '
-        Me.Label1.Image = Global.vsConfig.My.Resources.Resources.backward_black
+        Me.Label1.Image = My.Resources.Resources.backward_black
         Me.Label1.Location = New System.Drawing.Point(230, 169)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(19, 14)

@@ -16,7 +16,7 @@ Friend Class frmChlOBMath
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 		SelectedChannel = ItemData(lstChannels.SelectedIndex)
-		Me.Close()
+		Me.DialogResult = System.Windows.Forms.DialogResult.OK
 	End Sub
 	
 	Private Sub frmChlOBMath_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -81,7 +81,7 @@ LoadChannels_Error:
 	
 	Private Sub lstChannels_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstChannels.DoubleClick
 		SelectedChannel = ItemData(lstChannels.SelectedIndex)
-		Me.Close()
+		Me.DialogResult = System.Windows.Forms.DialogResult.OK
 	End Sub
 	
 	Private Sub lstChannels_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lstChannels.KeyDown
@@ -104,7 +104,7 @@ LoadChannels_Error:
 			Case System.Windows.Forms.Keys.ShiftKey
 			Case System.Windows.Forms.Keys.Return
 				SelectedChannel = ItemData(lstChannels.SelectedIndex)
-				Me.Close()
+				Me.DialogResult = System.Windows.Forms.DialogResult.OK
 			Case System.Windows.Forms.Keys.Escape
 			Case System.Windows.Forms.Keys.Back
 				If Len(SortKey) > 0 Then

@@ -95,7 +95,7 @@
 		'
 		'PictureBox1
 		'
-		Me.PictureBox1.Image = Global.vsConfig.My.Resources.Resources.ELVENO_150x34
+		Me.PictureBox1.Image = My.Resources.Resources.ELVENO_150x34
 		Me.PictureBox1.Location = New System.Drawing.Point(18, 18)
 		Me.PictureBox1.Name = "PictureBox1"
 		Me.PictureBox1.Size = New System.Drawing.Size(147, 29)

@@ -545,11 +545,11 @@ SaveFileError:
         tmpChannel(367).Label = "LR_Spare2"
 
         Select Case HardwareLevel
-            Case vsConfig.HardwareLevel.eCOBRA
+            Case vsConfig.HardwareLevels.eCOBRA
                 For loc = 0 To 12
                     tmpChannel(loc).Enabled = True
                 Next
-            Case vsConfig.HardwareLevel.eCOBRA_JR
+            Case vsConfig.HardwareLevels.eCOBRA_JR
                 For loc = 0 To 17 '4 GP, 14 EGT
                     tmpChannel(loc).Enabled = True
                 Next
@@ -559,7 +559,7 @@ SaveFileError:
                 For loc = 112 To 127 '16 LOGIC
                     tmpChannel(loc).Enabled = True
                 Next
-            Case vsConfig.HardwareLevel.eLITE
+            Case vsConfig.HardwareLevels.eLITE
                 For loc = 0 To 50
                     tmpChannel(loc).Enabled = True
                 Next
@@ -571,7 +571,7 @@ SaveFileError:
                 For loc = 0 To OBMathChannels - 1
                     tmpChannel(loc + 192).Enabled = True
                 Next
-            Case vsConfig.HardwareLevel.ePRO
+            Case vsConfig.HardwareLevels.ePRO
                 For loc = 0 To 63
                     tmpChannel(loc).Enabled = True
                 Next
@@ -585,7 +585,7 @@ SaveFileError:
                 For loc = 0 To OBMathChannels - 1
                     tmpChannel(loc + 192).Enabled = True
                 Next
-            Case vsConfig.HardwareLevel.eST
+            Case vsConfig.HardwareLevels.eST
                 For loc = 0 To 17 '4 GP, 14 EGT
                     tmpChannel(loc).Enabled = True
                 Next
@@ -594,7 +594,7 @@ SaveFileError:
                     tmpChannel(loc).Enabled = True
                 Next
                 tmpChannel(83).Enabled = True
-            Case vsConfig.HardwareLevel.ePWC
+            Case vsConfig.HardwareLevels.ePWC
 
                 For loc = 0 To 3
                     tmpChannel(loc).Enabled = True

@@ -42,6 +42,10 @@ Module modExcelCals
     Private Const NONE As Short = &H0
 
     Private Const ExcelLibraryName As String = "QD2 Calibration Library.xls"
+    ''' <summary>
+    ''' The install folder, the root of the default directories (ReadDirectoryData).
+    ''' </summary>
+    Private path As String = "C:\" & AppPath
 
     Public ImportHeader As ExcelHeader
     Public ImportData() As ExcelCalRecord

@@ -83,7 +83,7 @@ Module modLogger
         Dim HighEndTime As Integer
         Dim ECUClock As Short
         Dim UserVersion As Short
-        <VBFixedString(28)> Dim PritatiaStartTime As String
+        <VBFixedString(28)> Dim HolleyStartTime As String
         Dim Timer32Bit As Integer
         Dim Distance As Integer
         Dim CyclicCounter As Short
