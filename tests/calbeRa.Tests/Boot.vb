@@ -1,0 +1,99 @@
+' Starts the analysis program for a test behind the licence check: a fresh working folder holding the
+' C:\Power to Win 9.0 tree (MONO_IOMAP=all maps the backslash paths onto it), a clean registry key, the main
+' form, and the steps frmMDIForm_Load runs after the licence check, in the same order.
+Imports Microsoft.Win32
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Module Boot
+    Public ReadOnly Property Root As String = Path.Combine(Path.GetTempPath(), "calbeRa-tests")
+    Public ReadOnly Property AppFolder As String = Path.Combine(Root, "C:", "Power to Win 9.0")
+    Private started As Boolean
+
+    Public ReadOnly Property Main As frmMDIForm
+        Get
+            Return Global.calbeRa.My.MyProject.Forms.frmMDIForm
+        End Get
+    End Property
+
+    ''' <summary>Starts the program once for the test run; later calls return the running main form.</summary>
+    Public Function Start() As frmMDIForm
+        If started Then Return Main
+        started = True
+        If Directory.Exists(Root) Then Directory.Delete(Root, True)
+        For Each d In {"Data", "Setup", "Track", "Reports", "Sample", "Maps", "Libs", "Math", "License"}
+            Directory.CreateDirectory(Path.Combine(AppFolder, d))
+        Next
+        Dim data = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+        For Each f In Directory.GetFiles(data, "*", SearchOption.AllDirectories)
+            Dim target = Path.Combine(AppFolder, f.Substring(data.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target, True)
+        Next
+        Environment.CurrentDirectory = Root
+        Registry.CurrentUser.DeleteSubKeyTree("Software\VB and VBA Program Settings\Power to Win 9.0", False)
+
+        Dim form = Main
+        form.CreateControl()
+        FID = 0
+        CID = 0
+        form.CreateDefaultGroups()
+        ReadDirectoryData()
+        form.ReadChannelGroups()
+        form.ReadRegistryData()
+        SetColorTheme()
+        Assert.True(ReadConfiguration())
+        LoadMathChannels()
+        ProcessMathStrings()
+        LoadGlobalConstants()
+        LoadColorPalette()
+        LoadExcelReports()
+        LoadLoginNames()
+        For i = 0 To 15
+            Folder(i).DatumID = -1
+            Folder(i).DatumLap = 0
+            Folder(i).CurrentID = 0
+            Folder(i).Initialize()
+            For j = 0 To 15
+                Folder(i).File(j).Initialize()
+            Next
+        Next
+        form.ReadLastState()
+        Folder(FID).FolderLoaded = True
+        TrackHeader.Initialize()
+        form.tabFolder.SelectedIndex = -1
+        form.tabFolder.SelectedIndex = FID
+        form.tabDetails.SelectedIndex = CurrentView
+        CreateCursors()
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Runs action while the next modal window (a dialog or a message box) that opens is answered by
+    ''' answer, which gets that window; returns the window's title.
+    ''' </summary>
+    Public Function Answering(action As Action, answer As Action(Of Form)) As String
+        Dim title As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim active = Form.ActiveForm
+                                   If active Is Nothing OrElse active Is Main OrElse Not active.Modal Then Return
+                                   timer.Stop()
+                                   title = active.Text
+                                   answer(active)
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return title
+    End Function
+
+    ''' <summary>Answers a modal window with the given result.</summary>
+    Public Function Reply(result As DialogResult) As Action(Of Form)
+        Return Sub(f) f.DialogResult = result
+    End Function
+End Module
