@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Module Boot
-    Public ReadOnly Property Root As String = Path.Combine(Path.GetTempPath(), "calbeRa-tests")
+    Public ReadOnly Property Root As String = Path.Combine(Path.GetTempPath(), "calbeRa-tests-" & Diagnostics.Process.GetCurrentProcess().Id)
     Public ReadOnly Property AppFolder As String = Path.Combine(Root, "C:", "Power to Win 9.0")
     Private started As Boolean
 
