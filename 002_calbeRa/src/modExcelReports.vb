@@ -391,6 +391,7 @@ NotLoaded:
 
 		' Only records 0 to NumberExcelReports - 1 are written, so the spare slot is never stored
 		' and the count derived on load matches.
+		eReports.Initialize()
 		For Index = 0 To NumberExcelReports - 1
 			eReports.Name = eData(Index).Name
 			eReports.Type = eData(Index).Type

@@ -426,7 +426,7 @@ ErrorHandler:
             For i = 0 To OutingConstants - 1
                 FileGet(FileNumber, Constants)
                 For k = 0 To GlobalConstants - 1
-                    If Folder(FID).File(ID).Constants_Renamed(k).Label = Constants.Label Then
+                    If RTrim(Folder(FID).File(ID).Constants_Renamed(k).Label) = RTrim(Constants.Label) Then
                         Folder(FID).File(ID).Constants_Renamed(k).Value = Constants.Value
                         Exit For
                     End If

@@ -1,5 +1,6 @@
 /* Stand-in for the data logger on USB and for the Windows calls around it: winusb.dll (WinUsb_*),
-   setupapi.dll (SetupDi*), kernel32's CreateFileW, GetLocalTime and SystemTimeToFileTime, hhctrl.ocx's
+   setupapi.dll (SetupDi*), kernel32's CreateFileW, GetLocalTime, SystemTimeToFileTime, FileTimeToSystemTime,
+   GetDateFormatA and GetTimeFormatA (en-US formats; the format argument is not read), hhctrl.ocx's
    HtmlHelpA (Help opens no viewer) and the user32 window calls SetParent, ReleaseCapture and
    SendMessageA (they do nothing). Mapped in by dllmaps in DataLogger.dll.config and App.config.
    The logger is present while its memory file exists: the path in LOGGER_MEMORY, or logger.mem in the
@@ -113,6 +114,22 @@ int SystemTimeToFileTime(const SYSTEMTIME *st, uint64_t *ft)
     *ft = ((uint64_t)(timegm(&t) + 11644473600LL) * 1000 + st->ms) * 10000;
     return 1;
 }
+
+int FileTimeToSystemTime(const uint64_t *ft, SYSTEMTIME *st)
+{
+    time_t s = (time_t)(*ft / 10000000 - 11644473600LL);
+    struct tm t;
+    gmtime_r(&s, &t);
+    *st = (SYSTEMTIME){t.tm_year + 1900, t.tm_mon + 1, t.tm_wday, t.tm_mday, t.tm_hour, t.tm_min, t.tm_sec, *ft / 10000 % 1000};
+    return 1;
+}
+static int format(const SYSTEMTIME *st, const char *f, char *out, int n)
+{
+    struct tm t = {st->sec, st->min, st->hour, st->day, st->month - 1, st->year - 1900, st->dow};
+    return (int)strftime(out, n, f, &t) + 1;
+}
+int GetDateFormatA(int loc, unsigned flags, const SYSTEMTIME *st, const char *f, char *out, int n) { return format(st, flags & 2 ? "%A, %B %-d, %Y" : "%-m/%-d/%Y", out, n); }
+int GetTimeFormatA(int loc, unsigned flags, const SYSTEMTIME *st, const char *f, char *out, int n) { return format(st, "%I:%M:%S %p", out, n); }
 
 int HtmlHelpA(void) { return 0; }
 int SetParent(void) { return 0; }

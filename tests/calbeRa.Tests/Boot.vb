@@ -73,14 +73,22 @@ Module Boot
     ''' answer, which gets that window; returns the window's title.
     ''' </summary>
     Public Function Answering(action As Action, answer As Action(Of Form)) As String
-        Dim title As String = Nothing
-        Dim timer As New Timer With {.Interval = 50}
+        ' Without a window manager no form is active: the window is the first shown modal one that is new.
+        ' A failing answer cancels the window and fails the action; an answer that leaves it open cancels it.
+        Dim title As String = Nothing, failure As Exception = Nothing
+        Dim shown = Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+        Dim before = shown(), timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim active = Form.ActiveForm
-                                   If active Is Nothing OrElse active Is Main OrElse Not active.Modal Then Return
+                                   Dim active = shown().FirstOrDefault(Function(f) Not before.Contains(f))
+                                   If active Is Nothing Then Return
                                    timer.Stop()
                                    title = active.Text
-                                   answer(active)
+                                   Try
+                                       answer(active)
+                                   Catch ex As Exception
+                                       failure = ex
+                                   End Try
+                                   If active.DialogResult = DialogResult.None Then active.DialogResult = DialogResult.Cancel
                                End Sub
         timer.Start()
         Try
@@ -89,6 +97,7 @@ Module Boot
             timer.Stop()
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw New InvalidOperationException("Answering """ & title & """ failed", failure)
         Return title
     End Function
 
