@@ -12,8 +12,8 @@ Module DataFolder
 	Dim pData(64) As String
 	
 	'- Holds highly volitile form specific information - selected nodes
-	Dim NodeTag As Short
-	Dim NodeText As String
+	Friend NodeTag As Short
+	Friend NodeText As String
 	Dim SortKey As String
 	Dim LastRow As Short
 	

@@ -566,11 +566,11 @@ Partial Friend Class frmMDIForm
 		ChangeChannelColor()
 	End Sub
 
-	Private Sub mnuNextAxis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNextAxis.Click
+	Private Sub mnuNextAxis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNextAxis.Click, mnuNextHisto.Click
 		NextCurrentChannel()
 	End Sub
 
-	Private Sub mnuPreviousAxis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreviousAxis.Click
+	Private Sub mnuPreviousAxis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreviousAxis.Click, mnuPreviousHisto.Click
 		PreviousCurrentChannel()
 	End Sub
 

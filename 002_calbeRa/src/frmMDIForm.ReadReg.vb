@@ -178,4 +178,36 @@ bad_registry_data: Err.Clear()
 
     End Sub
 
+    ''' <summary>
+    ''' Writes back the preferences of ReadRegistryData that the program changes while it runs, under
+    ''' the same sections and keys, so the next start reads them.
+    ''' </summary>
+    Public Sub SaveRegistryData()
+
+        Dim i As Short
+
+        For i = 0 To 15
+            SaveKeys("Folder\F" & CStr(i), "CurrentTrack", Folder(i).CurrentTrack, "TrackCorrection", Folder(i).TrackCorrection, "MinimumLaptime", Folder(i).MinimumLaptime, "FolderName", RTrim(Folder(i).Description))
+        Next
+        SaveKeys("UserOptions", "HistoBins", HistogramBins, "HistoScale", HistogramScale, "AxisXYChannel", AxisXYChannel, "XYConnected", XYConnected, "XYLineFit", XYLineFit, "XYCurveFit", XYCurveFit, "UpdateOnNewData", UpdateOnNewData, "UpdateOnTelemData", UpdateOnTelemData, "TileGraphs", TileGraphs, "DoBanding", DoBanding, "Connected3D", Connected3D, "AxisX3DChannel", AxisX3DChannel, "AxisY3DChannel", AxisY3DChannel, "AxisZ3DChannel", AxisZ3DChannel, "GridLines", GridLines, "PaintGrid", PaintGrid, "ActiveSlice", ActiveSlice)
+        SaveKeys("TrackReport", "BandChannel", BandChannel, "BandData1", BandData(0), "BandData2", BandData(1), "BandData3", BandData(2), "BandData4", BandData(3), "BandData5", BandData(4), "BandData6", BandData(5), "BandColor1", BandColor(0), "BandColor2", BandColor(1), "BandColor3", BandColor(2), "BandColor4", BandColor(3), "BandColor5", BandColor(4))
+        SaveKeys("Print", "PrintLeftLegend", PRINTLEFTLEGEND, "PrintRightLegend", PRINTRIGHTLEGEND, "PrintTopLegend", PRINTTOPLEGEND, "PrintBottomLegend", PRINTBOTTOMLEGEND, "PrintLegendCount", PrintLegendCount, "PrintGridStyle", PrintGridStyle, "PrintGridColor", PrintGridColor, "PrintGridCompact", PrintGridCompact)
+        SaveKeys("UserOptions", "ZoomPercent", ZoomPercent, "ScrollPercent", ScrollPercent, "VerticalGrid", VerticalGrid, "HorizontalGrid", HorizontalGrid, "TrackOnTop", TrackOnTop, "TurnMarkerOn", TurnMarkerOn, "VerticalCursor", VerticalCursor, "HorizontalCursor", HorizontalCursor, "ShowStatistics", ShowStatistics, "NumericCursor", NumericCursor, "StatusBar", StatusBarOn, "ToolBar", ToolBarOn, "ProcessBeacon", ProcessBeacon, "OnlyFastLaps", OnlyFastLaps, "EventMarkers", EventMarkers, "ShowFastLap", ShowFastLap, "AutoMoveTrack", AutoMoveTrack, "ColorTheme", ColorTheme, "HistoTimeScale", HistoTimeScale, "AutoFilterET", AutoFilterET, "FillHistogram", FillHistogram)
+        SaveKeys("UserOptions", "CustomBackground", CustomBackground, "CustomForeground", CustomForeground, "LayoutLocked", LayoutLocked, "CurrentView", CurrentView, "SetColorNodes", SetColorNodes, "HideDatumNode", HideDatumNode, "OpenSetupSheet", OpenSetupSheet, "RoadRaceFormat", RoadRaceFormat, "ColorOfTurns", ColorOfTurns, "ColorOfStraights", ColorOfStraights)
+        SaveKeys("Reports", "Template", ExcelReportName, "AppPath", ExcelPathName)
+        SaveKeys("Display", "MainSplitterSize", MainSplitterSize, "FolderSplitterSize", FolderSplitterSize, "GraphSplitterSize", GraphSplitterSize, "CursorSplitterSize", CursorSplitterSize, "UserStartTime", UserStartTime, "UserEndTime", UserEndTime)
+        SaveKeys("Track", "TrackTop", TrackLocation.Top, "TrackLeft", TrackLocation.Left, "TrackWidth", TrackLocation.Width, "TrackHeight", TrackLocation.Height)
+
+    End Sub
+
+    ''' <summary>
+    ''' Saves key and value pairs, given one after the other, into a section of the analysis settings.
+    ''' </summary>
+    Private Sub SaveKeys(ByVal Section As String, ByVal ParamArray KeysAndValues() As Object)
+        Dim i As Short
+        For i = 0 To UBound(KeysAndValues) Step 2
+            SaveSetting("Power to Win 9.0\Analysis", Section, KeysAndValues(i), "" & KeysAndValues(i + 1))
+        Next
+    End Sub
+
 End Class

@@ -7,6 +7,157 @@ Partial Friend Class frmSetupSheet
 
 	Public WithEvents cmdFillTime As System.Windows.Forms.Button
 
+	''' <summary>
+	''' Fills the sheet from the current outing's header. Scales as stored: track length in hundredths,
+	''' vehicle sizes in tenths, weather in hundredths (density altitude whole), time-slip times in
+	''' milliseconds and speeds in tenths.
+	''' </summary>
+	Private Sub frmSetupSheet_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		Dim FNum, i As Short
+		On Error GoTo ErrHandler
+		FNum = FreeFile()
+		FileOpen(FNum, Folder(FID).File(CID).DataFileName, OpenMode.Binary, OpenAccess.Read)
+		LoggerHeader.Initialize()
+		FileGet(FNum, LoggerHeader, 1)
+		FileClose(FNum)
+		stbSetup.Text = Folder(FID).File(CID).DataFileName
+		SavedTrack = RTrim(LoggerHeader.TrackName)
+		txtName.Text = SavedTrack
+		txtDriver.Text = RTrim(LoggerHeader.Driver)
+		txtCar.Text = RTrim(LoggerHeader.CarName)
+		txtComment0.Text = RTrim(LoggerHeader.Comment1)
+		txtComment1.Text = RTrim(LoggerHeader.Comment2)
+		txtLength.Text = FormatDecimal(LoggerHeader.TrackLength / 100)
+		txtMask.Text = FormatDecimal(LoggerHeader.BeaconMask)
+		' The session letters of GetSession, and its numbers 1 to 10.
+		cboSession.Items.Clear()
+		cboSession.Items.AddRange(New Object() {"Test", "Warm Up", "Qualify", "Eliminations"})
+		cboSession.SelectedIndex = Math.Min(Math.Max(LoggerHeader.nSession, 0), 3)
+		cboNumber.Items.Clear()
+		For i = 1 To 10
+			cboNumber.Items.Add(i)
+		Next
+		cboNumber.SelectedIndex = Math.Min(Math.Max(LoggerHeader.nOuting, 0), 9)
+		LoadVehicle()
+		With LoggerHeader.Weather
+			txtConditions.Text = RTrim(.Conditions)
+			txtWind.Text = RTrim(.Wind)
+			' Each of these three runs CalcDensity, which fills the output boxes.
+			txtTemp.Text = .Temperature / 100
+			txtHumidity.Text = .Humidity / 100
+			txtBarometer.Text = .Barometer / 100
+		End With
+		With LoggerHeader.TimeSlip
+			cboLane.Items.Clear()
+			cboLane.Items.AddRange(New Object() {"Left", "Right"})
+			cboLane.SelectedIndex = Math.Min(Math.Max(.Lane, 0), 1)
+			txtReaction.Text = Format(.Reaction / 1000, "0.000")
+			txtT60.Text = Format(.Time60 / 1000, "0.000")
+			txtT330.Text = Format(.Time330 / 1000, "0.000")
+			txtT660.Text = Format(.Time660 / 1000, "0.000")
+			txtT1000.Text = Format(.Time1000 / 1000, "0.000")
+			txtElapsed.Text = Format(.Elapsed / 1000, "0.000")
+			txtM60.Text = FormatDecimal(.MPH60 / 10)
+			txtM330.Text = FormatDecimal(.MPH330 / 10)
+			txtM660.Text = FormatDecimal(.MPH660 / 10)
+			txtM1000.Text = FormatDecimal(.MPH1000 / 10)
+			txtM1320.Text = FormatDecimal(.MPH1320 / 10)
+			txtComments.Text = RTrim(.Comments)
+		End With
+		Exit Sub
+ErrHandler:
+		FileClose(FNum)
+		MsgBox("Error reading setup sheet", MsgBoxStyle.Exclamation, "Setup Sheet")
+	End Sub
+
+	Private Sub frmSetupSheet_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+		' KeyPreview lets Escape reach the form whichever box has focus.
+		If eventArgs.KeyCode = System.Windows.Forms.Keys.Escape Then cmdCancel.PerformClick()
+	End Sub
+
+	''' <summary>
+	''' Writes the sheet back into the outing's header (the inverse of Load) and into the outing's
+	''' record, then rebuilds the tree.
+	''' </summary>
+	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+		Dim FNum As Short
+		On Error GoTo ErrHandler
+		FNum = FreeFile()
+		FileOpen(FNum, Folder(FID).File(CID).DataFileName, OpenMode.Binary)
+		' Read again, so the fields the sheet does not show keep the file's values.
+		LoggerHeader.Initialize()
+		FileGet(FNum, LoggerHeader, 1)
+		LoggerHeader.TrackName = txtName.Text
+		LoggerHeader.Driver = txtDriver.Text
+		LoggerHeader.CarName = txtCar.Text
+		LoggerHeader.Comment1 = txtComment0.Text
+		LoggerHeader.Comment2 = txtComment1.Text
+		LoggerHeader.TrackLength = CShort(Val(txtLength.Text) * 100)
+		LoggerHeader.BeaconMask = CShort(Val(txtMask.Text))
+		LoggerHeader.nSession = cboSession.SelectedIndex
+		LoggerHeader.nOuting = cboNumber.SelectedIndex
+		With LoggerHeader.Vehicle
+			.VType = txtChassis.Text
+			.Weight = CShort(Val(txtWeight.Text))
+			.Track = CShort(Val(txtTrack.Text) * 10)
+			.Wheelbase = CShort(Val(txtWheelbase.Text) * 10)
+			.Tires = txtTires.Text
+			.TireSet = CShort(Val(txtTireSet.Text))
+			.FrontDiameter = CShort(Val(txtFront.Text) * 10)
+			.RearDiameter = CShort(Val(txtRear.Text) * 10)
+			.LFRideHeight = CShort(Val(txtLF.Text) * 10)
+			.RFRideHeight = CShort(Val(txtRF.Text) * 10)
+			.LRRideHeight = CShort(Val(txtLR.Text) * 10)
+			.RRRideHeight = CShort(Val(txtRR.Text) * 10)
+		End With
+		With LoggerHeader.Weather
+			.Conditions = txtConditions.Text
+			.Wind = txtWind.Text
+			.Temperature = CShort(Val(txtTemp.Text) * 100)
+			.Humidity = CShort(Val(txtHumidity.Text) * 100)
+			.Barometer = CShort(Val(txtBarometer.Text) * 100)
+			.VaporPressure = CShort(Val(txtPv.Text) * 100)
+			.DryAir = CShort(Val(txtPd.Text) * 100)
+			.DewPoint = CShort(Val(txtDew.Text) * 100)
+			.WaterGrains = CShort(Val(txtWater.Text) * 100)
+			.Correction = CShort(Val(txtCorr.Text) * 100)
+			.DensityAltitude = CShort(Val(txtDensity.Text))
+		End With
+		With LoggerHeader.TimeSlip
+			.Lane = cboLane.SelectedIndex
+			.Reaction = CShort(Val(txtReaction.Text) * 1000)
+			.Time60 = CShort(Val(txtT60.Text) * 1000)
+			.Time330 = CShort(Val(txtT330.Text) * 1000)
+			.Time660 = CShort(Val(txtT660.Text) * 1000)
+			.Time1000 = CShort(Val(txtT1000.Text) * 1000)
+			.Elapsed = CShort(Val(txtElapsed.Text) * 1000)
+			.MPH60 = CShort(Val(txtM60.Text) * 10)
+			.MPH330 = CShort(Val(txtM330.Text) * 10)
+			.MPH660 = CShort(Val(txtM660.Text) * 10)
+			.MPH1000 = CShort(Val(txtM1000.Text) * 10)
+			.MPH1320 = CShort(Val(txtM1320.Text) * 10)
+			.Comments = txtComments.Text
+		End With
+		FilePut(FNum, LoggerHeader, 1)
+		FileClose(FNum)
+		With Folder(FID).File(CID)
+			.Track = LoggerHeader.TrackName
+			.Driver = LoggerHeader.Driver
+			.CarName = LoggerHeader.CarName
+			.Comment1 = LoggerHeader.Comment1
+			.Comment2 = LoggerHeader.Comment2
+			.nSession = LoggerHeader.nSession
+			.nOuting = LoggerHeader.nOuting
+		End With
+		DataFolder.LoadTreeData()
+		Exit Sub
+ErrHandler:
+		FileClose(FNum)
+		MsgBox("Error saving setup sheet", MsgBoxStyle.Exclamation, "Setup Sheet")
+		' The sheet stays open to correct the entry.
+		Me.DialogResult = System.Windows.Forms.DialogResult.None
+	End Sub
+
 	Public Sub LoadVehicle()
 
 		txtChassis.Text = RTrim(LoggerHeader.Vehicle.VType)

@@ -1774,6 +1774,7 @@ err_calcchan:
             Select Case temp
                 Case "LATERAL G"
                     Folder(FID).File(ID).GForceChannel = j
+                    Folder(FID).File(ID).LateralGChannel = j
                     Folder(FID).File(ID).Channel(j).Type = 1
                 Case "DISTANCE"
                     Folder(FID).File(ID).DistanceChannel = j
