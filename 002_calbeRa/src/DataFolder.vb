@@ -1831,6 +1831,7 @@ ErrLABEL:
 			' page.
 			If .tabGraphs.TabCount = 1 Then
                 .tabGraphs.TabPages.Item(0).Text = ""
+                .tabGraphs.TabPages.Item(0).Tag = ""
             Else
                 'remove selected tab
                 .tabGraphs.TabPages.Remove(.tabGraphs.SelectedTab)
@@ -1860,6 +1861,7 @@ ErrLABEL:
                 .tabGraphs.TabPages.Remove(.tabGraphs.SelectedTab)
             Next i
             .tabGraphs.TabPages.Item(0).Text = ""
+            .tabGraphs.TabPages.Item(0).Tag = ""
             s = ">Closing all maps"
             .lstMessages.Items.Add(s)
             .lstMessages.TopIndex = .lstMessages.Items.Count - 1

@@ -620,7 +620,7 @@ LoadError:
             ' Writes one "name = formula" line per channel under the header, in the form the
             ' import reads back.
             For I = 0 To TempMathChannels - 1
-                CurrentBufferLine = RTrim(MathData(I).Name) & " = " & MathData(I).MathString
+                CurrentBufferLine = RTrim(TempMathData(I).Name) & " = " & TempMathData(I).MathString
                 PrintLine(OutputFile, CurrentBufferLine)
             Next I
             FileClose(OutputFile)

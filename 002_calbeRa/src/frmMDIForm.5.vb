@@ -194,11 +194,12 @@ ReportsError:
                         End If
                         Dim strAll As String(,)
                         strAll = GetAllSettings("Power to Win 9.0\Analysis", "LastState\F" & FolderIndex & "\Outing" & OutingIndex)
-                        ' Entry 0 is skipped. Each remaining value name holds the lap number in
-                        ' characters 4 to 6, and the lap colour in characters 8 and 9 when the
-                        ' name contains a comma. For example, "abc012,05" gives lap 12 and colour
-                        ' 5.
-                        For n = 1 To UBound(strAll, 1)
+                        ' The FileName entry is skipped (the settings need not list it first). Each
+                        ' other value name holds the lap number in characters 4 to 6, and the lap
+                        ' colour in characters 8 and 9 when the name contains a comma. For example,
+                        ' "abc012,05" gives lap 12 and colour 5.
+                        For n = 0 To UBound(strAll, 1)
+                            If strAll(n, 0) = "FileName" Then Continue For
                             CurrentNumber = Val(Mid$(strAll(n, 0), 4, 3))
                             Folder(FolderIndex).File(OutingIndex).LapData(CurrentNumber).Loaded = True
                             i = (InStr(strAll(n, 0), ","))

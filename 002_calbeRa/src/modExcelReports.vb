@@ -210,6 +210,12 @@ NoStdDev:
             TimesCell = STARTROW
             EventCell = STARTROW
 
+            ' The Lap, Global and Event reports cover the outing slots up to the last one loaded.
+            Folder(FID).FileCount = 0
+            For Number = 0 To 15
+                If Folder(FID).File(Number).FileLoaded Then Folder(FID).FileCount = Number + 1
+            Next Number
+
             ' The inclusive bound takes in the spare slot that LoadExcelReports allocates; it is
             ' processed only if marked Active.
             For Number = 0 To NumberExcelReports

@@ -176,7 +176,7 @@ ProcessErr:
                 If dt > 0 Then
                     v = (TrackSegment(k + 1).StartDistance - TrackSegment(k - 1).StartDistance) / dt
                     If .MetricUnits = 0 Then v = v * 0.3048
-                    TrackSegment(k).GAverageValue = v * h2 / dt / 9.8065
+                    TrackSegment(k).GAverageValue = v * h2 / (dt / 2) / 9.8065
                 End If
             Next k
         End With

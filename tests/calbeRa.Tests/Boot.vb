@@ -105,4 +105,61 @@ Module Boot
     Public Function Reply(result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
     End Function
+
+    ''' <summary>Runs the main form's handler (a Handles method) as its event would, e.g. Raise("tabGraphs_SelectedIndexChanged").</summary>
+    Public Sub Raise(handler As String, Optional args As EventArgs = Nothing)
+        Dim m = GetType(frmMDIForm).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        Try
+            m.Invoke(Main, {Nothing, If(args, EventArgs.Empty)})
+        Catch ex As Reflection.TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>Answers a window by pressing its button with that text (without the &amp;), e.g. a message box's "Yes".</summary>
+    Public Function Press(button As String) As Action(Of Form)
+        Return Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+    End Function
+
+    ''' <summary>Answers a file dialog as a user would: types the full path, picks the file type (1-based, 0 keeps it) and presses Save or Open.</summary>
+    Public Function PickFile(file As String, Optional type As Integer = 0) As Action(Of Form)
+        Return Sub(f)
+                   Dim boxes = f.Controls.OfType(Of ComboBox)().ToList() ' file type, file name
+                   If type > 0 Then boxes(0).SelectedIndex = type - 1
+                   boxes(1).Text = file
+                   f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Runs action while the modal windows that open one after another (e.g. a name prompt, then a file
+    ''' dialog) are answered in turn by answers, as Answering answers one; returns their titles.
+    ''' </summary>
+    Public Function AnsweringInTurn(action As Action, ParamArray answers As Action(Of Form)()) As String()
+        Dim titles As New List(Of String), failure As Exception = Nothing, timer As New Timer With {.Interval = 50}
+        Dim shown = Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+        Dim seen = shown()
+        AddHandler timer.Tick, Sub()
+                                   seen.RemoveAll(Function(f) Not f.Visible) ' a form shown again is new again
+                                   Dim active = shown().FirstOrDefault(Function(f) Not seen.Contains(f))
+                                   If active Is Nothing Then Return
+                                   timer.Stop()
+                                   seen.Add(active) : titles.Add(active.Text)
+                                   Try
+                                       answers(titles.Count - 1)(active)
+                                   Catch ex As Exception
+                                       failure = If(failure, ex)
+                                   End Try
+                                   If active.DialogResult = DialogResult.None Then active.DialogResult = DialogResult.Cancel
+                                   If titles.Count < answers.Length Then timer.Start()
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New InvalidOperationException("Answering """ & String.Join(""", """, titles) & """ failed", failure)
+        Return titles.ToArray()
+    End Function
 End Module
