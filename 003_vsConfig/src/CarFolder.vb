@@ -441,8 +441,9 @@ ErrHandler:
 
         If (frmCurrentCar.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
             ' ReturnIndex is only applied when the dialog ends with OK. Any other result leaves
-            ' the selection unchanged.
-            frmMDIForm.cboCar.SelectedIndex = ReturnIndex
+            ' the selection unchanged. It is the car's file slot (car number - 1); cboData gives
+            ' that car's place in the list.
+            frmMDIForm.cboCar.SelectedIndex = Array.IndexOf(cboData, CShort(ReturnIndex + 1))
         End If
 
     End Sub
@@ -472,6 +473,7 @@ ErrHandler:
         ' CopySID is set before any field is copied, so an error part way through leaves it naming
         ' a section that was only partly copied.
         CopySID = SID
+        CopyData.Initialize()
 
         Select Case SID
 
@@ -488,7 +490,7 @@ ErrHandler:
             Case IDLOGTABLE
 
                 ' The bound is inclusive, so StandardChannels + 1 entries are copied. A value of
-                ' 20 copies entries 0 to 20, and later entries in CopyData keep their old values.
+                ' 20 copies entries 0 to 20, and later entries in CopyData stay zero.
                 For ScanA = 0 To SetupData.StandardChannels
                     CopyData.SampleRate(ScanA).ChannelID = SetupData.SampleRate(ScanA).ChannelID
                     CopyData.SampleRate(ScanA).DataLength = SetupData.SampleRate(ScanA).DataLength

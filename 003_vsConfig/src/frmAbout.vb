@@ -210,9 +210,9 @@ Friend Class frmAbout
             fName = ExtractName(fInfo.FileName)
             fVersion = fInfo.FileVersion
             fDescription = fInfo.FileDescription
-            ' Under Option Strict Off the Date from FileDateTime becomes a string in the current
-            ' culture's format.
-            fDate = FileDateTime(n)
+            ' Under Option Strict Off the Date becomes a string in the current culture's format.
+            ' File.GetLastWriteTime, unlike FileDateTime, also reads the fixed C:\ paths under Mono.
+            fDate = IO.File.GetLastWriteTime(n)
 
             Return True
 

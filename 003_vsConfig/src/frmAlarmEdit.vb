@@ -134,11 +134,11 @@ Friend Class frmAlarmEdit
         If (SetupData.Alarms(AlarmChannel).Config_Renamed And 2048) > 0 Then chkLamp_3.CheckState = System.Windows.Forms.CheckState.Checked
     End Sub
 	
-	Private Sub txtAdjust_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtAdjust_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtAdjust.Leave
 		txtAdjust.Text = FormatDecimal(Val(txtAdjust.Text))
 	End Sub
 
-	Private Sub txtThreshold_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtThreshold_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtThreshold.Leave
 		txtThreshold.Text = FormatDecimal(Val(txtThreshold.Text))
 	End Sub
     Private Sub chkRPM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRPM.Click

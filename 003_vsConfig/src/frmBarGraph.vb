@@ -79,7 +79,7 @@ Friend Class frmBarGraph
     End Sub
 
 
-    Private Sub txtscale_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtscale_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtscale0.Leave, txtscale1.Leave, txtscale2.Leave, txtscale3.Leave
         Dim index As Short = eventSender.tag
 
     End Sub

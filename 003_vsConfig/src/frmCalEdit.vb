@@ -159,7 +159,7 @@ Friend Class frmCalEdit
 
     End Sub
 
-    Private Sub txtscreen_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtscreen_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtscreen0.Leave, txtscreen1.Leave
         Dim ScreenValue As Single
 
         If ScreenValue < 0 Then

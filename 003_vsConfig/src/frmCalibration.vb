@@ -748,6 +748,9 @@ L2:
     Sub mnuAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAbout.Click
         frmAbout.ShowDialog()
     End Sub
+    Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
+        HtmlHelp(Me.Handle.ToInt32, HelpFileName, 1, 0)
+    End Sub
     Sub mnuClearOffsets_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuClearOffsets.Click
         ClearAllOffsets()
     End Sub
@@ -881,7 +884,8 @@ L2:
     End Sub
     Sub mnuParameters_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuParameters.Click
         SelectedChannel = CurrentChannel
-        If frmCalEdit.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+        frmCalEdit.ShowDialog()
+        If ReturnValue Then
             ' Refresh channel parameters
             BoolDirty = True
             LoadChannelData()

@@ -139,7 +139,7 @@ Friend Class frmChlRates
     End Sub
 
 
-	Private Sub optRates_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub optRates_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optRates0.CheckedChanged, optRates1.CheckedChanged, optRates2.CheckedChanged, optRates3.CheckedChanged, optRates4.CheckedChanged, optRates5.CheckedChanged, optRates6.CheckedChanged, optRates7.CheckedChanged, optRates8.CheckedChanged, optRates9.CheckedChanged, optRates10.CheckedChanged
 		If eventSender.Checked Then
 			Select Case SelectedChannel
 				Case 70 'PID-113

@@ -120,7 +120,7 @@ Friend Class frmConvert
         cboRate.Items.Add("2Hz")
         RateData(1) = 8
         cboRate.Items.Add("5Hz")
-        RateData(CInt(Installation.Address2)) = 7
+        RateData(2) = 7
         cboRate.Items.Add("10Hz")
         RateData(3) = 6
         cboRate.Items.Add("20Hz")

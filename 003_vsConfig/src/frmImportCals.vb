@@ -118,7 +118,7 @@ WasError:
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub lvwImport_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lvwImport_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lvwImport.DoubleClick
         cmdOK.PerformClick()
     End Sub
 
@@ -132,7 +132,7 @@ WasError:
         Next i
     End Sub
 
-    Private Sub lvwImport_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+    Private Sub lvwImport_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lvwImport.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         ' Dividing by &H10000 moves the modifier bits down, so Shift is 1, Control 2 and Alt 4;
         ' testing the low three bits for 1 means Shift alone.

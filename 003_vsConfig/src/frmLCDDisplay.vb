@@ -295,4 +295,14 @@ hell:
 				SetupData.NeutralLamp = 1
 		End Select
 	End Sub
+	
+	Private Sub mnuStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStandard.Click
+		mnuStandard.Checked = True
+		mnuTruncated.Checked = False
+	End Sub
+	
+	Private Sub mnuTruncated_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTruncated.Click
+		mnuStandard.Checked = False
+		mnuTruncated.Checked = True
+	End Sub
 End Class

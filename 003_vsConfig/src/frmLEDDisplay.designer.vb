@@ -301,6 +301,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel4.Size = New System.Drawing.Size(39, 14)
         Me.lblChannel4.TabIndex = 33
+        Me.lblChannel4.Tag = "4"
         Me.lblChannel4.Text = "Label1"
         Me.lblChannel4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -315,6 +316,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel5.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel5.Size = New System.Drawing.Size(97, 17)
         Me.lblChannel5.TabIndex = 32
+        Me.lblChannel5.Tag = "5"
         Me.lblChannel5.Text = "Label1"
         '
         'lblChannel3
@@ -329,6 +331,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel3.Size = New System.Drawing.Size(39, 14)
         Me.lblChannel3.TabIndex = 31
+        Me.lblChannel3.Tag = "3"
         Me.lblChannel3.Text = "Label1"
         Me.lblChannel3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -344,6 +347,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel2.Size = New System.Drawing.Size(39, 14)
         Me.lblChannel2.TabIndex = 30
+        Me.lblChannel2.Tag = "2"
         Me.lblChannel2.Text = "Label1"
         Me.lblChannel2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -359,6 +363,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel1.Size = New System.Drawing.Size(39, 14)
         Me.lblChannel1.TabIndex = 29
+        Me.lblChannel1.Tag = "1"
         Me.lblChannel1.Text = "Label1"
         Me.lblChannel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -374,6 +379,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel0.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel0.Size = New System.Drawing.Size(39, 14)
         Me.lblChannel0.TabIndex = 28
+        Me.lblChannel0.Tag = "0"
         Me.lblChannel0.Text = "Label1"
         Me.lblChannel0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -439,6 +445,7 @@ Partial Class frmLEDDisplay
         Me.lblChannel6.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblChannel6.Size = New System.Drawing.Size(39, 14)
         Me.lblChannel6.TabIndex = 35
+        Me.lblChannel6.Tag = "6"
         Me.lblChannel6.Text = "Label1"
         Me.lblChannel6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

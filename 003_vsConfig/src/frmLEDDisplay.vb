@@ -288,7 +288,7 @@ Friend Class frmLEDDisplay
 		End If
 	End Sub
 	
-	Private Sub lblChannel_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub lblChannel_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblChannel0.DoubleClick, lblChannel1.DoubleClick, lblChannel2.DoubleClick, lblChannel3.DoubleClick, lblChannel4.DoubleClick, lblChannel5.DoubleClick, lblChannel6.DoubleClick
 		Dim Index As Short = eventSender.tag
 		If Index = 5 Then
 			GetGearChannel()
@@ -431,5 +431,15 @@ Friend Class frmLEDDisplay
 			Case 4
 				SetupData.NeutralLamp = 8
 		End Select
+	End Sub
+	
+	Private Sub mnuStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStandard.Click
+		mnuStandard.Checked = True
+		mnuTruncated.Checked = False
+	End Sub
+	
+	Private Sub mnuTruncated_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTruncated.Click
+		mnuStandard.Checked = False
+		mnuTruncated.Checked = True
 	End Sub
 End Class

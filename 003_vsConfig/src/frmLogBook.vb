@@ -98,11 +98,11 @@ Exception:
 
     End Sub
 
-    Private Sub lvwLogBook_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvwLogBook_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwLogBook.Click
         SelectedChannel = sender.focuseditem.Tag
     End Sub
 
-    Private Sub lvwLogBook_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvwLogBook_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwLogBook.DoubleClick
         Call EditOneChannel()
     End Sub
 

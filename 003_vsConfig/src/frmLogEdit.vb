@@ -79,7 +79,7 @@ Friend Class frmLogEdit
 		End If
 	End Sub
 
-	Private Sub txtLimit_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtLimit_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLimit.Leave
 		
 		txtLimit.Text = FormatDecimal(Val(txtLimit.Text))
 		

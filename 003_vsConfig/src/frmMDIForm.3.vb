@@ -33,7 +33,7 @@ Partial Friend Class frmMDIForm
     End
   End Sub
 
-  Public Sub mnuImport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuImport.Click, mnuImportSetup.Click
+  Public Sub mnuImport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuImport.Click, mnuImportSetup.Click, ToolStripButton3.Click
     ImportSetupFile()
   End Sub
 
@@ -617,7 +617,7 @@ Partial Friend Class frmMDIForm
     mnuShowRawData.Checked = ShowRawData
   End Sub
 
-  Private Sub mnuOpenSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenSetup.Click
+  Private Sub mnuOpenSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenSetup.Click, mnuSelectSetup.Click
     OpenSelectedSetup(SID)
   End Sub
 

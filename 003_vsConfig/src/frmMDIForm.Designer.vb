@@ -144,6 +144,7 @@ Partial Class frmMDIForm
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton()
@@ -198,6 +199,8 @@ Partial Class frmMDIForm
         Me.ToolStripSeparator27 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuCopySetup = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPasteSetup = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator28 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuSelectSetup = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFolder = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuAddNewCar = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSetCurrentCar = New System.Windows.Forms.ToolStripMenuItem()
@@ -790,7 +793,7 @@ Partial Class frmMDIForm
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripSeparator1, Me.ToolStripButton4, Me.ToolStripButton5, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripSeparator14, Me.ToolStripButton9, Me.ToolStripButton10, Me.ToolStripButton11, Me.ToolStripSeparator15, Me.ToolStripButton12, Me.ToolStripButton13, Me.ToolStripButton14, Me.ToolStripButton15, Me.ToolStripSeparator16, Me.ToolStripButton16})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripButton3, Me.ToolStripSeparator1, Me.ToolStripButton4, Me.ToolStripButton5, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripSeparator14, Me.ToolStripButton9, Me.ToolStripButton10, Me.ToolStripButton11, Me.ToolStripSeparator15, Me.ToolStripButton12, Me.ToolStripButton13, Me.ToolStripButton14, Me.ToolStripButton15, Me.ToolStripSeparator16, Me.ToolStripButton16})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(1016, 25)
@@ -809,6 +812,13 @@ Partial Class frmMDIForm
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Text = "Export"
         Me.ToolStripButton2.ToolTipText = "Export Setup"
+        '
+        'ToolStripButton3
+        '
+        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton3.Name = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "Import"
+        Me.ToolStripButton3.ToolTipText = "Import Setup"
         '
         'ToolStripSeparator1
         '
@@ -1175,7 +1185,7 @@ Partial Class frmMDIForm
         '
         'mnuSetups
         '
-        Me.mnuSetups.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuOpenSetup, Me.ToolStripSeparator27, Me.mnuCopySetup, Me.mnuPasteSetup})
+        Me.mnuSetups.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuOpenSetup, Me.ToolStripSeparator27, Me.mnuCopySetup, Me.mnuPasteSetup, Me.ToolStripSeparator28, Me.mnuSelectSetup})
         Me.mnuSetups.Name = "mnuSetups"
         '
         'mnuOpenSetup
@@ -1196,6 +1206,15 @@ Partial Class frmMDIForm
         '
         Me.mnuPasteSetup.Name = "mnuPasteSetup"
         Me.mnuPasteSetup.Text = "&Paste"
+        '
+        'ToolStripSeparator28
+        '
+        Me.ToolStripSeparator28.Name = "ToolStripSeparator28"
+        '
+        'mnuSelectSetup
+        '
+        Me.mnuSelectSetup.Name = "mnuSelectSetup"
+        Me.mnuSelectSetup.Text = "&Select"
         '
         'mnuFolder
         '

@@ -1089,6 +1089,21 @@ ErrHandler:
            txtMath.Focus()
 
        End Sub
+
+       Public Sub mnuEditFunctions_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _mnuEditFunctions_0.Click, _mnuEditFunctions_1.Click, _mnuEditFunctions_2.Click, _mnuEditFunctions_3.Click
+
+           If eventSender Is _mnuEditFunctions_0 Then lstFunction0.Focus()
+           If eventSender Is _mnuEditFunctions_1 Then lstFunction1.Focus()
+           If eventSender Is _mnuEditFunctions_2 Then lstFunction2.Focus()
+           If eventSender Is _mnuEditFunctions_3 Then lstFunction3.Focus()
+
+       End Sub
+
+       Public Sub mnuAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAbout.Click
+
+           frmAbout.ShowDialog()
+
+       End Sub
 	
 	Public Sub mnuNextChannel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNextChannel.Click
 

@@ -177,7 +177,7 @@ Friend Class frmOutputEdit
 
     End Sub
 
-    Private Sub txtThreshold_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtThreshold_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtThreshold.Leave
         txtThreshold.Text = FormatDecimal(VB.Val(txtThreshold.Text))
     End Sub
 End Class

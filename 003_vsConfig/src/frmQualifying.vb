@@ -316,7 +316,7 @@ ErrorHandler:
         UpdateLaptime()
 
     End Sub
-    Private Sub txtSplitD_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtSplitD_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSplitD0.Leave, txtSplitD1.Leave, txtSplitD2.Leave, txtSplitD3.Leave, txtSplitD4.Leave, txtSplitD5.Leave, txtSplitD6.Leave, txtSplitD7.Leave
 
 
     End Sub

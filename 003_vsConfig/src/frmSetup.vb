@@ -121,8 +121,8 @@ Partial Friend Class frmSetup
 
         Dim FName As String
         FName = ExtractName(SetupFileName)
-        ' FileDateTime needs SetupFileName to name an existing file.
-        lblInfo.Text = FName & " - " & FileDateTime(SetupFileName) & " - " & RTrim(SetupData.SetupVersion)
+        ' File.GetLastWriteTime, unlike FileDateTime, also reads the fixed C:\ paths under Mono.
+        lblInfo.Text = FName & " - " & IO.File.GetLastWriteTime(SetupFileName) & " - " & RTrim(SetupData.SetupVersion)
         UpdateProperties()
     End Sub
 

@@ -295,6 +295,7 @@ Partial Class frmSteering
 		Me.lblChannel4.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.lblChannel4.Size = New System.Drawing.Size(82, 17)
 		Me.lblChannel4.TabIndex = 33
+		Me.lblChannel4.Tag = "4"
 		Me.lblChannel4.Text = "Label1"
 		Me.lblChannel4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'
@@ -309,6 +310,7 @@ Partial Class frmSteering
 		Me.lblChannel5.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.lblChannel5.Size = New System.Drawing.Size(97, 17)
 		Me.lblChannel5.TabIndex = 32
+		Me.lblChannel5.Tag = "5"
 		Me.lblChannel5.Text = "Label1"
 		'
 		'lblChannel3
@@ -323,6 +325,7 @@ Partial Class frmSteering
 		Me.lblChannel3.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.lblChannel3.Size = New System.Drawing.Size(39, 14)
 		Me.lblChannel3.TabIndex = 31
+		Me.lblChannel3.Tag = "3"
 		Me.lblChannel3.Text = "Label1"
 		Me.lblChannel3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'
@@ -337,6 +340,7 @@ Partial Class frmSteering
 		Me.lblChannel2.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.lblChannel2.Size = New System.Drawing.Size(52, 17)
 		Me.lblChannel2.TabIndex = 30
+		Me.lblChannel2.Tag = "2"
 		Me.lblChannel2.Text = "Label1"
 		Me.lblChannel2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
 		'
@@ -352,6 +356,7 @@ Partial Class frmSteering
 		Me.lblChannel1.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.lblChannel1.Size = New System.Drawing.Size(39, 14)
 		Me.lblChannel1.TabIndex = 29
+		Me.lblChannel1.Tag = "1"
 		Me.lblChannel1.Text = "Label1"
 		Me.lblChannel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'
@@ -366,6 +371,7 @@ Partial Class frmSteering
 		Me.lblChannel0.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.lblChannel0.Size = New System.Drawing.Size(97, 17)
 		Me.lblChannel0.TabIndex = 28
+		Me.lblChannel0.Tag = "0"
 		Me.lblChannel0.Text = "Label1"
 		Me.lblChannel0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'

@@ -287,7 +287,7 @@ SaveError:
             LoadButtonNames()
         End If
     End Sub
-    Private Sub lblChannel_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lblChannel_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblChannel0.DoubleClick, lblChannel1.DoubleClick, lblChannel2.DoubleClick, lblChannel3.DoubleClick, lblChannel4.DoubleClick, lblChannel5.DoubleClick
         Dim Index As Short = eventSender.tag
         ' Tag 5 is the gear digit. It goes through GetGearChannel so the change reaches every
         ' page, not just CurrentPage.

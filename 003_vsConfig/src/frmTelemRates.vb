@@ -42,7 +42,7 @@ Friend Class frmTelemRates
 
     End Sub
 
-	Private Sub frmTelemRates_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+	Private Sub frmTelemRates_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
@@ -54,7 +54,7 @@ Friend Class frmTelemRates
 	End Sub
 	
 	' Form-Level procedure
-    Private Sub frmTelemRates_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmTelemRates_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' The channel's stored code is matched against each Tag, and the first match is checked.
         ' If nothing matches, the designer default Off stays checked. Codes 0 to 2 check a
         ' disabled 200 to 1000 Hz button, which the user cannot pick by hand.

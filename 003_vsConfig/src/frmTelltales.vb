@@ -180,13 +180,13 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub lvwTell_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvwTell_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwTell.Click
 
         ' Tag is the telltale index set in LoadChannelData, not the row position.
         SelectedChannel = CShort(sender.focuseditem.Tag)
 
     End Sub
-    Private Sub lvwTell_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub lvwTell_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lvwTell.DoubleClick
 
         EditOneChannel()
 

@@ -96,7 +96,7 @@ Friend Class frmTrackData
 		
 	End Sub
 	
-	Private Sub txtLength_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtLength_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtLength.Leave
 		
 		If Val(txtLength.Text) > 0 Then
 			txtLength.Text = FormatDecimal(Val(txtLength.Text))
@@ -106,7 +106,7 @@ Friend Class frmTrackData
 		
 	End Sub
 	
-	Private Sub txtMask_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub txtMask_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMask.Leave
 		
 		If Val(txtMask.Text) < 0.75 Then
 			txtMask.Text = FormatDecimal(0.75)

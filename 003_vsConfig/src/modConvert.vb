@@ -782,9 +782,9 @@ ua:
             End If
         Next
         If InitializeHeader() Then
-            ' Output keeps the path up to and including the first dot and adds CNV, e.g. run.asc
+            ' Output keeps the path up to and including the last dot and adds CNV, e.g. run.asc
             ' becomes run.CNV.
-            Output = Left(FileName, InStr(FileName, ".")) & "CNV"
+            Output = Left(FileName, InStrRev(FileName, ".")) & "CNV"
             If FileExists(Output) Then
                 Kill(Output)
             End If
