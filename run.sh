@@ -16,4 +16,4 @@ for d in Data Setup Track Reports Sample Maps Libs Math License; do mkdir -p "$t
 if [ -d data ]; then cp -rn data/. "$top/"; fi
 cd run
 export MONO_IOMAP=all
-if [ -n "$DISPLAY" ]; then exec mono "../$exe"; else exec xvfb-run -a mono "../$exe"; fi
+if [ -n "$DISPLAY" ]; then exec mono "../$exe"; else exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "../$exe"; fi

@@ -59,30 +59,6 @@ Module Boot
         Return form
     End Function
 
-    ''' <summary>
-    ''' Runs action while the next modal window (a dialog or a message box) that opens is answered by
-    ''' answer, which gets that window; returns the window's title.
-    ''' </summary>
-    Public Function Answering(action As Action, answer As Action(Of Form)) As String
-        Dim title As String = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim active = Form.ActiveForm
-                                   If active Is Nothing OrElse active Is Main OrElse Not active.Modal Then Return
-                                   timer.Stop()
-                                   title = active.Text
-                                   answer(active)
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        Return title
-    End Function
-
     ''' <summary>Answers a modal window with the given result.</summary>
     Public Function Reply(result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
