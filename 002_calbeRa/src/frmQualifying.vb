@@ -27,7 +27,7 @@ Friend Class frmQualifying
             Dim ProjectedDistanceDiff As Single
 
             Dim CurrentSeg As Short
-            Dim ElapsedSegTime As Integer
+            Dim ElapsedSegTime As Single
             Dim RemainingSegTime As Integer
 
             Dim IDX As Integer
@@ -99,7 +99,7 @@ Friend Class frmQualifying
 
             For ui = 0 To 7
 
-                ElapsedSegTime = CInt(ElapsedSegTime + SplitData(ui).Time)
+                ElapsedSegTime = ElapsedSegTime + SplitData(ui).Time
 
             Next
 
@@ -156,7 +156,7 @@ errorhandler:
             Dim ProjectedDistanceDiff As Single
 
             Dim CurrentSeg As Short
-            Dim ElapsedSegTime As Integer
+            Dim ElapsedSegTime As Single
             Dim RemainingSegTime As Integer
 
             Dim IDX As Integer
@@ -226,7 +226,7 @@ errorhandler:
 
             For ui = 0 To 7
 
-                ElapsedSegTime = CInt(ElapsedSegTime + SplitData(ui).Time)
+                ElapsedSegTime = ElapsedSegTime + SplitData(ui).Time
 
             Next
 
