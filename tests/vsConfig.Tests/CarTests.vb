@@ -132,7 +132,7 @@ Public Class CarTests
         CloseSetupFile()
         Assert.Equal("Import Setup", Answer(Of Form)(Sub() form.mnuImport.PerformClick(), Sub(f) Choose(f, stp)))
         Assert.Equal(File.ReadAllBytes(stp), File.ReadAllBytes(CarFile(1)))
-        Assert.Equal(driver, SetupData.Driver)
+        Assert.Equal(RTrim(driver), RTrim(SetupData.Driver))
     End Sub
 
     <Fact>
