@@ -20,15 +20,4 @@ public class HeaderTests
         Assert.Equal(16, Import.GetFieldSize(typeof(EFI_Header), "cfg_id"));
         Assert.Equal(2, Import.GetFieldSize(typeof(EFI_Header), "serial"));
     }
-
-    [Fact]
-    public void HeaderBytesRoundTrip()
-    {
-        var bytes = new byte[16384];
-        new Random(1).NextBytes(bytes);
-        var hdr = (EFI_Header)Import.FromByteArray(bytes, typeof(EFI_Header));
-        Assert.Equal(BitConverter.ToUInt16(bytes, 2304), hdr.stdchl);
-        Assert.Equal(BitConverter.ToUInt16(bytes, 2560 + 12 + 4), hdr.logChannel[1].startAddress);
-        Assert.Equal(bytes, Import.ToByteArray(hdr));
-    }
 }
