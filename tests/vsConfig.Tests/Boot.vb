@@ -63,29 +63,4 @@ Module Boot
     Public Function Reply(result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
     End Function
-
-    ''' <summary>
-    ''' Runs action while the modal windows that open are answered in turn by answers; a window is looked for among
-    ''' the open forms, so one that never becomes active (such as InputBox's) is found too; a window beyond them is
-    ''' cancelled. Returns the titles of all the windows.
-    ''' </summary>
-    Public Function AnsweringEach(action As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
-        Dim titles As New List(Of String), seen As New List(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Modal AndAlso o.Visible AndAlso Not seen.Contains(o))
-                                   If f Is Nothing Then Return
-                                   seen.Add(f)
-                                   titles.Add(f.Text)
-                                   If titles.Count > answers.Length Then f.DialogResult = DialogResult.Cancel Else answers(titles.Count - 1)(f)
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        Return titles
-    End Function
 End Module

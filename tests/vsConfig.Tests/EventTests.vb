@@ -1,45 +1,13 @@
-Imports System.Reflection
-
 ' The jobs that only the controls' own events reach: the per-channel editors of the engine logbook and of the
 ' tell-tales (a click and a double-click on a list row), the telemetry rate dialog, and the dashes' time format.
 Public Class EventTests
-    ''' <summary>Raises the control's event as the user's action does, through its On&lt;name&gt; method.</summary>
-    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
-        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>Runs action while the modal window of type T that it opens is answered by answer; a failure
-    ''' inside answer closes the window and is thrown here.</summary>
-    Private Shared Sub Answer(Of T As Form)(action As Action, answer As Action(Of T))
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
-                                   If f Is Nothing Then Return
-                                   timer.Stop()
-                                   Try
-                                       answer(f)
-                                   Catch ex As Exception
-                                       failure = ex
-                                       f.Close()
-                                   End Try
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw failure
-    End Sub
-
     ''' <summary>Selects row n of the list, clicks it and double-clicks it; the editor that opens is answered by
     ''' edit.</summary>
     Private Shared Sub EditRow(Of T As Form)(list As ListView, n As Integer, edit As Action(Of T))
         list.Items(n).Selected = True
         list.Items(n).Focused = True
-        Raise(list, "Click", EventArgs.Empty)
-        Answer(Of T)(Sub() Raise(list, "DoubleClick", EventArgs.Empty), edit)
+        CarTests.Raise(list, "Click", EventArgs.Empty)
+        CarTests.Answer(Of T)(Sub() CarTests.Raise(list, "DoubleClick", EventArgs.Empty), edit)
     End Sub
 
     ''' <summary>Picks a channel other than the one shown; returns its label.</summary>
@@ -51,7 +19,7 @@ Public Class EventTests
     <Fact>
     Sub LogbookRowEditsItsChannelLimitAndModeAndSaveWritesThem()
         Dim chosen As String = Nothing, shown As String = Nothing
-        Answer(Of frmLogBook)(Sub() Boot.Start().mnuEngineLogbook.PerformClick(),
+        CarTests.Answer(Of frmLogBook)(Sub() Boot.Start().mnuEngineLogbook.PerformClick(),
                               Sub(d)
                                   EditRow(Of frmLogEdit)(d.lvwLogBook, 2, Sub(e)
                                                                               chosen = OtherChannel(e.cboChannel)
@@ -72,7 +40,7 @@ Public Class EventTests
     <Fact>
     Sub TellTaleRowEditsItsChannelAndSaveWritesItAndItsMaxChannel()
         Dim chosen As String = Nothing
-        Answer(Of frmTelltales)(Sub() Boot.Start().mnuTellTales.PerformClick(),
+        CarTests.Answer(Of frmTelltales)(Sub() Boot.Start().mnuTellTales.PerformClick(),
                                 Sub(d)
                                     EditRow(Of frmChlTelltale)(d.lvwTell, 3, Sub(e)
                                                                                  chosen = OtherChannel(e.cboChannel)
@@ -97,8 +65,8 @@ Public Class EventTests
         Dim rate = Sub(d As frmMRTelem, n As Integer, pick As String)
                        d.DGMaps.ClearSelection()
                        d.DGMaps(1, n).Selected = True
-                       Raise(d.DGMaps, "CellClick", New DataGridViewCellEventArgs(1, n))
-                       Answer(Of frmTelemRates)(Sub() d.mnuEditRates.PerformClick(),
+                       CarTests.Raise(d.DGMaps, "CellClick", New DataGridViewCellEventArgs(1, n))
+                       CarTests.Answer(Of frmTelemRates)(Sub() d.mnuEditRates.PerformClick(),
                                                 Sub(r)
                                                     Dim opts = r._fraRates_2.Controls.OfType(Of RadioButton)()
                                                     shown.Add(opts.Single(Function(o) o.Checked).Text)
@@ -107,14 +75,14 @@ Public Class EventTests
                                                     r.cmdOK.PerformClick()
                                                 End Sub)
                    End Sub
-        Answer(Of frmMRTelem)(Sub() Boot.Start().mnuTelemetry.PerformClick(),
+        CarTests.Answer(Of frmMRTelem)(Sub() Boot.Start().mnuTelemetry.PerformClick(),
                               Sub(d)
                                   rate(d, 0, "50Hz")
                                   rate(d, 1, "2Hz")
                                   d.cmdSave.PerformClick()
                               End Sub)
         SetupData = CarTests.Cal(CurrentCar) ' the reopened window reads what the save wrote
-        Answer(Of frmMRTelem)(Sub() Main.mnuTelemetry.PerformClick(),
+        CarTests.Answer(Of frmMRTelem)(Sub() Main.mnuTelemetry.PerformClick(),
                               Sub(d)
                                   rate(d, 0, Nothing)
                                   d.cmdCancel.PerformClick()
@@ -126,13 +94,13 @@ Public Class EventTests
     Sub DashEditorsSaveTheTimeFormatPickedFromTheirMenu()
         Dim main = Boot.Start()
         SetupData.TimeFormat = 1
-        Answer(Of frmLCDDisplay)(Sub() main.LCDDashToolStripMenuItem.PerformClick(),
+        CarTests.Answer(Of frmLCDDisplay)(Sub() main.LCDDashToolStripMenuItem.PerformClick(),
                                  Sub(d)
                                      d.mnuTruncated.PerformClick()
                                      d.cmdSave.PerformClick()
                                  End Sub)
         Dim lcd = CarTests.Cal(CurrentCar).TimeFormat
-        Answer(Of frmLEDDisplay)(Sub() main.LEDDashToolStripMenuItem.PerformClick(),
+        CarTests.Answer(Of frmLEDDisplay)(Sub() main.LEDDashToolStripMenuItem.PerformClick(),
                                  Sub(d)
                                      d.mnuStandard.PerformClick()
                                      d.cmdSave.PerformClick()

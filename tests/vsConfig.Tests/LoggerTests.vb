@@ -89,7 +89,7 @@ Public Class LoggerTests
     Sub JobsRefuseWithoutLogger()
         File.Delete(Mem)
         Pump(Function() form.stbMain.Items(6).Text = "Not Connected")
-        Assert.Equal({"Download Logger"}, Boot.AnsweringEach(Sub() form.mnuDownloadLogger.PerformClick(), Boot.Reply(DialogResult.OK)))
+        Assert.Equal({"Download Logger"}, DialogTests.InTurn(Sub() form.mnuDownloadLogger.PerformClick(), Boot.Reply(DialogResult.OK)))
     End Sub
 
     <Fact>
@@ -102,7 +102,7 @@ Public Class LoggerTests
             Window(i, &H8000 * i + &H4000, &H8000 * i + &H4000 + lengths(i))
             Poke(HDR + &H8000 * i + &H4000, Data(i, lengths(i)))
         Next
-        Assert.Empty(Boot.AnsweringEach(Sub() form.mnuDownloadLogger.PerformClick()))
+        Assert.Empty(DialogTests.InTurn(Sub() form.mnuDownloadLogger.PerformClick()))
 
         ' The file is the header (a SetupRecord, as calbeRa reads it) followed by each channel's data.
         Dim dat = GetSetting(AppPath & "\Setup", "Logger", "Download")
@@ -144,7 +144,7 @@ Public Class LoggerTests
         Window(1, &H5000, &H5100)
         Window(2, &H5800, &H5800)    ' end marker
         Poke(HDR + &H4000, Data(0, &H1800))
-        Assert.Empty(Boot.AnsweringEach(Sub() form.mnuDownloadLogger.PerformClick()))
+        Assert.Empty(DialogTests.InTurn(Sub() form.mnuDownloadLogger.PerformClick()))
         Dim bytes = File.ReadAllBytes(GetSetting(AppPath & "\Setup", "Logger", "Download"))
         Dim memory = Data(0, &H1800)
         Dim expected = memory.Skip(&H300).Take(&HD00).Concat(memory.Take(&H300)).
@@ -156,10 +156,10 @@ Public Class LoggerTests
     Sub SendSetupPartitionsMemoryAndKeepsLogbook()
         Poke(HDR + 64, 5)     ' tim32b: the logger holds data
         Poke(HDR + 128, 777)  ' totaltime
-        Assert.Equal({"Send Setup"}, Boot.AnsweringEach(Sub() form.mnuSendSetup.PerformClick(), Boot.Reply(DialogResult.No)))
+        Assert.Equal({"Send Setup"}, DialogTests.InTurn(Sub() form.mnuSendSetup.PerformClick(), Boot.Reply(DialogResult.No)))
         Assert.Equal(0, CInt(Header().stdchl))
 
-        Assert.Equal({"Send Setup", "Send Setup"}, Boot.AnsweringEach(Sub() form.mnuSendSetup.PerformClick(), Boot.Reply(DialogResult.Yes), Boot.Reply(DialogResult.OK)))
+        Assert.Equal({"Send Setup", "Send Setup"}, DialogTests.InTurn(Sub() form.mnuSendSetup.PerformClick(), Boot.Reply(DialogResult.Yes), Boot.Reply(DialogResult.OK)))
         Dim h = Header()
         Assert.StartsWith("EFI LCU", Text.Encoding.ASCII.GetString(h.cfg_id))
         Assert.Equal(0, h.tim32b)
@@ -181,7 +181,7 @@ Public Class LoggerTests
         Poke(HDR + 4, 55)
         SecurityLevel = Security.efitechnician
         form.SetSecurityLevel()
-        Assert.Equal({"Extract Setup"}, Boot.AnsweringEach(Sub() form.mnuExtractSetup.PerformClick(), Boot.Reply(DialogResult.OK)))
+        Assert.Equal({"Extract Setup"}, DialogTests.InTurn(Sub() form.mnuExtractSetup.PerformClick(), Boot.Reply(DialogResult.OK)))
         Assert.Equal(Peek(HDR, 16384), File.ReadAllBytes(Path.Combine(Boot.AppFolder, "Libs", "extract.stp")))
     End Sub
 
@@ -191,7 +191,7 @@ Public Class LoggerTests
         Assert.True(form.mnuStartLogger.Checked)
         Assert.Equal(&H80, CInt(Peek(&HF752, 1)(0)))
         Assert.True(UsbDevice.Instance.IsLogInProgress)
-        Assert.Equal({"Download Logger"}, Boot.AnsweringEach(Sub() form.mnuDownloadLogger.PerformClick(), Boot.Reply(DialogResult.OK)))
+        Assert.Equal({"Download Logger"}, DialogTests.InTurn(Sub() form.mnuDownloadLogger.PerformClick(), Boot.Reply(DialogResult.OK)))
         form.mnuStartLogger.PerformClick()
         Assert.False(form.mnuStartLogger.Checked)
         Assert.Equal(0, CInt(Peek(&HF752, 1)(0)))
@@ -204,7 +204,7 @@ Public Class LoggerTests
         Poke(HDR + 86, 5)              ' logbooktimers(0)
         Poke(HDR + 128, 100, 0, 40)    ' totaltime, totaldistance
         Poke(HDR + 152, 9000)          ' maximumrpm
-        Assert.Equal({"Reset Logbook"}, Boot.AnsweringEach(Sub() form.mnuResetLogbook.PerformClick(), Boot.Reply(DialogResult.Yes)))
+        Assert.Equal({"Reset Logbook"}, DialogTests.InTurn(Sub() form.mnuResetLogbook.PerformClick(), Boot.Reply(DialogResult.Yes)))
         Dim h = Header()
         Assert.Equal({0, 0, 0, 0}, {h.totaltime, h.totaldistance, h.logbooktimers(0), CInt(h.maximumrpm)})
         Assert.Equal(7, CInt(h.lapcnt))
@@ -214,7 +214,7 @@ Public Class LoggerTests
     <Fact>
     Sub LoadHexFileIntoLoggerAndReadItBack()
         File.WriteAllText(Path.Combine(Boot.AppFolder, "t.hex"), ":02200000AA55DF" & vbCrLf & ":0230000012349A" & vbCrLf & ":00000001FF" & vbCrLf)
-        Dim titles = Boot.AnsweringEach(Sub() form.mnuLoadHexFile.PerformClick(),
+        Dim titles = DialogTests.InTurn(Sub() form.mnuLoadHexFile.PerformClick(),
                                         Sub(f)
                                             f.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "").Text = Boot.Root & "/C:\Power to Win 9.0\t.hex"
                                             f.Controls.OfType(Of Button).First(Function(c) c.Text = "Open").PerformClick()
@@ -224,7 +224,7 @@ Public Class LoggerTests
         Assert.Equal({&H12, &H34}, Peek(&H3000, 2).Select(Function(b) CInt(b)))
         Assert.Equal(&H55AA + &H3412, CInt(BitConverter.ToUInt16(Peek(&H7FFE, 2), 0))) ' checksum of the words
 
-        Assert.Equal({"Read Hex file"}, Boot.AnsweringEach(Sub() form.mnuReadHexFile.PerformClick(), Boot.Reply(DialogResult.OK)))
+        Assert.Equal({"Read Hex file"}, DialogTests.InTurn(Sub() form.mnuReadHexFile.PerformClick(), Boot.Reply(DialogResult.OK)))
         Dim read = File.ReadAllBytes(Path.Combine(Boot.AppFolder, "read.hex"))
         Assert.Equal(32769, read.Length)
         Assert.Equal(Peek(0, &H8000), read.Take(&H8000))
@@ -235,7 +235,7 @@ Public Class LoggerTests
         Poke(HDR + 4, 9)
         SecurityLevel = Security.efitechnician
         form.SetSecurityLevel()
-        Boot.AnsweringEach(Sub() form.mnuInitializeLCU.PerformClick(),
+        DialogTests.InTurn(Sub() form.mnuInitializeLCU.PerformClick(),
                            Sub(f)
                                f.Controls.OfType(Of TextBox).First().Text = "300"
                                f.AcceptButton.PerformClick()
@@ -250,7 +250,7 @@ Public Class LoggerTests
         SecurityLevel = Security.efitechnician
         form.SetSecurityLevel()
         Dim rows As New List(Of String)
-        Boot.AnsweringEach(Sub() form.mnuReadWriteData.PerformClick(),
+        DialogTests.InTurn(Sub() form.mnuReadWriteData.PerformClick(),
                            Sub(f)
                                Dim a = DirectCast(f, frmAddress)
                                a.txtAddress.Text = "C010"
@@ -276,7 +276,7 @@ Public Class LoggerTests
         Poke(HDR + 74, 7, 4, 2, 30)   ' lapcnt, sescnt, outcnt, totlap
         Poke(HDR + 124, 1)            ' pacelaps
         Dim shown As String = Nothing
-        Boot.AnsweringEach(Sub() form.mnuSessionData.PerformClick(),
+        DialogTests.InTurn(Sub() form.mnuSessionData.PerformClick(),
                            Sub(f)
                                Dim s = DirectCast(f, frmSession)
                                shown = String.Join(",", s.txtSession.Text, s.txtOuting.Text, s.txtPaceLaps.Text, s.txtLaps.Text, s.txtTotalLaps.Text, s.txtDistance.Text)
@@ -296,7 +296,7 @@ Public Class LoggerTests
         Poke(HDR + 22, 263)     ' firmware
         Poke(HDR + 2, 2)        ' kbytes, 512 KB each
         Dim shown As String = Nothing
-        Boot.AnsweringEach(Sub() form.mnuLCUConfiguration.PerformClick(),
+        DialogTests.InTurn(Sub() form.mnuLCUConfiguration.PerformClick(),
                            Sub(f)
                                shown = DirectCast(f, frmProperties).lblValues.Text
                                f.AcceptButton.PerformClick()
