@@ -9,8 +9,12 @@ Public Class LoggerTests
     Private ReadOnly Mem As String = Path.Combine(Boot.Root, "logger.mem")
     Private ReadOnly form As frmMDIForm = Boot.Start()
 
-    ' Each test starts with a blank logger on the USB, opened by the program's own poll (Timer1_Tick).
+    ' Each test starts with a blank logger on the USB, opened by the program's own poll (Timer1_Tick), and with
+    ' no earlier download: a download's name changes once a second and Binary mode does not truncate the file.
     Sub New()
+        For Each dat In Directory.GetFiles(Path.Combine(Boot.AppFolder, "Data"), "*.DAT")
+            File.Delete(dat)
+        Next
         File.WriteAllBytes(Mem, New Byte() {})
         Pump(Function() USBConnected AndAlso UsbDevice.Instance.IsOpen)
     End Sub
