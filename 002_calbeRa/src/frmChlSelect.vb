@@ -103,9 +103,9 @@ DisplayError:
 			lstChannel.SetSelected(DestPtr, False)
 		Next DestPtr
 		
-		DisplayGroups()
 		frmMDIForm.SaveChannelGroups()
 		frmMDIForm.ReadChannelGroups()
+		DisplayGroups()
 
 		Exit Sub
 		
@@ -171,10 +171,9 @@ DeleteGroupError:
                     End If
                 Next DestPtr
 
-                DisplayGroups()
-
                 frmMDIForm.SaveChannelGroups()
                 frmMDIForm.ReadChannelGroups()
+                DisplayGroups()
 
             End If
         End If

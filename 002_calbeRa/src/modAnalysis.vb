@@ -678,8 +678,7 @@ err_doRP:
                     BandPassFilter(ID, ch)
             End Select
 
-            ' Copies SampleArraySize values. The element at the upper bound stays 0.
-            Array.Copy(pCalData, Folder(FID).File(ID).LapData(lap).Channel(ch).CalData, SampleArraySize)
+            Array.Copy(pCalData, Folder(FID).File(ID).LapData(lap).Channel(ch).CalData, SampleArraySize + 1)
             Folder(FID).File(ID).LapData(lap).Channel(ch).Loaded = True
 
         End If
@@ -708,8 +707,8 @@ err_dointernal:
             ReDim pCalData(SampleArraySize)
 
             ' A negative return means nothing was computed. pCalData then stays all zeros, and the
-            ' lap is still marked Loaded.
-            mch = CalibrateMathValue(ID, lap, ch, SampleArraySize)
+            ' lap is still marked Loaded. The math runs over all SampleArraySize + 1 samples.
+            mch = CalibrateMathValue(ID, lap, ch, SampleArraySize + 1)
 
             If mch >= 0 Then
                 For j = 0 To SampleArraySize
@@ -728,7 +727,7 @@ err_dointernal:
 
             ' MathCV is released before the next channel allocates its own.
             MathCV = Nothing ' free memory allocated for calibration
-            Array.Copy(pCalData, Folder(FID).File(ID).LapData(lap).Channel(ch).CalData, SampleArraySize)
+            Array.Copy(pCalData, Folder(FID).File(ID).LapData(lap).Channel(ch).CalData, SampleArraySize + 1)
             Folder(FID).File(ID).LapData(lap).Channel(ch).Loaded = True
 
         End If

@@ -216,7 +216,7 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Filters the top column of MathCV with channel ch's filter settings. Rows 0 to s are copied
+    ''' Filters the top column of MathCV with channel ch's filter settings. Rows 0 to s - 1 are copied
     ''' into pCalData, the filter runs, and the same rows are copied back. FilterType 0, or any type
     ''' above 5, leaves the column untouched.
     ''' </summary>
@@ -227,7 +227,7 @@ ErrorHandler:
 
         If Folder(FID).File(ID).Channel(ch).FilterType <> 0 Then
 
-            For j = 0 To s
+            For j = 0 To s - 1
                 pCalData(j) = MathCV(j, StackIndex - 1)
             Next j
 
@@ -244,7 +244,7 @@ ErrorHandler:
                     Exit Sub
             End Select
 
-            For j = 0 To s
+            For j = 0 To s - 1
                 MathCV(j, StackIndex - 1) = pCalData(j)
             Next j
 
@@ -974,7 +974,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For k = 0 To s - 1
-                        MathCV(k, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(Channel).CalData(k * mult)
+                        MathCV(k, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(Channel).CalData(Math.Min(k * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(Channel).CalData)))
                     Next k
 
                     StackIndex = StackIndex + 1
@@ -1055,7 +1055,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1129,7 +1129,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1203,7 +1203,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1278,7 +1278,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1352,7 +1352,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1427,7 +1427,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1501,7 +1501,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1
@@ -1574,7 +1574,7 @@ ErrorHandler:
                     ReDim Preserve MathCV(s, StackIndex)
 
                     For i = 0 To s - 1
-                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(i * mult)
+                        MathCV(i, StackIndex) = Folder(FID).File(ID).LapData(lap).Channel(k).CalData(Math.Min(i * mult, UBound(Folder(FID).File(ID).LapData(lap).Channel(k).CalData)))
                     Next i
 
                     StackIndex = StackIndex + 1

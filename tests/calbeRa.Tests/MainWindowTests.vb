@@ -385,23 +385,28 @@ Public Class MainWindowTests
         ' Its menu item, named after the group, shows the group's channels that the outing has.
         Main.mnuChlMacro0.Owner.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text = "Transmission").PerformClick()
         Assert.Equal("0,4", Shown(0))
-        ' The editor saves the chosen channels as a group; choosing a group selects its channels; a group is deleted.
+        ' The editor saves the chosen channels as a group; choosing a group in its list selects its channels; the
+        ' chosen group is deleted. The settings come back in another order than written, and the list follows them.
         Answering(Sub() Main.mnuOpenGroupEditor.PerformClick(), Sub(f)
             Dim c = DirectCast(f, frmChlSelect)
+            Dim choose = Sub(name As String) c.lstGroup.SelectedIndex = c.lstGroup.FindStringExact(name)
             Assert.False(c.cmdOK.Enabled)
             c.lstChannel.ClearSelected() : c.lstChannel.SetSelected(1, True) : c.lstChannel.SetSelected(3, True)
             Answering(Sub() c.cmdSave.PerformClick(), Sub(x)
-                DirectCast(x, frmChlGroups).cboGroups.Text = "Chassis" : DirectCast(x, frmChlGroups).cmdOK.PerformClick()
+                DirectCast(x, frmChlGroups).cboGroups.Text = "Chassis Mine" : DirectCast(x, frmChlGroups).cmdOK.PerformClick()
             End Sub)
-            Assert.Equal({"Speed", "Gyro"}, Groups(group("Chassis")).Channel)
+            Assert.Equal({"Speed", "Gyro"}, Groups(group("Chassis Mine")).Channel)
             c.lstGroup.Focus() ' entering the group list enables Delete
-            c.lstGroup.SelectedIndex = group("Transmission")
+            choose("Transmission")
             Assert.Equal({0, 4}, c.lstChannel.SelectedIndices.Cast(Of Integer))
-            c.lstGroup.SelectedIndex = group("Chassis")
+            choose("Chassis Mine")
+            Assert.Equal({1, 3}, c.lstChannel.SelectedIndices.Cast(Of Integer))
             c.cmdDel.PerformClick()
+            Assert.Equal(Groups.Take(NumberGroups).Select(Function(g) g.Label), c.lstGroup.Items.Cast(Of String))
             c.cmdCancel.PerformClick()
         End Sub)
-        Assert.Equal(-1, group("Chassis")) ' as read back from the settings on Cancel
+        Assert.Equal(-1, group("Chassis Mine")) ' as read back from the settings on Cancel
+        Assert.NotEqual(-1, group("Transmission"))
     End Sub
 
     <Fact>

@@ -33,6 +33,9 @@ Public Class OutingTests
             With Folder(FID).File(0)
                 Assert.True(.FileLoaded)
                 Assert.Equal({"Engine RPM", "Odometer"}, {RTrim(.Channel(0).Label), RTrim(.Channel(1).Label)})
+                ' Its new names are appended after the internal channels' definitions, which name its time and distance.
+                Assert.Equal("Engine RPM", RTrim(ChannelDef(1026).Label))
+                Assert.Equal({"Elapsed Time", "Lap Distance"}, {RTrim(.Channel(2).Label), RTrim(.Channel(3).Label)})
                 ' The odometer's two samples a packet come back in time order.
                 CalibrateChannel(0, 0, 1)
                 Dim d = .LapData(0).Channel(1).CalData

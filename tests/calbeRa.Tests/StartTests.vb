@@ -3,7 +3,7 @@ Public Class StartTests
     Sub StartUpBehindTheLicenceReadsTheChannelsAndShowsTheFolder()
         Dim form = Boot.Start()
         Assert.True(Directory.Exists(Path.Combine(Boot.AppFolder, "Data")))
-        Assert.Equal(1024, CInt(DefRecordCount))
+        Assert.Equal(1026, CInt(DefRecordCount))
         Assert.Equal("Lateral G", RTrim(ChannelDef(2).Label))
         Assert.True(Folder(FID).FolderLoaded)
         Assert.Equal(FID, form.tabFolder.SelectedIndex)

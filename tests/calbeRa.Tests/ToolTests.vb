@@ -391,6 +391,9 @@ Public Class ToolTests
                 Assert.Equal("Double_Speed", RTrim(.Channel(n).Label))
                 CalibrateChannel(CID, 0, n)
                 Assert.Equal(2 * 30 / 0.44704, .LapData(0).Channel(n).CalData(10), 0)
+                ' to the lap's last sample
+                CalibrateChannel(CID, 0, 1)
+                Assert.Equal(2 * .LapData(0).Channel(1).CalData.Last(), .LapData(0).Channel(n).CalData.Last(), 0)
             End With
             ' An imported file adds its channels to the list.
             File.WriteAllLines(export, {"[Export Math Channels]", "Triple_Speed = Speed * 3"})
