@@ -40,8 +40,10 @@ Module USBComm
             If dev.IsOpen = True And Downloading = False Then
                 'read logger channel id's
                 j = frmMDIForm.TabControl1.SelectedIndex * 64
-                ' Eight passes of eight ids fill DataBuffer 0–63. The ids start at the tab index ×
-                ' 64, so tab 1 asks for channels 64–127.
+                ' Eight passes of eight ids fill DataBuffer 0–63, from the 64-id block that holds the
+                ' tab's labels: Analog, Digital and ECU from the tab index × 64 (tab 1 asks for
+                ' channels 64–127), GPS (100H–13FH) and Life (160H–16FH) from 100H and 140H.
+                If j > &H80 Then j = j + &H40
                 For k = 0 To 7
                     If dev.CmdWrite(UsbDevice.Command.BulkWrite, CHANNELIDBLOCK, 0, Nothing) Then
                         For i = 0 To 15 Step 2
@@ -1050,6 +1052,9 @@ DownLoadError:
         Result = frmChlAnalog.ShowDialog
         If Result = Windows.Forms.DialogResult.OK Then
             If SelectedChannel <> -1 Then
+                ' The offset takes the picked channel's live reading, as the monitor shows it, to 0.
+                SetupData.Calibration(SelectedChannel).Offset -= CalibrateValue(SelectedChannel, GetChannelValue(SelectedChannel))
+                CloseSetupFile()
             End If
         End If
     End Sub

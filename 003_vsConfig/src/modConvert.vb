@@ -781,6 +781,9 @@ ua:
                 Next
             End If
         Next
+        ' The file's times are seconds; the header takes its lap time in milliseconds, as the CSV path gives it.
+        StartTime = StartTime * 1000
+        EndTime = EndTime * 1000
         If InitializeHeader() Then
             ' Output keeps the path up to and including the last dot and adds CNV, e.g. run.asc
             ' becomes run.CNV.

@@ -57,7 +57,7 @@ Public Class DialogTests
     ''' <summary>Checks a .CNV as calbeRa's outing reader takes it (modAnalysis ProcessHeader, CalcChannelRanges,
     ''' ProcessChannels): one channel whose tag names a definition, its rate index and byte span as the
     ''' addresses give it, and its samples from byte 16385 on.</summary>
-    Private Shared Sub AssertCnv(cnv As String, rate As Byte, values As Single())
+    Private Shared Sub AssertCnv(cnv As String, rate As Byte, values As Single(), lapTime As Integer)
         Dim h As SetupRecord
         h.Initialize()
         Dim read(values.Length - 1) As Single
@@ -73,6 +73,7 @@ Public Class DialogTests
         Assert.Equal(values.Length * 4, (CVInt(s.CurrentExtAddress) - CVInt(s.StartExtAddress)) * 16384 + CVInt(s.CurrentAddress) - CVInt(s.StartAddress))
         Assert.Equal(values, read)
         Assert.Equal(16384 + values.Length * 4, FileLen(cnv))
+        Assert.Equal(lapTime, h.LapTimes(0)) ' in milliseconds
     End Sub
 
     ''' <summary>Writes a log file with Windows line ends, as the loggers' PC software writes them.</summary>
@@ -97,7 +98,7 @@ Public Class DialogTests
             ' second row of the 10 Hz file is kept.
             Dim titles = InTurn(Sub() form.mnuConvert_0.PerformClick(), Choose(Path.Combine(data, "run.ASC")), MapTo("", "10Hz"), MapTo("Speed", "5Hz"))
             Assert.Equal({"Import ASC", "Select Channel", "Select Channel"}, titles)
-            AssertCnv(Path.Combine(data, "run.CNV"), 7, Enumerable.Range(0, 20).Select(Function(i) CSng(20 + 2 * i)).ToArray())
+            AssertCnv(Path.Combine(data, "run.CNV"), 7, Enumerable.Range(0, 20).Select(Function(i) CSng(20 + 2 * i)).ToArray(), 4000)
             Assert.Equal("Elapsed Time", RTrim(ChannelDef(DefRecordCount - 1).Label))
 
             ' The CSV's Speed column is now in the name map, so only the file is asked for; the rate is the file's (10 Hz).
@@ -105,7 +106,7 @@ Public Class DialogTests
                                "Scan#,Scan Time,Speed", "1,0.0,31", "2,0.1,32", "3,0.2,33"})
             titles = InTurn(Sub() form.mnuConvert_1.PerformClick(), Choose(Path.Combine(data, "log.csv")))
             Assert.Equal({"Import CSV"}, titles)
-            AssertCnv(Path.Combine(data, "log.CNV"), 6, {31, 32, 33})
+            AssertCnv(Path.Combine(data, "log.CNV"), 6, {31, 32, 33}, 300)
         Finally
             File.WriteAllBytes(dsc, defs)
             ReadConfiguration()

@@ -87,6 +87,35 @@ Public Class LoggerTests
         Assert.Equal("Connected", form.stbMain.Items(6).Text)
         Assert.Equal(1234, DataBuffer(id))
         Assert.Equal(FormatDecimal(CalibrateValue(id, 1234)), label.Text)
+        ' The GPS and Life tabs show their own channels' values too (raw: the setup calibrates none of them).
+        form.mnuShowRawData.PerformClick()
+        For Each page In {3, 4}
+            form.TabControl1.SelectedIndex = page
+            CarTests.Raise(form.TabControl1, "SelectedIndexChanged", EventArgs.Empty)
+            label = form.TabControl1.TabPages(page).Controls.Cast(Of Control).First(Function(c) c.Name.StartsWith("Data"))
+            id = CInt(label.Name.Substring(4))
+            Poke(&HC000 + 2 * id, 700 + page)
+            Pump(Function() label.Text = FormatDecimal(700 + page))
+        Next
+        form.mnuShowRawData.PerformClick()
+    End Sub
+
+    <Fact>
+    Sub ZeroChannelsSetsTheOffsetThatTakesTheLiveReadingToZero()
+        form.TabControl1.SelectedIndex = 0
+        Dim ch = SetupData.Calibration.Select(Function(c, i) i).First(Function(i) tmpChannel(i).Enabled)
+        Poke(&HC000 + 2 * ch, 1234)
+        Pump(Function() DataBuffer(ch) = 1234)
+        SetupData.Calibration(ch).CalType = CalibrationType.ctLinear
+        SetupData.Calibration(ch).Slope = 0.1
+        Dim offset = SetupData.Calibration(ch).Offset
+        ' Cancel changes nothing; the channel picked (the first listed) is zeroed and the car's setup saved.
+        CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d) d.cmdCancel.PerformClick())
+        Assert.Equal(offset, SetupData.Calibration(ch).Offset)
+        CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d) d.cmdOK.PerformClick())
+        Assert.Equal(ch, CInt(SelectedChannel))
+        Assert.Equal(0, CalibrateValue(ch, 1234), 3)
+        Assert.Equal(SetupData.Calibration(ch).Offset, CarTests.Cal(CurrentCar).Calibration(ch).Offset)
     End Sub
 
     <Fact>
