@@ -4,8 +4,9 @@
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build DataAnalysis.sln || exit 1
-rc=0
+# One X server for all test projects: a new server per project could start while the last one was going away.
+xvfb-run -a bash -c 'rc=0
 for t in tests/*/*.csproj tests/*/*.vbproj; do
-  xvfb-run -a dotnet test "$t" --no-build || rc=1
+  dotnet test "$t" --no-build || rc=1
 done
-exit $rc
+exit $rc'
