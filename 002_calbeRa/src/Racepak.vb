@@ -49,6 +49,8 @@ Module Racepak
 			.Session = 1 : .Outing = 1 : .StartLap = 1 : .RaceLap = 1 : .PaceLaps = 0
 			.SessionInfo = "[001.001.001]"
 			.SerialNumber = 0 : .CyclicCounter = 0 : .RunStartTime = 0 : .SplitCount = 0
+			' A .ddf holds no driver, track, car or comments: those of an earlier outing in this slot are cleared.
+			.Driver = "" : .Track = "" : .CarName = "" : .Comment1 = "" : .Comment2 = ""
 
 			' Recorded channels first, then the two internal channels, then the math channels.
 			ReDim .MathFn(MathChannels)

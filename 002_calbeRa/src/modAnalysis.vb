@@ -415,7 +415,7 @@ Module modAnalysis
                     If Folder(FID).File(ID).SerialNumber = 9999 Then
                         Dim psngCalData(SampleArraySize) As Single
                         FileGet(fNumber, psngCalData)
-                        Array.Copy(psngCalData, pCalData, SampleArraySize)
+                        Array.Copy(psngCalData, pCalData, SampleArraySize + 1)
                     Else
                         Select Case Folder(FID).File(ID).Channel(ch).ChannelID
                             ' 192 matches this range first, so it is read as Single here and never
@@ -612,7 +612,7 @@ err_doRP:
 
                 Case 1024
                     elapsedTime = 0
-                    For j = 0 To SampleArraySize - 1
+                    For j = 0 To SampleArraySize
                         ' Channel 1024 holds elapsed seconds. 0.001 / Frequency is the seconds per
                         ' sample, for example 0.1 s at 0.01. The first sample is one step, not 0.
                         elapsedTime = elapsedTime + 0.001 / Folder(FID).File(ID).Channel(ch).Frequency
@@ -628,9 +628,9 @@ err_doRP:
                         ' 0.05 / 0.1 gives 0.5, so internal sample 3 reads distance sample 1 with
                         ' p = 0.5.
                         dSpeed = Folder(FID).File(ID).Channel(i).Frequency / Folder(FID).File(ID).Channel(ch).Frequency
-                        For j = 0 To SampleArraySize - 1
+                        For j = 0 To SampleArraySize
                             ' Subtracting the lap's start distance makes each lap begin near 0.
-                            SpeedSample = CInt(Int(j * dSpeed))
+                            SpeedSample = Math.Min(CInt(Int(j * dSpeed)), UBound(Folder(FID).File(ID).LapData(lap).Channel(i).CalData))
                             p = j * dSpeed - SpeedSample
                             'distance = X - Odometer Distance
                             distance = Folder(FID).File(ID).LapData(lap).Channel(i).CalData(SpeedSample) - Folder(FID).File(ID).LapData(lap).Distances

@@ -21,17 +21,26 @@ Public Class OutingTests
             Assert.Equal(34 ^ 2 / TestData.Radius / 9.80665, g.Max(), 0.01)
             Assert.Equal(0, g.Skip(1).Take(50).Max(), 0.01) ' (sample 0 is at the beacon, still in the corner)
         End With
+        ' The outing converted (.CNV, serial 9999) holds calibrated values, read to each lap's last sample.
+        CID = 1 : Folder(FID).CurrentID = 1
+        TestData.Load(TestData.WriteDat("OVAL.CNV", 9999))
+        CalibrateChannel(1, 0, 0)
+        Dim rpm = Folder(FID).File(1).LapData(0).Channel(0).CalData
+        Assert.Equal(TestData.Values(UBound(rpm) * TestData.SampleMs)(0), rpm.Last(), 0)
     End Sub
 
     <Fact>
     Sub ARacepakOutingLoadsItsChannels()
-        TestData.LoadOval()
+        TestData.LoadOval(0)
+        Main.mnuDeleteOuting.PerformClick()
         Dim file = TestData.WriteDdf("OVAL.ddf")
-        CID = 0
         Try
-            TestData.Load(file)
+            ' Added into the slot of the deleted outing.
+            Answering(Sub() Main.mnuAddOuting.PerformClick(), PickFile(file))
             With Folder(FID).File(0)
                 Assert.True(.FileLoaded)
+                ' It holds no driver or track: none is left from the outing deleted from its slot.
+                Assert.Equal({"", ""}, {RTrim(.Driver), RTrim(.Track)})
                 Assert.Equal({"Engine RPM", "Odometer"}, {RTrim(.Channel(0).Label), RTrim(.Channel(1).Label)})
                 ' Its new names are appended after the internal channels' definitions, which name its time and distance.
                 Assert.Equal("Engine RPM", RTrim(ChannelDef(1026).Label))

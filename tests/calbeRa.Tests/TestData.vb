@@ -41,24 +41,31 @@ Module TestData
         Return {2000 + 150 * v, v / 0.44704, If(corner, v * v / Radius / 9.80665, 0), If(corner, v / Radius * 180 / Math.PI, 0), d / 0.0254}
     End Function
 
-    ''' <summary>Writes the outing as a .DAT file into the Data folder; returns its path.</summary>
-    Public Function WriteDat(name As String) As String
+    ''' <summary>
+    ''' Writes the outing as a .DAT file into the Data folder; returns its path. Serial 9999 writes it as a
+    ''' converted outing (.CNV): every channel's calibrated values as Singles.
+    ''' </summary>
+    Public Function WriteDat(name As String, Optional serial As Integer = 101) As String
         Dim file = Path.Combine(Boot.AppFolder, "Data", name), fn = FreeFile()
         Dim h As New modLogger.SetupRecord, b = Beacons(), n = (b.Last() + 500) \ SampleMs + 1
         h.Initialize() : ReDim h.TagID(63)
-        h.SetupVersion = "9.00" : h.SerialNumber = 101 : h.Driver = "Tester" : h.TrackName = "Oval"
+        h.SetupVersion = "9.00" : h.SerialNumber = serial : h.Driver = "Tester" : h.TrackName = "Oval"
         Dim ft = BitConverter.GetBytes(New Date(2024, 5, 1, 12, 0, 0, DateTimeKind.Utc).ToFileTimeUtc())
         h.LowEndTime = BitConverter.ToInt32(ft, 0) : h.HighEndTime = BitConverter.ToInt32(ft, 4)
         h.LapCount = b.Length : b.CopyTo(h.LapTimes, 0) : h.Timer32Bit = b.Last() + 500
         h.StandardChannels = Ids.Length
         Dim data As New List(Of Array)
         For c = 0 To Ids.Length - 1
-            Dim len = If(c < Tags.Length, 2, 4), bytes = n * len, k = c
+            Dim len = If(c < Tags.Length And serial <> 9999, 2, 4), bytes = n * len, k = c
             h.SampleRate(c) = New modLogger.logChannelRecord With {.ChannelID = Ids(c), .SampleRate = 5, .DataLength = len,
                 .CurrentExtAddress = bytes \ 16384, .CurrentAddress = bytes Mod 16384}
             If c < Tags.Length Then
                 h.TagID(Ids(c)) = Tags(c)
                 h.Calibration(Ids(c)) = New modLogger.CalibrationRecord With {.CalType = 1, .Slope = Slopes(c)}
+            End If
+            If serial = 9999 Then
+                data.Add(Enumerable.Range(0, n).Select(Function(i) CSng(Values(i * SampleMs)(k))).ToArray())
+            ElseIf c < Tags.Length Then
                 data.Add(Enumerable.Range(0, n).Select(Function(i) CShort(Values(i * SampleMs)(k) / Slopes(k))).ToArray())
             Else
                 data.Add(Enumerable.Range(0, n).Select(Function(i) CInt(Values(i * SampleMs)(k))).ToArray())

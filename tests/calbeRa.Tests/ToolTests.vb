@@ -394,6 +394,12 @@ Public Class ToolTests
                 ' to the lap's last sample
                 CalibrateChannel(CID, 0, 1)
                 Assert.Equal(2 * .LapData(0).Channel(1).CalData.Last(), .LapData(0).Channel(n).CalData.Last(), 0)
+                ' as are the internal channels: the elapsed time's last step and the lap distance at the lap's end
+                Dim t = .StandardChannels
+                CalibrateChannel(CID, 0, t) : CalibrateChannel(CID, 0, t + 1)
+                Dim e = .LapData(0).Channel(t).CalData
+                Assert.Equal(e(0), e.Last() - e(UBound(e) - 1), 3)
+                Assert.Equal(TestData.LapLength / 0.0254, .LapData(0).Channel(t + 1).CalData.Last(), 60.0)
             End With
             ' An imported file adds its channels to the list.
             File.WriteAllLines(export, {"[Export Math Channels]", "Triple_Speed = Speed * 3"})
