@@ -1049,6 +1049,8 @@ DownLoadError:
         Dim Result As DialogResult
         Dim i As Short
 
+        ' The monitor's poll fills DataBuffer with the analog channels while the user picks.
+        frmMDIForm.TabControl1.SelectedIndex = 0
         Result = frmChlAnalog.ShowDialog
         If Result = Windows.Forms.DialogResult.OK Then
             If SelectedChannel <> -1 Then

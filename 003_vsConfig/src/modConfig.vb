@@ -183,7 +183,7 @@ Module modConfig
                                 End If
                             Next
                         End If
-                    Case CalibrationType.ctLinear
+                    Case CalibrationType.ctLinear, 8 ' 8: Scale/Offset, scale in Slope and offset in Intercept
                         CalibrateValue = (v * SetupData.Calibration(ch).Slope) + SetupData.Calibration(ch).Intercept
                         CalibrateValue += SetupData.Calibration(ch).Offset
                     Case CalibrationType.ctQuadratic

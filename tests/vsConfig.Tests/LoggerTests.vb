@@ -102,17 +102,26 @@ Public Class LoggerTests
 
     <Fact>
     Sub ZeroChannelsSetsTheOffsetThatTakesTheLiveReadingToZero()
-        form.TabControl1.SelectedIndex = 0
         Dim ch = SetupData.Calibration.Select(Function(c, i) i).First(Function(i) tmpChannel(i).Enabled)
         Poke(&HC000 + 2 * ch, 1234)
-        Pump(Function() DataBuffer(ch) = 1234)
-        SetupData.Calibration(ch).CalType = CalibrationType.ctLinear
+        Poke(&HC000 + 2 * (64 + ch), 98) ' the channel in its place on the Digital tab
+        form.TabControl1.SelectedIndex = 1
+        Pump(Function() DataBuffer(ch) = 98)
+        ' A Scale/Offset calibration (type 8) reads scale * raw + offset.
+        SetupData.Calibration(ch).CalType = 8
         SetupData.Calibration(ch).Slope = 0.1
+        SetupData.Calibration(ch).Intercept = 5
         Dim offset = SetupData.Calibration(ch).Offset
+        Assert.Equal(128.4 + offset, CalibrateValue(ch, 1234), 3)
         ' Cancel changes nothing; the channel picked (the first listed) is zeroed and the car's setup saved.
         CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d) d.cmdCancel.PerformClick())
         Assert.Equal(offset, SetupData.Calibration(ch).Offset)
-        CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d) d.cmdOK.PerformClick())
+        ' From the Digital tab too: the Analog tab is shown, so its live reading is the one taken.
+        form.TabControl1.SelectedIndex = 1
+        CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d)
+            Pump(Function() DataBuffer(ch) = 1234)
+            d.cmdOK.PerformClick()
+        End Sub)
         Assert.Equal(ch, CInt(SelectedChannel))
         Assert.Equal(0, CalibrateValue(ch, 1234), 3)
         Assert.Equal(SetupData.Calibration(ch).Offset, CarTests.Cal(CurrentCar).Calibration(ch).Offset)
