@@ -33,7 +33,7 @@ Public Class OutingTests
     Sub ARacepakOutingLoadsItsChannels()
         TestData.LoadOval(0)
         Main.mnuDeleteOuting.PerformClick()
-        Dim file = TestData.WriteDdf("OVAL.ddf")
+        Dim file = TestData.WriteDdf("OVAL.ddf"), dir = DataDirectory
         Try
             ' Added into the slot of the deleted outing.
             Answering(Sub() Main.mnuAddOuting.PerformClick(), PickFile(file))
@@ -53,6 +53,7 @@ Public Class OutingTests
                 Next
             End With
         Finally
+            DataDirectory = dir ' (the file dialog moved it)
             ' Its new channel names were added to the channel file; the shipped one is put back.
             IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "Setup", "CHANNEL.DSC"), Path.Combine(Boot.AppFolder, "Setup", "CHANNEL.DSC"), True)
             ReadConfiguration()
