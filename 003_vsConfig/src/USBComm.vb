@@ -1049,8 +1049,9 @@ DownLoadError:
         Dim Result As DialogResult
         Dim i As Short
 
-        ' The monitor's poll fills DataBuffer with the analog channels while the user picks.
+        ' Poll the Analog tab's block now, so DataBuffer holds the analog channels before the dialog opens.
         frmMDIForm.TabControl1.SelectedIndex = 0
+        TestUSBConnection()
         Result = frmChlAnalog.ShowDialog
         If Result = Windows.Forms.DialogResult.OK Then
             If SelectedChannel <> -1 Then

@@ -116,12 +116,10 @@ Public Class LoggerTests
         ' Cancel changes nothing; the channel picked (the first listed) is zeroed and the car's setup saved.
         CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d) d.cmdCancel.PerformClick())
         Assert.Equal(offset, SetupData.Calibration(ch).Offset)
-        ' From the Digital tab too: the Analog tab is shown, so its live reading is the one taken.
+        ' From the Digital tab too, with OK pressed at once: the Analog tab's live reading is the one taken.
         form.TabControl1.SelectedIndex = 1
-        CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d)
-            Pump(Function() DataBuffer(ch) = 1234)
-            d.cmdOK.PerformClick()
-        End Sub)
+        Pump(Function() DataBuffer(ch) = 98)
+        CarTests.Answer(Of frmChlAnalog)(Sub() form.mnuZeroChannels.PerformClick(), Sub(d) d.cmdOK.PerformClick())
         Assert.Equal(ch, CInt(SelectedChannel))
         Assert.Equal(0, CalibrateValue(ch, 1234), 3)
         Assert.Equal(SetupData.Calibration(ch).Offset, CarTests.Cal(CurrentCar).Calibration(ch).Offset)
