@@ -329,7 +329,7 @@ namespace DataLogger
 
 
 		/// <summary>
-		/// Once open, this never returns null, even if the transfer fails. wValue and wIndex are
+		/// This returns null if the device is not open or the transfer fails. wValue and wIndex are
 		/// cut to 16 bits, so 0x18000 is sent as 0x8000.
 		/// </summary>
 		public byte[] CmdRead(Command bCmd, uint wValue, uint wIndex, ushort wLength)
@@ -349,7 +349,8 @@ namespace DataLogger
 			packet.Value = (ushort)wValue;
 			packet.Index = (ushort)wIndex;
 			packet.Length = wLength;
-			WinUsbCommunications.NativeMethods.WinUsb_ControlTransfer(_winUsbHandle, packet, buffer, (uint)buffer.Length, ref BytesTransferred, IntPtr.Zero);
+			if (!WinUsbCommunications.NativeMethods.WinUsb_ControlTransfer(_winUsbHandle, packet, buffer, (uint)buffer.Length, ref BytesTransferred, IntPtr.Zero))
+				return null;
 			return buffer;
 		}
 
@@ -570,6 +571,8 @@ namespace DataLogger
 					return "";
                 int len = Import.GetFieldSize(typeof(EFI_Header), "cfg_id");
                 byte[] buffer = CmdRead(Command.Read, 0x8000 + (uint)Marshal.OffsetOf(typeof(EFI_Header), "cfg_id"), 0, (ushort)len);
+                if (buffer == null)
+                    return "";
                 ASCIIEncoding encodeing = new ASCIIEncoding();
                 string data = encodeing.GetString(buffer, 0, len);
 				return data.Trim();
@@ -586,6 +589,8 @@ namespace DataLogger
                 // The same 64-byte limit and ASCII rules apply as for ConfigurationId.
                 int len = Import.GetFieldSize(typeof(EFI_Header), "versn");
 				byte[] buffer = CmdRead(Command.Read, 0x8000 + (uint)Marshal.OffsetOf(typeof(EFI_Header), "versn"), 0, (ushort)len);
+				if (buffer == null)
+					return "";
                  ASCIIEncoding encodeing = new ASCIIEncoding();
                  string data= encodeing.GetString(buffer, 0, len);
 				return data.Trim();

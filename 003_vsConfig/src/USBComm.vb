@@ -55,6 +55,7 @@ Module USBComm
                         Next i
                         dev.Write(WriteBuffer)
                         ReadBuffer = dev.CmdRead(UsbDevice.Command.RdChan, 0, 0, 64)
+                        If ReadBuffer Is Nothing Then Exit Function
                         For i = 0 To 7
                             ' Replies come in 4-byte slots. Only the first two bytes of each slot
                             ' are kept, read little-endian, so every value is 0 to 65535.
@@ -87,6 +88,7 @@ Module USBComm
         Dim txtLine As String
 
         ReadBuffer = dev.CmdRead(UsbDevice.Command.Read, ReadAddress, 0, 64)
+        If ReadBuffer Is Nothing Then Exit Sub
         txtLine = "Address" & vbTab & "Dec" & vbTab & "Hex" & vbTab & "Binary" & vbTab & vbTab & "Ascii"
         frmAddress.lstData.Items.Clear()
         frmAddress.lstData.Items.Add(txtLine)
@@ -574,6 +576,7 @@ DownLoadError:
     Public Sub StartLogger()
 
         ReadBuffer = dev.CmdRead(UsbDevice.Command.Read, USB_FLAGS_ADDR, 0, 2)
+        If ReadBuffer Is Nothing Then Exit Sub
 
         ' Any nonzero flag byte counts as logging. Stopping writes 0 and starting writes 80H, so
         ' each call toggles the state.

@@ -42,10 +42,18 @@ public class UsbDeviceTests
             Assert.Equal(48, back.logChannel[1].startExtAddress);
             Assert.Equal(300, back.serial);
             Assert.False(dev.IsLogInProgress);
+
+            // The logger stays attached but fails its transfers: its memory cannot be read.
+            File.Delete(mem);
+            Directory.CreateDirectory(mem);
+            Assert.Equal(uint.MaxValue, dev.Checksum);
+            Assert.Equal("", dev.ConfigurationId);
+            Assert.True(dev.IsOpen);
         }
         finally
         {
             dev.Dispose();
+            if (Directory.Exists(mem)) Directory.Delete(mem);
             File.Delete(mem);
         }
     }

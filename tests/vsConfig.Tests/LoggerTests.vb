@@ -236,6 +236,16 @@ Public Class LoggerTests
         Assert.False(form.mnuStartLogger.Checked)
         Assert.Equal(0, CInt(Peek(&HF752, 1)(0)))
         Assert.False(UsbDevice.Instance.IsLogInProgress)
+
+        ' A logger that stays attached but fails its transfers (its memory cannot be read) is not shown as logging.
+        File.Delete(Mem)
+        Directory.CreateDirectory(Mem)
+        Try
+            form.mnuStartLogger.PerformClick()
+        Finally
+            Directory.Delete(Mem)
+        End Try
+        Assert.False(form.mnuStartLogger.Checked)
     End Sub
 
     <Fact>
