@@ -2,7 +2,7 @@ Module Callbacks
 
 Delegate Function AsyncDelegate(ByVal FileName As String, ByRef threadId As Integer) As String
 Public threadId As Integer
-Public txt As String
+<ThreadStatic()> Public txt As String
 
 ''' <summary>
 ''' Runs on a thread-pool thread when the upload ends. The dialog shows whatever status
