@@ -207,6 +207,7 @@ Module Convert
             ReDim MathFunction(31)
             ReDim MathNumerics(31)
             ReDim MathConstants(63)
+            ReDim TagID(63)
             ReDim SplitDistance(1)
             ReDim SplitDatums(7)
             ReDim MRTelemetry(31)
