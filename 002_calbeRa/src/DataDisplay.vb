@@ -74,8 +74,12 @@ Module DataDisplay
         frmMDIForm.lblStatistics.ForeColor = Color.Black
         frmMDIForm.lblStatistics.Text = "Numeric Data"
         GraphDisplay.Dispose()
+        NumberFont.Dispose()
         ' Displays a copy of the drawn bitmap.
+        Dim OldImage As Image = frmMDIForm.picGraph.Image
         frmMDIForm.picGraph.Image = New Bitmap(GraphImage)
+        GraphImage.Dispose()
+        If OldImage IsNot Nothing Then OldImage.Dispose()
         Exit Sub
 ' Only records the error text. Nothing is shown, and the picture keeps its previous image while
 ' the tab title has already changed.
