@@ -1383,7 +1383,7 @@ ErrLABEL:
             .tvwChannels.Nodes.Item(0).ExpandAll()
             ' Item(1) is the first outing only when the datum node sits at Item(0). With the datum
             ' hidden, this extra expansion is skipped.
-            If Not HideDatumNode Then
+            If Not HideDatumNode AndAlso .tvwChannels.Nodes.Item(0).Nodes.Count > 1 Then
                 .tvwChannels.Nodes.Item(0).Nodes.Item(1).ExpandAll()
                 .tvwChannels.Nodes.Item(0).Nodes.Item(1).Nodes.Item(0).ExpandAll()
             End If
@@ -1571,6 +1571,8 @@ ErrLABEL:
             If frmLapSelect.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ResetDeltaMathChannels()
                 Folder(FID).DatumLap = ReturnArray(0)
+                CID = Temp
+                Folder(FID).CurrentID = CID
                 LoadTreeData()
             End If
             CID = Temp
