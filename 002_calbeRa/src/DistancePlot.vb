@@ -90,9 +90,12 @@ Module DistancePlot
         g.Dispose()
         ' The picture box is given a new bitmap built from the finished one, not the drawing
         ' bitmap itself.
+        Dim oldImage As Image = frmMDIForm.picGraph.Image
         frmMDIForm.picGraph.Image = New Bitmap(CType(bmp, Image))
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
 DrawDistancePlotErr:
+        If bmp IsNot Nothing Then bmp.Dispose()
     End Sub
 
     Public Sub DoDistancePlot(ByVal ID As Int16, ByVal lap As Int16, ByVal ch As Int16, ByRef g As Graphics)
@@ -184,8 +187,8 @@ DrawDistancePlotErr:
                         ' distance samples.
                         If sv + 5 < PrevInc Then
                             c = (Folder(FID).File(ID).LapData(lap).Channel(DistanceChannel).CalData(CInt(sv + 5)) - Folder(FID).File(ID).LapData(lap).Channel(DistanceChannel).CalData(sv)) * Folder(FID).File(ID).Channel(DistanceChannel).Frequency
+                            c = (c * v1) * 20
                         End If
-                        c = (c * v1) * 20
                     End If
                 End If
             End If
@@ -214,6 +217,7 @@ DrawDistancePlotErr:
         Next SampleCount
 
 DoDistancePlotErr:
+        If aPen IsNot Nothing Then aPen.Dispose()
     End Sub
 
     Public Sub DrawDistanceAxis(ByRef g As Graphics)
@@ -239,7 +243,7 @@ DoDistancePlotErr:
             Dim vTop As Integer = frmMDIForm.picGraph.Height - 35 + 15
             g.DrawString("no distance data", a_font, aBrush, vLeft, vTop)
             g.DrawLine(aPen, 50, 35, 50, frmMDIForm.picGraph.Height - 35)
-            Exit Sub
+            GoTo DrawDistanceAxisErr
         End If
 
         Dim cd As Double
@@ -298,6 +302,9 @@ DoDistancePlotErr:
         End If
 
 DrawDistanceAxisErr:
+        If a_font IsNot Nothing Then a_font.Dispose()
+        If aPen IsNot Nothing Then aPen.Dispose()
+        If aBrush IsNot Nothing Then aBrush.Dispose()
     End Sub
 
     Public Sub ShowCorners(ByRef g As Graphics)
@@ -372,7 +379,7 @@ DrawDistanceAxisErr:
         If EntireOuting Then
             For corner = Folder(FID).LongestLap To LC
                 X0 = CLng(50 + (XInc * (Folder(FID).File(Folder(FID).LongestID).LapData(corner + 1).Distances - Folder(FID).File(Folder(FID).LongestID).LapData(Folder(FID).LongestLap).Distances - Folder(FID).File(CID).StartDistance)))
-                If X0 >= frmMDIForm.picGraph.Width - 50 - 1 Then Exit Sub
+                If X0 >= frmMDIForm.picGraph.Width - 50 - 1 Then GoTo ShowCornersErr
                 If X0 > 50 Then
                     g.DrawLine(aPen2, X0, frmMDIForm.picGraph.Height - 35, X0, 35)
                 End If
@@ -381,6 +388,10 @@ DrawDistanceAxisErr:
 
 
 ShowCornersErr:
+        If a_font IsNot Nothing Then a_font.Dispose()
+        If aPen IsNot Nothing Then aPen.Dispose()
+        If aPen2 IsNot Nothing Then aPen2.Dispose()
+        If aBrush IsNot Nothing Then aBrush.Dispose()
     End Sub
 
     Public Sub DrawDatumPoint(ByVal g As Graphics)
@@ -411,6 +422,8 @@ ShowCornersErr:
         End If
 
 DrawDatumPointErr:
+        If aPen IsNot Nothing Then aPen.Dispose()
+        If aBrush IsNot Nothing Then aBrush.Dispose()
     End Sub
 
     Sub LoadDataLabels()
@@ -426,6 +439,9 @@ DrawDatumPointErr:
 
         ' Labels are rebuilt from scratch on every draw, and each row is 18 px lower than the
         ' last.
+        Do While frmMDIForm.SplitCursor.Panel2.Controls.Count > 0
+            frmMDIForm.SplitCursor.Panel2.Controls(0).Dispose()
+        Loop
         frmMDIForm.SplitCursor.Panel2.Controls.Clear()
 
         Ptop = 10
