@@ -56,7 +56,9 @@ Module FrequencyPlot
                             If Folder(FID).File(i).LapData(j).Channel(ch).Displayed = True Then
                                 CalibrateChannel(i, j, ch)
                                 CalcFreqData(i, j, ch)
-                                DoFrequencyPlot(i, j, ch, g)
+                                If Folder(FID).File(i).LapData(j).Channel(ch).FFTloaded = True Then
+                                    DoFrequencyPlot(i, j, ch, g)
+                                End If
                                 DrawTileAxis(i, j, ch, g)
 
                                 ' set the data labels for the tiled plots
@@ -94,7 +96,10 @@ Module FrequencyPlot
         frmMDIForm.lblStatistics.Text = GetStatistics()
 
         g.Dispose()
+        Dim oldImage As Image = frmMDIForm.picGraph.Image
         frmMDIForm.picGraph.Image = New Bitmap(bm)
+        bm.Dispose()
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Exit Sub
 
 ' Any error ends the draw silently, and picGraph keeps its previous image because the image is
@@ -359,11 +364,11 @@ OnErrorHandler:
                                 ' load the value of the cursor in engineering units
                                 FFTSizeOfArray = UBound(Folder(FID).File(outing).LapData(lap).Channel(ch).FFTData) - 1
 
-                                ' Maps the cursor frequency to a bin by its share of the displayed
-                                ' range. For example, 100 * 255 / 500 gives bin 51. Indices
-                                ' outside the array show 0.
+                                ' Maps the cursor frequency to a bin using this channel's own bin
+                                ' spacing, as DoFrequencyPlot places it on the half-scale axis.
+                                ' Indices outside the array show 0.
                                 FFTSampleIndex = Folder(FID).CurrentFrequency * FFTSizeOfArray / _
-                                (Folder(FID).EndFrequency - Folder(FID).StartFrequency)
+                                (500 * Folder(FID).File(outing).Channel(ch).Frequency)
 
                                 If (FFTSampleIndex >= 0) And (FFTSampleIndex < FFTSizeOfArray) Then
                                     yValue = Folder(FID).File(outing).LapData(lap).Channel(ch).FFTData(FFTSampleIndex)
@@ -571,7 +576,7 @@ OnErrorHandler:
                     yEnd = 0
                     ' alternate steps either add the pairs or take the difference
                     ' and apply the exponential values
-                    Sign = (-1) ^ (Butterfly + 1)
+                    Sign = (-1) ^ Butterfly
 
                     For d = 0 To yMul - 1
                         ' the index of the exponential value for this point
@@ -756,7 +761,12 @@ OnErrorHandler:
 
         ' Clearing first keeps control names unique. ShowFrequencyData and DrawFrequencyPlot find
         ' labels by name.
+        Dim oldControls(frmMDIForm.SplitCursor.Panel2.Controls.Count - 1) As System.Windows.Forms.Control
+        frmMDIForm.SplitCursor.Panel2.Controls.CopyTo(oldControls, 0)
         frmMDIForm.SplitCursor.Panel2.Controls.Clear()
+        For Each oldControl As System.Windows.Forms.Control In oldControls
+            oldControl.Dispose()
+        Next
 
         Left = 10
         Top = 10
