@@ -95,10 +95,13 @@ On Error GoTo ErrorHandler
   g.Dispose()
 
   ' The picture box gets its own copy of the bitmap.
+  Dim OldImage As Image = frmMDIForm.picGraph.Image
   frmMDIForm.picGraph.Image = New Bitmap(HistoBitmap)
+  If OldImage IsNot Nothing Then OldImage.Dispose()
 
 
 ErrorHandler:
+  DisposeAll(HistoBitmap)
 
 End Sub
 
@@ -121,15 +124,15 @@ Dim sratio As Single
   'first calculate the bin size
   sidx = Folder(FID).File(ID).StartTime * Folder(FID).File(ID).Channel(ch).Frequency
   eidx = Folder(FID).File(ID).EndTime * Folder(FID).File(ID).Channel(ch).Frequency
-  sampcnt = eidx - sidx
   idx = UBound(Folder(FID).File(ID).LapData(lap).Channel(ch).CalData)
   ' Keeps the end index inside CalData when the time span runs past the recorded data.
   If eidx > idx Then eidx = idx
+  sampcnt = eidx - sidx
   ' Thin out long spans to about 2000 samples: 10000 samples gives jump 5 and HistoSamples 2000.
   If sampcnt < 2000 Then
     jump = 1
   Else
-    jump = sampcnt / 2000
+    jump = Math.Ceiling(sampcnt / 2000)
   End If
 
   Folder(FID).File(ID).LapData(lap).Channel(ch).HistoSamples = sampcnt / jump
@@ -228,6 +231,7 @@ Dim ybin As Single
   Next
 
 ErrorHandler:
+  DisposeAll(fb, DrawPen)
 
 End Sub
 
@@ -293,6 +297,7 @@ Dim y As Integer
     End With
 
 ErrorHandler:
+  DisposeAll(DrawFont, b, DrawPen, GridPen)
 
 End Sub
 
@@ -354,6 +359,7 @@ Dim y As Integer
     End With
 
 ErrorHandler:
+  DisposeAll(DrawFont, b, DrawPen, GridPen)
 
 End Sub
 
@@ -412,6 +418,7 @@ Dim ChanIndex As Integer
     g.DrawString(t, DrawFont, b, bx, by)
 
 ErrorHandler:
+  DisposeAll(DrawFont, b, DrawPen, GridPen)
 
 End Sub
 
@@ -431,6 +438,9 @@ End Sub
     LabelText(1) = "Y - Data"
 
     ' The panel is cleared first so that redrawing does not stack up more labels.
+    Do While frmMDIForm.SplitCursor.Panel2.Controls.Count > 0
+      frmMDIForm.SplitCursor.Panel2.Controls(0).Dispose()
+    Loop
     frmMDIForm.SplitCursor.Panel2.Controls.Clear()
 
     xpos = 10
@@ -478,9 +488,9 @@ Dim CtrlAmplitude As Single
     ch = Folder(FID).CurrentChannel
     cp = Folder(FID).File(CID).CurrentLap
 
-    ' Maps X across the plot width between the 50 pixel margins onto the channel's time scale
+    ' Maps X across the plot width between the 50 pixel margins onto the channel's value
     ' range.
-    CtrlTime = (X - 50) * (Folder(FID).File(CID).Channel(ch).TimeUpperScale - Folder(FID).File(CID).Channel(ch).TimeLowerScale) / (frmMDIForm.picGraph.Width - 50 - 50)
+    CtrlTime = Folder(FID).File(CID).Channel(ch).LowerLimit + (X - 50) * (Folder(FID).File(CID).Channel(ch).UpperLimit - Folder(FID).File(CID).Channel(ch).LowerLimit) / (frmMDIForm.picGraph.Width - 50 - 50)
 
     If HistoTimeScale Then
       CtrlAmplitude = ((frmMDIForm.picGraph.Height - 35 - Y) * (Folder(FID).File(CID).EndTime - Folder(FID).File(CID).StartTime)) / (frmMDIForm.picGraph.Height - 35 - 35)
@@ -488,7 +498,11 @@ Dim CtrlAmplitude As Single
     Else
       ' The height above the bottom margin as a share of the plot height, times HistogramScale. At
       ' Y = 235 in a 470 pixel box with scale 100, this reads 50.
-      CtrlAmplitude = (((frmMDIForm.picGraph.Height - 35 - Y) * HistogramScale) / (frmMDIForm.picGraph.Height - 35 - 35))
+      If HistoAutoScale Then
+        CtrlAmplitude = (((frmMDIForm.picGraph.Height - 35 - Y) * MaxHistoRatio * 100) / (frmMDIForm.picGraph.Height - 35 - 35))
+      Else
+        CtrlAmplitude = (((frmMDIForm.picGraph.Height - 35 - Y) * HistogramScale) / (frmMDIForm.picGraph.Height - 35 - 35))
+      End If
       CtrlText = FormatDecimal(CtrlAmplitude)
     End If
 
@@ -504,6 +518,12 @@ Dim CtrlAmplitude As Single
       End Select
     Next ct
 
+  End Sub
+
+  Private Sub DisposeAll(ByVal ParamArray items() As IDisposable)
+    For Each item As IDisposable In items
+      If item IsNot Nothing Then item.Dispose()
+    Next
   End Sub
 
 End Module
