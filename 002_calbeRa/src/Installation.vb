@@ -152,7 +152,9 @@ ErrorHandler:
             Threading.Thread.Sleep(2500)
             frmDownload.Close()
 
+            On Error Resume Next
             If System.IO.File.Exists(filename) Then Kill(filename)
+            On Error GoTo ErrorHandler
 
             If frmUpdates.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
@@ -210,6 +212,7 @@ NextRecord:
         Exit Sub
 
 ErrorHandler:
+        FileClose(F)
         MsgBox("Error reading version file", MsgBoxStyle.Exclamation, "Version")
     End Sub
 
