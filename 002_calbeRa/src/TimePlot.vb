@@ -79,10 +79,13 @@ Module TimePlot
 
     g.Dispose()
 
+    Dim oldImage As Image = frmMDIForm.picGraph.Image
     frmMDIForm.picGraph.Image = New Bitmap(bm)
+    If oldImage IsNot Nothing Then oldImage.Dispose()
 
 ' Any error skips the rest of the redraw, and picGraph keeps its previous image.
 ErrorHandler:
+    If bm IsNot Nothing Then bm.Dispose()
 
   End Sub
 
@@ -110,8 +113,8 @@ ErrorHandler:
     End If
 
     ' Thins the trace to about 2000 drawn points. For example, 10000 samples give Inc 5. Inc is
-    ' module-level, and DoEventPlot scans with the Inc left by the most recent DoTimePlot call, so
-    ' the event plot must run after at least one trace is drawn.
+    ' module-level, and DoEventPlot scans with the Inc left by the most recent DoTimePlot call, or
+    ' with a step of 1 when no trace has been drawn yet.
     If Samples < 2000 Then
       Inc = 1
     Else
@@ -153,6 +156,7 @@ ErrorHandler:
     For x = 0 To pk - 2
       g.DrawLine(plotPen, thePoints(x).X, thePoints(x).Y, thePoints(x + 1).X, thePoints(x + 1).Y)
     Next
+    plotPen.Dispose()
 
 ErrorHandler:
 
@@ -187,7 +191,7 @@ ErrorHandler:
       xPos = frmMDIForm.picGraph.Width - 50 - 25
       yPos = (frmMDIForm.picGraph.Height - 35) + 15
       g.DrawString("no time", fntLabel, labelBrush, xPos, yPos)
-      Exit Sub
+      GoTo ErrorHandler
     End If
 
     ' Divides the span by 10 until it is below 10, with i counting the decades. The mantissa then
@@ -279,6 +283,10 @@ ErrorHandler:
     End If
 
 ErrorHandler:
+    fntLabel.Dispose()
+    If lightPen IsNot Nothing Then lightPen.Dispose()
+    If mainPen IsNot Nothing Then mainPen.Dispose()
+    If labelBrush IsNot Nothing Then labelBrush.Dispose()
 
   End Sub
 
@@ -295,6 +303,9 @@ ErrorHandler:
 
     ' Every readout is rebuilt on each redraw. DrawTimePlot and ShowNumerics find these controls
     ' only by the names "TData", "LabelNN" and "DataNN".
+    Do While frmMDIForm.SplitCursor.Panel2.Controls.Count > 0
+      frmMDIForm.SplitCursor.Panel2.Controls(0).Dispose()
+    Loop
     frmMDIForm.SplitCursor.Panel2.Controls.Clear()
     'use the labels in current channel axis for time data labels
     lbl = New Label
@@ -508,6 +519,10 @@ ErrorHandler:
     StartSample = Int((Folder(FID).File(ID).StartTime) * Folder(FID).File(ID).Channel(ch).Frequency)
     EndSample = Int((Folder(FID).File(ID).EndTime) * Folder(FID).File(ID).Channel(ch).Frequency)
     STime = Folder(FID).File(ID).StartTime * Folder(FID).File(ID).Channel(ch).Frequency
+    If UBound(Folder(FID).File(ID).LapData(lap).Channel(ch).CalData) < EndSample Then
+      EndSample = UBound(Folder(FID).File(ID).LapData(lap).Channel(ch).CalData)
+    End If
+    If Inc < 1 Then Inc = 1
     sngXInc = (frmMDIForm.picGraph.Width - 50 - 50) / ((Folder(FID).File(ID).EndTime - Folder(FID).File(ID).StartTime) * Folder(FID).File(ID).Channel(ch).Frequency)
     ' The low byte selects the event test by exact value, so only one test applies at a time. Bits
     ' 256 and 512 independently add the minimum and maximum labels.
