@@ -49,10 +49,15 @@ Module TrackReport
 
         ' The PictureBox gets its own copy of the bitmap. All drawing has finished before g is
         ' disposed.
+        Dim oldImage As Image = frmMDIForm.picGraph.Image
         frmMDIForm.picGraph.Image = CType(New Bitmap(bmp), Image)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        bmp.Dispose()
 
         Exit Sub
 PlotError:
+        If g IsNot Nothing Then g.Dispose()
+        If bmp IsNot Nothing Then bmp.Dispose()
 
     End Sub
 
@@ -76,10 +81,12 @@ PlotError:
                 Dim br As New SolidBrush(tColor)
                 Dim s As String = CStr(RTrim(Folder(FID).File(CID).Channel(ch).Label) & " - " & modExcelReports.CurrentMethod(eData(CurrentReport).Report(i).Method) & " (" & modExcelReports.CurrentWhere(eData(CurrentReport).Report(i).Where) & ")")
                 g.DrawString(s, myFont, br, h, v)
+                br.Dispose()
                 v += 18
 
             End If
         Next i
+        myFont.Dispose()
 
         ' The lap length is the next lap's start time minus this lap's start time, so LapData must
         ' hold an entry for CurrentLap + 1.
@@ -101,9 +108,12 @@ PlotError:
 
         On Error GoTo PlotError
 
+        Do While frmMDIForm.SplitCursor.Panel2.Controls.Count > 0
+            frmMDIForm.SplitCursor.Panel2.Controls(0).Dispose()
+        Loop
         frmMDIForm.SplitCursor.Panel2.Controls.Clear()
         Dim i As Short
-        ReDim GraphicData(15 * TrackSegments)
+        ReDim GraphicData(16 * TrackSegments)
 
         Dim z As Short = Folder(FID).File(CID).DistanceChannel
         Index = 0
@@ -259,7 +269,7 @@ PlotError:
 
                 Dim FindTextControl As New Label
                 FindTextControl.Left = GraphicData(Index).X1
-                FindTextControl.Top = GraphicData(Index).Y0
+                FindTextControl.Top = GraphicData(Index).Y1
                 FindTextControl.BorderStyle = BorderStyle.FixedSingle
                 FindTextControl.AutoSize = True
                 FindTextControl.Name = "Data" & Format(Index, "00")
