@@ -52,8 +52,10 @@ Module XYPlot
         Dim ThisGraph As Bitmap
 
         l = frmMDIForm.tabGraphs.SelectedIndex
-        ' AxisXYPlot still holds the index left from the previous draw here; it is refreshed for
-        ' the current file further down.
+        ' AxisXYPlot is looked up for the current file here so the title names the selected X
+        ' channel; it is set again for each file further down.
+        AxisXYPlot = FindChannelIndex(FID, CID, AxisXYChannel)
+        If AxisXYPlot = -1 Then AxisXYPlot = 0
         frmMDIForm.tabGraphs.TabPages(l).Text = RTrim(Folder(FID).File(CID).Channel(Folder(FID).CurrentChannel).Label) & " vs " & RTrim(Folder(FID).File(CID).Channel(AxisXYPlot).Label)
         CurrentPlot = 2
 
@@ -118,7 +120,10 @@ Module XYPlot
         DrawDatumPoint(g)
         g.Dispose()
 
+        Dim OldImage As Image = frmMDIForm.picGraph.Image
         frmMDIForm.picGraph.Image = New Bitmap(ThisGraph)
+        ThisGraph.Dispose()
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
         Exit Sub
 
@@ -200,7 +205,7 @@ DrawXYErr:
         For i = StartSample To EndSample Step Inc
 
             Xp = 50 + (Folder(FID).File(ID).LapData(lap).Channel(AxisXYPlot).CalData(i) - Folder(FID).File(ID).Channel(AxisXYPlot).TimeLowerScale) * XInc
-            Yp = frmMDIForm.picGraph.Height - 35 - yOffset - ((Folder(FID).File(ID).LapData(lap).Channel(ch).CalData(CInt(i * ratio)) - Folder(FID).File(ID).Channel(ch).TimeLowerScale) * YInc)
+            Yp = frmMDIForm.picGraph.Height - 35 - yOffset - ((Folder(FID).File(ID).LapData(lap).Channel(ch).CalData(Math.Min(CInt(i * ratio), UBound(Folder(FID).File(ID).LapData(lap).Channel(ch).CalData, 1))) - Folder(FID).File(ID).Channel(ch).TimeLowerScale) * YInc)
             ' Points outside the scale are pinned to the plot border rather than dropped, so they
             ' pile up along the edges.
             If Yp > plotbottom Then Yp = plotbottom
@@ -228,6 +233,7 @@ DrawXYErr:
                 g.DrawLine(PixelPen, PPoint(i).X, PPoint(i).Y - 1, PPoint(i).X, PPoint(i).Y + 1)
             Next
         End If
+        PixelPen.Dispose()
 
         Exit Sub
 
@@ -308,6 +314,11 @@ DoXYErr:
 
         End If
 
+        AxisFont.Dispose()
+        myBrush.Dispose()
+        markPen.Dispose()
+        gridPen.Dispose()
+
         Exit Sub
 
 xAxisErr:
@@ -344,6 +355,9 @@ xAxisErr:
         PanelLabel(5) = "Y - Polynomial"
 
         ' The panel is cleared first so repeated redraws do not stack duplicate labels.
+        Do While frmMDIForm.SplitCursor.Panel2.Controls.Count > 0
+            frmMDIForm.SplitCursor.Panel2.Controls(0).Dispose()
+        Loop
         frmMDIForm.SplitCursor.Panel2.Controls.Clear()
 
         LX = 10
@@ -539,9 +553,9 @@ DatumErr:
 
             StartSample = CInt(Folder(FID).File(CID).StartTime * Folder(FID).File(CID).Channel(AxisXYPlot).Frequency)
             EndSample = CInt(Folder(FID).File(CID).EndTime * Folder(FID).File(CID).Channel(AxisXYPlot).Frequency)
-            Samples = EndSample - StartSample
             EndData = UBound(Folder(FID).File(CID).LapData(Folder(FID).File(CID).CurrentLap).Channel(AxisXYPlot).CalData, 1)
             If EndSample > EndData Then EndSample = EndData
+            Samples = EndSample - StartSample
 
             ratio = Folder(FID).File(CID).Channel(Folder(FID).CurrentChannel).Frequency / Folder(FID).File(CID).Channel(AxisXYPlot).Frequency
             lap = Folder(FID).File(CID).CurrentLap
@@ -694,10 +708,10 @@ LinearRegErr:
 
             StartSample = CInt(Folder(FID).File(CID).StartTime * Folder(FID).File(CID).Channel(AxisXYPlot).Frequency)
             EndSample = CInt(Folder(FID).File(CID).EndTime * Folder(FID).File(CID).Channel(AxisXYPlot).Frequency)
-            Samples = EndSample - StartSample
             lap = Folder(FID).File(CID).CurrentLap
             EndData = UBound(Folder(FID).File(CID).LapData(lap).Channel(AxisXYPlot).CalData, 1)
             If EndSample > EndData Then EndSample = EndData
+            Samples = EndSample - StartSample
             ratio = Folder(FID).File(CID).Channel(Folder(FID).CurrentChannel).Frequency / Folder(FID).File(CID).Channel(AxisXYPlot).Frequency
 
 
