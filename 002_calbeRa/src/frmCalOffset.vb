@@ -57,6 +57,7 @@ Friend Class frmCalOffset
 		Exit Sub
 		
 UpdateErr: 
+		If idx <> 0 Then FileClose(idx)
 		MsgBox("Error updating channel offsets", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Channel Offsets")
 	End Sub
 	
