@@ -9,6 +9,7 @@ Friend Class frmChannels
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        If lstChannels.SelectedIndex < 0 Then DialogResult = System.Windows.Forms.DialogResult.None : Exit Sub
         SelectedChannel = ItemData(lstChannels.SelectedIndex)
         Me.Close()
 
@@ -87,6 +88,7 @@ EHLoadChannels:
     End Sub
 
     Private Sub lstChannels_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstChannels.DoubleClick
+        If lstChannels.SelectedIndex < 0 Then Exit Sub
         SelectedChannel = ItemData(lstChannels.SelectedIndex)
         cmdOK.PerformClick()
 
