@@ -191,14 +191,20 @@ Public Class frmChassis
 
         g.Dispose()
 
+        Dim oldImage As Image = Me.picChassis.Image
         Me.picChassis.Image = New Bitmap(picAnalysis)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        picAnalysis.Dispose()
 
         Dim g2 As Graphics = Graphics.FromImage(picRear)
         CalcRearView(g2)
         DrawRearView(g2)
         g2.Dispose()
 
+        oldImage = Me.picRear.Image
         Me.picRear.Image = New Bitmap(picRear)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        picRear.Dispose()
 
 
         Dim g3 As Graphics = Graphics.FromImage(picFront)
@@ -210,7 +216,10 @@ Public Class frmChassis
         End If
         g3.Dispose()
 
+        oldImage = Me.picFront.Image
         Me.picFront.Image = New Bitmap(picFront)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        picFront.Dispose()
 
     End Sub
 
@@ -269,6 +278,7 @@ Public Class frmChassis
         lblCofG.Left = CInt(A3 + 5)
         lblCofG.Top = CInt(A4 - 14)
         ShowData(g)
+        myfont.Dispose()
     End Sub
     Public Sub CalcRearView(ByRef g As Graphics)
         ' The rear track spans 60% of the picture width. A 357 px box with 60 track gives ratio
@@ -368,6 +378,7 @@ Public Class frmChassis
         lenB = Y1
         DrawInstantCenter(CInt(Wlen), CInt(lenB), g)
         lblRollRear.Text = "Roll (deg): " & FormatDecimal(theta / PI_2 * 360)
+        myfont.Dispose()
         Exit Sub
 
 ErrHandler:
@@ -416,7 +427,7 @@ ErrHandler:
         ' L3 is how far past the front brackets the links meet: L3 = FrontSpread *
         ' BottomControlArm / (RearSpread - FrontSpread). With 8, 5 and 16 that is 5 * 16 / 3 =
         ' 26.67. Equal spreads make L3 infinite, and the error handler then ends the routine
-        ' before the IC and labels are placed.
+        ' before the IC is placed, keeping the rear shock top and clearing the IC labels.
         theta = Math.Atan(CDbl(RearSpread - FrontSpread) / BottomControlArm)
         L3 = CSng(FrontSpread / Math.Tan(theta))
 
@@ -484,6 +495,10 @@ ErrHandler:
         Exit Sub
 
 ErrHandler:
+        SaveX = X1
+        SaveY = Y1 - RearShockLength * ratio - RRShock * ratio
+        lblLength.Text = "IC Length : "
+        lblHeight.Text = "IC Height : "
     End Sub
     Public Sub DrawMacPherson(ByRef g As Graphics)
         Dim brush As New SolidBrush(Color.LightGray)
@@ -514,6 +529,8 @@ ErrHandler:
         ' front gives a positive angle.
         theta = Math.Atan((Y4 - SaveY) / (X4 - SaveX))
         lblPitch.Text = "Pitch (deg): " & FormatDecimal(theta / PI_2 * 360)
+        brush.Dispose()
+        myfont.Dispose()
 
     End Sub
     Public Sub CalcFrontView(ByRef g As Graphics)
@@ -563,6 +580,8 @@ ErrHandler:
         g.DrawLine(myFourLinkPen, X3, Y3, X4, Y4)
 
         DrawFrontSprings(g, X2, Y2, LFShock, -1)
+        brush.Dispose()
+        myfont.Dispose()
         Exit Sub
 
 ErrHandler:
@@ -588,8 +607,8 @@ ErrHandler:
         Y2 = Me.Y2    'Move up
         g.DrawEllipse(myFourLinkPen, X2 - 3, Y2 - 3, 6, 6)
 
-        X3 = X1 - CSng((8 * ratio) * Math.Sin(SAI_Angle))
-        Y3 = CSng(Y1 - (8 * ratio) * Math.Cos(SAI_Angle))
+        X3 = X1 - CSng((FrontArmHeight * ratio) * Math.Sin(SAI_Angle))
+        Y3 = CSng(Y1 - (FrontArmHeight * ratio) * Math.Cos(SAI_Angle))
         g.DrawEllipse(myFourLinkPen, X3 - 3, Y3 - 3, 6, 6)
         g.DrawLine(myFourLinkPen, X2, Y2, X3, Y3)
 
@@ -600,6 +619,8 @@ ErrHandler:
         g.DrawLine(myFourLinkPen, X3, Y3, X4, Y4)
 
         DrawFrontSprings(g, X2, Y2, RFShock, 0)
+        brush.Dispose()
+        myfont.Dispose()
         Exit Sub
 
 ErrHandler:
@@ -796,6 +817,7 @@ Exit_Animate:
         End If
 
         ch = Folder(FID).File(CID).EngineRPMChannel
+        value = 0
         If ch <> -1 Then
             CalibrateChannel(CID, Folder(FID).File(CID).CurrentLap, CShort(ch))
             p = Int(Folder(FID).File(CID).CurrentTime * Folder(FID).File(CID).Channel(ch).Frequency)
@@ -805,6 +827,7 @@ Exit_Animate:
         End If
 
         ch = Folder(FID).File(CID).SpeedChannel
+        value = 0
         If ch <> -1 Then
             CalibrateChannel(CID, Folder(FID).File(CID).CurrentLap, CShort(ch))
             p = Int(Folder(FID).File(CID).CurrentTime * Folder(FID).File(CID).Channel(ch).Frequency)
@@ -812,6 +835,7 @@ Exit_Animate:
             stbChassis.Items(3).Text = "Speed : " & CStr(value)
 
         End If
+        myfont.Dispose()
 
 
     End Sub
@@ -833,6 +857,9 @@ Exit_Animate:
 
         g.FillPie(notSoSolidBrush, r, 0, 90)
         g.FillPie(notSoSolidBrush, r, 180, 90)
+        notSoSolidBrush.Dispose()
+        lPen.Dispose()
+        myfont.Dispose()
         Exit Sub
 
 ErrHandler:
