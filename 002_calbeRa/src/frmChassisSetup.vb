@@ -85,8 +85,20 @@ Public Class frmChassisSetup
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
 
-        ' CSng throws on text that isn't a number. Fields assigned before the failing one stay
+        ' CSng throws on text that isn't a number, so every field is checked before any is
         ' written to frmChassis.
+        For Each t As TextBox In New TextBox() {txtFrontTrack, txtRearTrack, txtFrontArmHeight, txtSetBack, _
+                txtFrontDia, txtFrontWidth, txtFrontWheel, txtFrontShock, txtControlArm, txtSAI, _
+                txtRearDia, txtRearWidth, txtRearWheel, txtRearShock, txtTopControl, txtBottomControl, _
+                txtFourLinkWidth, txtDifferentail, txtChassis, txtLF, txtRF, txtLR, txtRR, txtDriver, _
+                txtEngine, txtConverter, txtTransmission, txtDriveShaft, txtSize}
+            If Not IsNumeric(t.Text) Then
+                MsgBox("Please enter a number.")
+                t.Focus()
+                Me.DialogResult = DialogResult.None
+                Exit Sub
+            End If
+        Next
         frmChassis.FrontTrack = CSng(txtFrontTrack.Text)
         frmChassis.RearTrack = CSng(txtRearTrack.Text)
         frmChassis.FrontArmHeight = CSng(txtFrontArmHeight.Text)
@@ -171,7 +183,7 @@ Public Class frmChassisSetup
         txtACF.Text = FormatDecimal(acf)
 
         'Wheel Rate Calculation
-        Temp = SR / ((MR ^ 2) * acf)
+        Temp = SR * ((MR ^ 2) * acf)
         txtWheelRate.Text = FormatDecimal(Temp)
 
         'Calculate the Natural Frequency
