@@ -12,7 +12,7 @@ Friend Class frmChlAnalog
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        SelectedChannel = ItemData(lstChannels.SelectedIndex)
+        If lstChannels.SelectedIndex >= 0 Then SelectedChannel = ItemData(lstChannels.SelectedIndex)
         Me.Close()
     End Sub
 
@@ -76,6 +76,7 @@ ErrHandler:
     End Sub
 
     Private Sub lstChannels_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstChannels.DoubleClick
+        If lstChannels.SelectedIndex < 0 Then Exit Sub
         SelectedChannel = ItemData(lstChannels.SelectedIndex)
         cmdOK.PerformClick()
     End Sub
