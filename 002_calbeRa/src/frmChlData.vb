@@ -73,7 +73,9 @@ Friend Class frmChlData
 	Next i
 	' Any error in the loop or here jumps to the handler and exits without a message, leaving the
 	' filter text in the status bar unchanged.
-	lvwData.Items.Item(SelectedChannel).Selected = True
+	For Each tmpItem In lvwData.Items
+		If (CStr(tmpItem.Tag) = CStr(SelectedChannel)) Then tmpItem.Selected = True
+	Next tmpItem
 	If (SortKey = "") Then
 		stbData.Items(3).Text = "Filter: (None)"
 	Else
