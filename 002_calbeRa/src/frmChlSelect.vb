@@ -83,6 +83,7 @@ DisplayError:
 		
 		
 		DestPtr = lstGroup.SelectedIndex
+		If DestPtr = -1 Then Exit Sub
 		' Each later group moves down one slot, copying its label and its channel tags element by
 		' element. The last slot stays but falls outside NumberGroups.
 		For GroupPtr = DestPtr To lstGroup.Items.Count - 2
