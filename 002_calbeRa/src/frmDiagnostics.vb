@@ -1,9 +1,9 @@
 Public Class frmDiagnostics
 	Public Sub DisplayDiagnostics()
 
-		' A failed step moves on to the next statement, so a row can still be added with the
-		' previous value.
-		On Error Resume Next ' skip any missing files
+		' A failed step jumps to the error handler, so no row is added with a stale
+		' value.
+		On Error GoTo vbErrorHandler ' report missing or unreadable files
 
 		Dim Record As SetupRecord
 		Dim FileNumber As Short
@@ -106,6 +106,7 @@ Public Class frmDiagnostics
 		Exit Sub
 
 vbErrorHandler:
+		If FileNumber <> 0 Then FileClose(FileNumber)
 		MsgBox("Error reading diagnostics", MsgBoxStyle.Exclamation, "Read Diagnostics")
 
 
