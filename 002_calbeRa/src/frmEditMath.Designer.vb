@@ -458,7 +458,7 @@
 		'
 		Me.mnuDefineNew.Image = My.Resources.Resources._NEW
 		Me.mnuDefineNew.Name = "mnuDefineNew"
-		Me.mnuDefineNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+		Me.mnuDefineNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
 		Me.mnuDefineNew.Size = New System.Drawing.Size(224, 22)
 		Me.mnuDefineNew.Text = "&Create New Channel"
 		'
@@ -550,7 +550,7 @@
 		'mnuValidate
 		'
 		Me.mnuValidate.Name = "mnuValidate"
-		Me.mnuValidate.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+		Me.mnuValidate.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
 		Me.mnuValidate.Size = New System.Drawing.Size(181, 22)
 		Me.mnuValidate.Text = "&Validate"
 		'

@@ -461,7 +461,7 @@
         'mnuDefineNew
         '
         Me.mnuDefineNew.Name = "mnuDefineNew"
-        Me.mnuDefineNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.mnuDefineNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.mnuDefineNew.Size = New System.Drawing.Size(223, 22)
         Me.mnuDefineNew.Text = "&Create New Channel"
         '
