@@ -90,11 +90,11 @@ ErrorHandler:
             ' The split point is an offset from the lap start and must fall strictly inside the
             ' lap, otherwise nothing changes.
             If NewLapTime > 0 And NewLapTime < (LapTimes(CurrentLap + 1) - LapTimes(CurrentLap)) Then
-				LapCount = LapCount + 1
                 ' The new boundary is appended after the old last one and then bubbled into place.
                 ' For example, boundaries 0, 1000, 2100 split in lap 1 at 400 append 1400, which
                 ' sorts to 0, 1000, 1400, 2100.
-                LapTimes(LapCount) = NewLapTime + LapTimes(CurrentLap)
+                LapTimes(LapCount + 1) = NewLapTime + LapTimes(CurrentLap)
+				LapCount = LapCount + 1
 
                 Dim Sorted As Short
                 Dim TempTime As Integer
@@ -192,7 +192,7 @@ ErrorHandler:
         End If
 
         LoggerHeader.LapCount = LapCount
-        For J = 0 To LapCount
+        For J = 0 To LapCount - 1
             ' Header entry J holds the end of lap J plus LogTime.
             LoggerHeader.LapTimes(J) = LapTimes(J + 1) + LogTime
         Next J
@@ -204,6 +204,7 @@ ErrorHandler:
         Me.Close()
         Exit Sub
 ErrorHandler:
+        If SaveFN <> 0 Then FileClose(SaveFN)
         MsgBox("Error updating beacon data", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Insert Beacon")
 
     End Sub
