@@ -3,7 +3,7 @@ Friend Class frmLogbook
 
     Public Sub DisplayData()
 
-        ' An error at any step stops filling here, and the handler does nothing, so labels and
+        ' An error at any step stops filling here, and the handler shows a message, so labels and
         ' rows set before it stay as they are.
         On Error GoTo ErrorHandler
 
@@ -87,6 +87,7 @@ Friend Class frmLogbook
         Exit Sub
 
 ErrorHandler:
+        MsgBox("Unable to display logbook data: " & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
 
