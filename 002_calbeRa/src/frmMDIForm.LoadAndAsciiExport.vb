@@ -194,6 +194,7 @@ PROC_ERR:
         End If
         Exit Sub
 PROC_ERR:
+        If FileNumber <> 0 Then FileClose(FileNumber)
         MsgBox("Error saving track data", MsgBoxStyle.Exclamation, "Track Data")
     End Sub
 
@@ -268,6 +269,7 @@ PROC_ERR:
 ' The success path falls through to this label too, so the file is closed both after an error and
 ' after a normal export.
 PROC_ERR:
+        If Err.Number <> 0 Then MsgBox("Error : " & Err.Number & " - " & Err.Description, MsgBoxStyle.Exclamation, "Export")
         FileClose(LapNumber)
     End Sub
 
