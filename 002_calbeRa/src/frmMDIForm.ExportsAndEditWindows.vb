@@ -33,6 +33,10 @@ Partial Friend Class frmMDIForm
         ID = modAnalysis.CID
         X = modAnalysis.Folder(modAnalysis.FID).File(ID).CurrentLap
 
+        If (FileExists(FileName) = True) Then
+            Kill(FileName)
+        End If
+
         fn = FreeFile()
         ' The file is opened before the loaded check, so it is created even when nothing is
         ' exported.
@@ -242,6 +246,7 @@ ERROR_HANDLER:
 
         Exit Sub
 ERROR_HANDLER:
+        If fn <> 0 Then FileClose(fn)
         MsgBox("Error updating calibrations", MsgBoxStyle.Exclamation, "ECU calibrations")
     End Sub
 
@@ -309,6 +314,7 @@ ERROR_HANDLER:
 
         Exit Sub
 ERROR_HANDLER:
+        If fn <> 0 Then FileClose(fn)
         MsgBox("Error updating calibrations", MsgBoxStyle.Exclamation, "CAN calibrations")
     End Sub
 
@@ -418,6 +424,7 @@ ERROR_HANDLER:
 
 ERROR_HANDLER:
         Dim strError As String = Err.Description
+        MsgBox("Error updating math channels: " & strError, MsgBoxStyle.Exclamation, "Edit Math")
         Exit Sub
     End Sub
 
