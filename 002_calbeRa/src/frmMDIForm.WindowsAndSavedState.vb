@@ -183,11 +183,11 @@ ReportsError:
                     CID = OutingIndex
                     If LoadDataFile(InFileName) Then
                         If OutingIndex = 0 Then
-                            ' Tab 0 is expected to exist already. A tab is added for a later
-                            ' folder only when that folder's outing 0 loads.
-                            If FolderIndex > 0 Then
-                                tabFolder.TabPages.Add(CStr(FolderIndex + 1))
-                            End If
+                            ' Tab 0 is expected to exist already. Tabs are added when a later
+                            ' folder's outing 0 loads, so that the tab index matches the folder.
+                            Do While tabFolder.TabPages.Count <= FolderIndex
+                                tabFolder.TabPages.Add(CStr(tabFolder.TabPages.Count + 1))
+                            Loop
                             tabFolder.TabPages.Item(FolderIndex).Text = VB.Left(Folder(FolderIndex).Description, 10)
                             tabFolder.TabPages.Item(FolderIndex).ToolTipText = RTrim(Folder(FolderIndex).Description)
                             Folder(FolderIndex).FolderLoaded = True
