@@ -74,6 +74,7 @@ Partial Friend Class frmMDIForm
 
 GetDriveShaftDataError:
 
+        If FilNum > 0 Then FileClose(FilNum)
         MsgBox("Error exporting Driveshaft data", MsgBoxStyle.Exclamation, "Driveshaft")
 
     End Sub
@@ -140,6 +141,7 @@ GetDriveShaftDataError:
 
 GetSparkAdvanceDataError:
 
+        If FilNum > 0 Then FileClose(FilNum)
         MsgBox("Error exporting Spark Advance data", MsgBoxStyle.Exclamation, "Spark Advance")
 
     End Sub
@@ -264,9 +266,10 @@ ReferenceLapError:
 
         Exit Sub
 
-' Any error ends the save silently, after the old section is already deleted, so later groups go
+' Any error ends the save with a message, after the old section is already deleted, so later groups go
 ' unsaved.
 SaveChannelGroupsError:
+        MsgBox("Error saving channel groups", MsgBoxStyle.Exclamation, "Channel Groups")
     End Sub
 
     Public Sub SaveChannelsOn(ByVal Name_Renamed As String)
@@ -296,6 +299,7 @@ SaveChannelGroupsError:
         Dim Ci As Short
         Dim M As String
         Dim ChannelList As String
+        Dim CF As Short
 
         Dim Channels(,) As String
 
@@ -319,9 +323,11 @@ SaveChannelGroupsError:
 
         ' Loaded folders (L) and files (K) are renumbered with no gaps. Saved numbers therefore
         ' need not match Folder and File indexes.
+        CF = FID
         L = 0
         For I = 0 To 15
             If Folder(I).FolderLoaded Then
+                If I = FID Then CF = L
                 K = 0
                 For J = 0 To 15
                     If Folder(I).File(J).FileLoaded Then
@@ -351,7 +357,7 @@ SaveChannelGroupsError:
             End If
         Next
 
-        SaveSetting("Power to Win 9.0\Analysis", "LastState", "Current Folder", FID)
+        SaveSetting("Power to Win 9.0\Analysis", "LastState", "Current Folder", CF)
 
         Exit Sub
 
