@@ -430,6 +430,7 @@ Partial Friend Class frmMDIForm
 		With picGraph
 			' The graph is copied from the screen, so anything covering it at that moment ends up
 			' in the image. memoryImage is a field because the PrintPage handler draws it.
+			If memoryImage IsNot Nothing Then memoryImage.Dispose()
 			memoryImage = New Bitmap(.Size.Width, .Size.Height)
 			g = Graphics.FromImage(memoryImage)
 			g.CopyFromScreen(SplitMain.SplitterDistance, SplitMain.Location.Y + ToolStrip1.Height + tabGraphs.Height, 0, 0, .Size)
@@ -448,6 +449,7 @@ Partial Friend Class frmMDIForm
 		Dim g As Graphics
 		Dim FileName As String
 		With picGraph
+			If memoryImage IsNot Nothing Then memoryImage.Dispose()
 			memoryImage = New Bitmap(.Size.Width, .Size.Height)
 			g = Graphics.FromImage(memoryImage)
 			g.CopyFromScreen(SplitMain.SplitterDistance, SplitMain.Location.Y + ToolStrip1.Height + tabGraphs.Height, 0, 0, .Size)
