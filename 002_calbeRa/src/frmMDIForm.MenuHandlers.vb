@@ -489,6 +489,16 @@ ErrorHandler:
         ' An empty ReturnString means the dialog gave no group name, so nothing changes.
         If ReturnString = "" Then Exit Sub
 
+        CurrentLap = Folder(FID).File(CID).CurrentLap
+
+        Count = 0
+        For I = 0 To Folder(FID).File(CID).TotalChannels - 1
+            If Folder(FID).File(CID).LapData(CurrentLap).Channel(I).Displayed = True Then Count = Count + 1
+        Next I
+
+        ' A new group needs at least two displayed channels.
+        If ReturnIndex = -1 And Count <= 1 Then Exit Sub
+
         'Add a new group or update an existing group
 
         If ReturnIndex = -1 Then
@@ -509,13 +519,6 @@ ErrorHandler:
         Groups(Index).Label = ReturnString
 
         'Save the list of displayed channels
-
-        CurrentLap = Folder(FID).File(CID).CurrentLap
-
-        Count = 0
-        For I = 0 To Folder(FID).File(CID).TotalChannels - 1
-            If Folder(FID).File(CID).LapData(CurrentLap).Channel(I).Displayed = True Then Count = Count + 1
-        Next I
 
         ' The groups file is written and reloaded only when at least two channels are displayed.
         If Count > 1 Then
