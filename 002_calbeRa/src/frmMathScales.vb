@@ -53,9 +53,6 @@ Friend Class frmMathScales
 
         ChlFile = RTrim(SetupDirectory) & "\CHANNEL.DSC"
 
-        FileNumber = FreeFile
-        FileOpen(FileNumber, ChlFile, OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
-
         ' The record is written to slot DefRecordCount, counting from zero.
         RecordNumber = DefRecordCount
         ChlData.RecordNumber = RecordNumber
@@ -99,6 +96,8 @@ Friend Class frmMathScales
         ' Seek positions are 1-based, so the offset skips the header, then whole records, then
         ' adds 1. For example, a 64-byte header, 200-byte records and record number 3 give 64 +
         ' 600 + 1 = 665.
+        FileNumber = FreeFile
+        FileOpen(FileNumber, ChlFile, OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
         RecordSize = Len(tHeader) + (RecordNumber * Len(ChlData)) + 1
         Seek(FileNumber, RecordSize)
         FilePut(FileNumber, ChlData)
