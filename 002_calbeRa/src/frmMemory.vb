@@ -103,6 +103,7 @@ Friend Class frmMemory
 		Next iChanID
 		Exit Sub
 EH: 
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 	End Sub
 	
 	''' <summary>
