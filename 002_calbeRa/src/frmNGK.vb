@@ -19,7 +19,9 @@ Public Class frmNGK
         Call DrawData(236, l, 6)
         Call DrawData(237, l, 7)
         l.Dispose()
-        Me.picNGK.Image = New Bitmap(g)
+        Dim old As Image = Me.picNGK.Image
+        Me.picNGK.Image = g
+        If old IsNot Nothing Then old.Dispose()
     End Sub
     Public Sub DrawData(ByVal ID As Int32, ByRef g As Graphics, ByVal i As Int32)
         Dim j, k As Int32
@@ -52,7 +54,7 @@ Public Class frmNGK
                 Else
                     x = 0
                 End If
-                k = CInt(c * x)
+                k = CInt((c - Folder(FID).File(CID).Channel(j).LowerLimit) * x)
                 y = y + (i * z)
                 q1.X = 51 : q1.Y = y
                 q2.X = 51 + k : q2.Y = y
@@ -67,6 +69,7 @@ Public Class frmNGK
                 v = Color.FromArgb(ColorPalette(Folder(FID).File(CID).Channel(j).ChlColor))
                 w = New SolidBrush(v)
                 g.FillPolygon(w, u)
+                w.Dispose()
                 ' Only the first channel with this ID is drawn.
                 Exit For
             End If
@@ -85,11 +88,11 @@ AFRExit:
         Dim ab As New SolidBrush(Color.Black)
         i = (Me.picNGK.Height - 35 - 35 - 20) / 8
         mylabel = (Folder(FID).File(CID).Channel(ch).UpperLimit - Folder(FID).File(CID).Channel(ch).LowerLimit) / 50
-        ' The step is rounded to whole pixels, so at width 625 it is 10 and the last label sits at
-        ' 500.
+        ' Each tick position is rounded to whole pixels on its own, so the ticks line up with the
+        ' bars.
         tx = (Me.picNGK.Width - 50 - 50) / 50
         For x = 0 To 49
-            j = 50 + (x * tx)
+            j = 50 + CInt(x * (Me.picNGK.Width - 50 - 50) / 50)
             If x Mod 5 = 0 Then
                 value = Folder(FID).File(CID).Channel(ch).LowerLimit + (x * mylabel)
                 g.DrawString(FormatDecimal(value), f, ab, j, Me.picNGK.Height - 35 + 8)
@@ -108,6 +111,8 @@ AFRExit:
             txt = "NGK " & x + 1
             g.DrawString(txt, f, ab, j, tx)
         Next x
+        f.Dispose()
+        ab.Dispose()
     End Sub
     Public Function CalibrateData(ByVal ch As Int32) As Single
         Call CalibrateChannel(CID, Folder(FID).File(CID).CurrentLap, CInt(ch))
