@@ -116,8 +116,8 @@ Friend Class frmOptions
 		
 	End Sub
     Private Sub frmOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' Any error jumps to FailLoadOptions, which exits quietly, so every control after the
-        ' failing step keeps its designer default.
+        ' Any error jumps to FailLoadOptions, which reports it and disables OK and Apply, since
+        ' every control after the failing step keeps its designer default.
         On Error GoTo FailLoadOptions
 
 
@@ -293,9 +293,14 @@ Friend Class frmOptions
         ' The reverse of the OK conversion, so 12500 ms shows as 12.5 seconds.
         txtBegin.Text = FormatDecimal(UserStartTime / 1000)
         txtEnd.Text = FormatDecimal(UserEndTime / 1000)
+        cmdOK.Enabled = True
+        cmdApply.Enabled = True
 
         Exit Sub
 FailLoadOptions:
+        cmdOK.Enabled = False
+        cmdApply.Enabled = False
+        MsgBox("Options could not be loaded: " & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
     Private Sub cmdBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBackColor.Click
