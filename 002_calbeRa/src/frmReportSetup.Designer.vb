@@ -340,7 +340,7 @@ Partial Class frmReportSetup
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me.cmdApply
+        Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(441, 349)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.cmdApply)
