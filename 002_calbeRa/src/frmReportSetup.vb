@@ -30,7 +30,7 @@ Friend Class frmReportSetup
 UserCanceled: 
 		Select Case Err.Number
 			Case 76
-				CurDir(My.Application.Info.DirectoryPath)
+				ChDir(My.Application.Info.DirectoryPath)
 				Resume Next
 			Case 2
 		End Select
@@ -112,7 +112,7 @@ cmdDelete_Click_Err:
 UserCanceled:
         Select Case Err.Number
             Case 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
             Case 2
         End Select

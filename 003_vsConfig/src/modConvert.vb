@@ -252,7 +252,7 @@ ua:
         ' Only error 76 is handled and resumed; any other error ends the import without a message.
         Select Case Err.Number
             Case Is = 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
         End Select
     End Sub
@@ -295,7 +295,7 @@ ua:
 ua:
         Select Case Err.Number
             Case Is = 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
         End Select
     End Sub
