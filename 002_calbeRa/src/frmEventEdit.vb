@@ -4,8 +4,8 @@ Friend Class frmEventEdit
     Inherits System.Windows.Forms.Form
 
     Public Sub EditChannel()
-        ' Any error stops filling the fields early. Fields not yet set keep their designer text,
-        ' such as "Text3".
+        ' Any error stops filling the fields early, is shown and disables OK. Fields not yet set
+        ' keep their designer text, such as "Text3".
         On Error GoTo EndSub
 
         txtChannel.Text = RTrim(Folder(FID).File(CID).Channel(SelectedChannel).Label)
@@ -56,7 +56,11 @@ Friend Class frmEventEdit
         txtEventLimit.Text = FormatDecimal(Folder(FID).File(CID).Channel(SelectedChannel).EventLimit)
         ' This selects the whole threshold so that typing replaces it.
         txtEventLimit.SelectionLength = Len(txtEventLimit.Text)
+        cmdOK.Enabled = True
+        Exit Sub
 EndSub:
+        MsgBox(Err.Description)
+        cmdOK.Enabled = False
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click

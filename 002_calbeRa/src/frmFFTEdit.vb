@@ -5,7 +5,7 @@ Friend Class frmFFTEdit
 	Inherits System.Windows.Forms.Form
 	
 	Public Sub EditChannel()
-		' Any error ends loading quietly, leaving later fields with their designer text.
+		' Any error is shown and disables OK, since later fields keep their designer text.
 		On Error GoTo EditChannelError
 		
 		txtChannel.Text = Trim(Folder(FID).File(CID).Channel(SelectedChannel).Label)
@@ -28,8 +28,11 @@ Friend Class frmFFTEdit
 		' A stored value at or above the item count (0 to 4 here) leaves the list unselected.
 		If Folder(FID).File(CID).Channel(SelectedChannel).FFTDecimals < cboFFTDec.Items.Count Then cboFFTDec.SelectedIndex = Folder(FID).File(CID).Channel(SelectedChannel).FFTDecimals
 		
+		cmdOK.Enabled = True
 		Exit Sub
 EditChannelError: 
+		MsgBox(Err.Description)
+		cmdOK.Enabled = False
 	End Sub
 	
 	Private Sub chkFFTAuto_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkFFTAuto.CheckStateChanged

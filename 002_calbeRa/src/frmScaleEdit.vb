@@ -36,8 +36,11 @@ Friend Class frmScaleEdit
         End If
         lblFilter.Text = DisplayFilter(Folder(FID).File(CID).Channel(SelectedChannel).FilterType)
         FilterChanged = False
+        cmdOK.Enabled = True
         Exit Sub
 myerror:
+        MsgBox(Err.Description)
+        cmdOK.Enabled = False
     End Sub
 
     Private Sub chkAuto_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkAuto.CheckStateChanged
