@@ -373,6 +373,7 @@ End Sub
         End With
         Exit Sub
 ErrHandler:
+        If FNum > 0 Then FileClose(CInt(FNum))
         MsgBox("Error reading weather data file", MsgBoxStyle.Exclamation, "Weather")
 
     End Sub
