@@ -24,6 +24,7 @@ Friend Class frmShiftBeacon
 			For LapNum = 1 To Folder(FID).File(CID).LapCount - 2
 				CalibrateChannel(CID, LapNum, ChanNum)
 				D1 = 0
+				NewLapTime = 0
 				D2 = FindEndTime(CID, LapNum)
 				DataIndex = CInt(D1 * Folder(FID).File(CID).Channel(ChanNum).Frequency)
 				RefIndex = CInt(D2 * Folder(FID).File(CID).Channel(ChanNum).Frequency)
@@ -104,6 +105,9 @@ EarlyExit:
 		Me.Close()
 		Exit Sub
 EarlyExit:
+		If FileNum <> 0 Then
+			FileClose(FileNum)
+		End If
 		MsgBox("Error shifting beacons", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Shift Beacon")
 	End Sub
 
