@@ -24,6 +24,7 @@ Friend Class frmSubset
 
         Dim DFileNum As Short
         DFileNum = FreeFile
+        If FileExists(Path) Then Kill(Path)
         FileOpen(DFileNum, Path, OpenMode.Binary)
 
         Dim i As Short
