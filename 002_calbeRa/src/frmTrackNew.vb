@@ -94,7 +94,10 @@ Friend Class frmTrackNew
         Call DrawTrack(DrawArea, picTrkNew)
         DrawArea.Dispose()
 
+        Dim OldImage As Image = picTrkNew.Image
         picTrkNew.Image = New Bitmap(TempBMP)
+        TempBMP.Dispose()
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
     End Sub
     ' *******************************************************************
@@ -206,8 +209,9 @@ Friend Class frmTrackNew
 
                         End Select
 
-                        ' Radius is scaled by 0.3048, feet to metres, when the file is not metric.
-                        If Folder(FID).File(CID).MetricUnits = 0 Then
+                        ' In lateral G mode the radius is scaled by 0.3048, feet to metres, when
+                        ' the file is not metric.
+                        If Folder(FID).File(CID).MetricUnits = 0 And CreateTrackMode = 0 Then
                             Radius = Radius * 0.3048
                         End If
                         ' This gives the degrees turned per unit of arc length and the chord
@@ -401,7 +405,7 @@ CalErr1:
                 If p <> 0 Then
                     r = LastY / p
                     If Math.Abs(r) = 1 Then
-
+                        ArcAtn = Math.Sign(r) * Math.PI / 2
                     Else
                         ArcAtn = Math.Atan(r / Math.Sqrt(1 - r ^ 2))
                     End If
@@ -548,7 +552,7 @@ CalErr1:
 SaveErr1:
         Select Case Err.Number
             Case 76                                   '   Path not found
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
             Case 2                                    '   File Not found
         End Select
@@ -1095,6 +1099,7 @@ LocalError:
 
         changeSize = picTrkNew.Size
 
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(changeSize.Width, changeSize.Height)
         ' The picture box area is copied from the screen, so anything covering it at that moment
         ' is what gets printed.
