@@ -73,6 +73,7 @@ Friend Class frmTrackSplits
           '--------------------------------
           ReDim Preserve SplitSegments(UBound(SplitSegments) + 1)
           SplitCount = SplitCount + 1
+          SplitSegments(SplitCount) = TrackDistance
         End If
       End If
     End If
@@ -401,7 +402,10 @@ ErrorHandler:
     Call DrawSplitCursor(g, CurrentSplit)
     g.Dispose()
 
+    Dim oldImage As Image = picTrkSplit.Image
     picTrkSplit.Image = New Bitmap(bmp)
+    If oldImage IsNot Nothing Then oldImage.Dispose()
+    bmp.Dispose()
 
     Exit Sub
 ErrorHandler:
