@@ -168,7 +168,7 @@ Module modExcelReports
         On Error GoTo NoStdDev
 
         Dim TempValue As Single
-        Dim I As Short
+        Dim I As Integer
         Dim Number As Integer
         Dim Total As Double
         Dim TotalSquares As Double
@@ -339,7 +339,7 @@ NotLoaded:
                 Next Index
             Else
                 NumberExcelReports = 0
-
+                ReDim eData(NumberExcelReports)
             End If
 			FileClose(npRecFile)
 		Else
@@ -691,7 +691,7 @@ NotLoaded:
         WriteToExcel(CellRow, 3, tChar, False, "")
         CellRow = CellRow + 2
 
-        WriteReportHeader(R, CellRow)
+        WriteReportHeader(CID, CellRow)
 
 
         ' now the split times
@@ -1297,7 +1297,7 @@ THEEND:
 
                     ' Get Find Distance Channel
                     DistChannel = Folder(FID).File(FileIndex).DistanceChannel
-                    CalibrateChannel(FileIndex, CShort(Index2), DistChannel)
+                    If DistChannel <> -1 Then CalibrateChannel(FileIndex, CShort(Index2), DistChannel)
 
                     ' Find the channel index of the data name
                     ChannelIndex = FindChannelIndex(FID, CShort(FileIndex), eData(Number).Report(0).Channel)
@@ -1326,6 +1326,7 @@ THEEND:
                         tChar = FormatTime(HoldTime)
                         WriteToExcel(CellRow, 4, tChar, False, "")
 
+                        If DistChannel <> -1 Then
                         'Get Equiv Distance channel Point
                         TimeBaseMultiply = Folder(FID).File(FileIndex).Channel(ChannelIndex).Frequency / Folder(FID).File(FileIndex).Channel(DistChannel).Frequency
 
@@ -1333,6 +1334,7 @@ THEEND:
                         ' a 100 Hz channel with a 20 Hz distance channel gives 250 / 5 = 50.
                         tChar = Format(Folder(FID).File(FileIndex).LapData(Index2).Channel(DistChannel).CalData(CInt(AtSameSample / TimeBaseMultiply)), "00")
                         WriteToExcel(CellRow, 5, tChar, False, "")
+                        End If
 
                     End If
 
@@ -1659,8 +1661,16 @@ ErrorHand:
             My.Forms.frmAlert.ShowDialog()
             If Alert.DontAsk Then ReportDoNotWarn = True
         End If
+        If Not ExcelLoaded Then QuitUnloadedExcel()
 
 
+    End Sub
+    Private Sub QuitUnloadedExcel()
+        Try
+            If xl IsNot Nothing Then xl.Quit()
+        Catch
+        End Try
+        xl = Nothing
     End Sub
     '=================================================================================
     '={ WriteToExcel                                                                  =
