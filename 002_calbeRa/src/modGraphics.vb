@@ -291,7 +291,7 @@ Module modGraphics
             End If
 
             LoggerHeader.LapCount = NumLaps
-            For Temp = 0 To NumLaps
+            For Temp = 0 To NumLaps - 1
                 ' Header lap entry n takes in-memory boundary n + 1, so the header index runs one
                 ' behind the in-memory lap index, and the Shift offset is added to each.
                 LoggerHeader.LapTimes(Temp) = TagLapTimes(Temp + 1) + Shift
@@ -304,10 +304,11 @@ Module modGraphics
             FileClose(FNum)
             'clean up the start of the file when it is reloaded again.
             DataFolder.LoadTreeData()
+            InsertBeacon = True
         End If
-        InsertBeacon = False
         Exit Function
 ErrorTrap:
+        If FNum > 0 Then FileClose(FNum)
         MsgBox("Error updating beacon data", MsgBoxStyle.Exclamation, "Insert Beacon")
         Exit Function
     End Function
@@ -556,6 +557,7 @@ ErrorTrap:
         ReadConfiguration()
         Exit Sub
 ErrorTrap:
+        If FNum > 0 Then FileClose(FNum)
         MsgBox("Error adding configuration - " & Format(LoadChannel, "000"), MsgBoxStyle.Exclamation, "Add Configuration")
     End Sub
 
@@ -710,11 +712,8 @@ ErrorTrap:
             ' Only the first half of the FFT output is scanned for the range.
             For m = 0 To Samples / 2 - 1
                 Temp3 = Folder(FID).File(ID).LapData(lap).Channel(ch).FFTData(m)
-                If Temp3 > Max Then
-                    Max = Temp3
-                Else
-                    If Temp3 < Min Then Min = Temp3
-                End If
+                If Temp3 > Max Then Max = Temp3
+                If Temp3 < Min Then Min = Temp3
             Next m
 
             ' Nice-scale rule: the span is padded by 25%, brought into 0 to 10 by powers of ten,
@@ -832,7 +831,7 @@ ErrorTrap:
                     If ScaleMax > ScaleMin Then
                         For Index = 0 To 15
                             If Folder(FID).File(Index).FileLoaded Then
-                                ch = FindChannelIndex(FID, Index, Folder(FID).File(Index).Channel(Folder(FID).CurrentChannel).TagID)
+                                ch = FindChannelIndex(FID, Index, Folder(FID).File(CID).Channel(Folder(FID).CurrentChannel).TagID)
                                 If ch <> -1 Then
                                     Folder(FID).File(Index).Channel(ch).LowerLimit = ScaleMin
                                     Folder(FID).File(Index).Channel(ch).UpperLimit = ScaleMax
