@@ -175,9 +175,11 @@ ErrorHandler:
             frmDownload.Close()
 
             ' Delete file (just in case it didn't self extract
+            On Error Resume Next
             If System.IO.File.Exists(ZipFile) Then
                 Kill(ZipFile)
             End If
+            On Error GoTo ErrorHandler
 
             ' Display form of updates
             If frmUpdates.ShowDialog() = DialogResult.OK Then
@@ -232,6 +234,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        FileClose(idx)
         MsgBox("Error reading version file", vbExclamation, "Version")
     End Sub
 
