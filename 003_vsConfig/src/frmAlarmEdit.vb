@@ -4,6 +4,8 @@ Imports VB = Microsoft.VisualBasic
 Friend Class frmAlarmEdit
 	Inherits System.Windows.Forms.Form
 	
+	Private PendingChannel As Integer
+	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		' This closes without writing anything to the setup record.
 		Me.Close()
@@ -11,6 +13,7 @@ Friend Class frmAlarmEdit
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 		Dim TC As Integer
+        SetupData.Alarms(AlarmChannel).Channel = PendingChannel
         ' Val reads only a leading number, so text that does not start with a number is saved as
         ' 0.
         SetupData.Alarms(AlarmChannel).Threshold = Val(txtThreshold.Text)
@@ -78,6 +81,7 @@ Friend Class frmAlarmEdit
 	Private Sub frmAlarmEdit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim SelectedChannel As Integer
         SelectedChannel = SetupData.Alarms(AlarmChannel).Channel
+        PendingChannel = SelectedChannel
         txtChannel.Text = RTrim(tmpChannel(SelectedChannel).Label)
         txtThreshold.Text = FormatDecimal(SetupData.Alarms(AlarmChannel).Threshold)
         txtThreshold.SelectionLength = Len(txtThreshold.Text)
@@ -154,10 +158,10 @@ Friend Class frmAlarmEdit
     Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
         ' The pick comes back through SelectedChannel, seeded with the current channel. It is
         ' copied into the alarm only on OK, so cancelling the browse leaves the channel unchanged.
-        SelectedChannel = SetupData.Alarms(AlarmChannel).Channel
+        SelectedChannel = PendingChannel
         If frmChannels.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            SetupData.Alarms(AlarmChannel).Channel = SelectedChannel
-            Dim ChannelIndex As Short = SetupData.Alarms(AlarmChannel).Channel
+            PendingChannel = SelectedChannel
+            Dim ChannelIndex As Short = PendingChannel
             txtChannel.Text = VB.RTrim(tmpChannel(ChannelIndex).Label)
         End If
     End Sub

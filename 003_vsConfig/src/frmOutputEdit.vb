@@ -5,6 +5,8 @@ Imports VB = Microsoft.VisualBasic
 Friend Class frmOutputEdit
     Inherits System.Windows.Forms.Form
 
+    Private PendingChannel As Short
+
     ''' <summary>
     ''' The RPM limit can be edited only while RPM qualification is checked.
     ''' </summary>
@@ -19,14 +21,15 @@ Friend Class frmOutputEdit
         Dim i As Short
 
         ' The channel picker is seeded with the current channel and read back through
-        ' SelectedChannel only on OK. Cancel leaves the channel unchanged.
-        SelectedChannel = SetupData.Outputs(OutputChannel).Channel
+        ' SelectedChannel only on OK, and is copied into the output only on this form's OK. Cancel
+        ' leaves the channel unchanged.
+        SelectedChannel = PendingChannel
 
 
         If (frmChannels.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
 
-            SetupData.Outputs(OutputChannel).Channel = SelectedChannel
-            i = SetupData.Outputs(OutputChannel).Channel
+            PendingChannel = SelectedChannel
+            i = PendingChannel
 
             Me.txtChannel.Text = RTrim(tmpChannel(i).Label)
 
@@ -42,6 +45,7 @@ Friend Class frmOutputEdit
         Dim i As Integer
         Dim retVal As Short
 
+        SetupData.Outputs(OutputChannel).Channel = PendingChannel
         SetupData.Outputs(OutputChannel).Threshold = VB.Val(txtThreshold.Text)
         SetupData.Outputs(OutputChannel).EnableRPM = VB.Val(txtRPM.Text)
 
@@ -125,6 +129,7 @@ Friend Class frmOutputEdit
         Me.cboOut.SelectedIndex = 0
 
         i = SetupData.Outputs(OutputChannel).Channel
+        PendingChannel = i
 
         Me.txtChannel.Text = RTrim(tmpChannel(i).Label)
 
