@@ -129,7 +129,7 @@ Friend Class frmAlarms
 
         Next alarmNumber
 
-        If FirstItem > 0 Then
+        If FirstItem >= 0 Then
             lvwAlarm.Items(FirstItem).Selected = True
 
         End If
