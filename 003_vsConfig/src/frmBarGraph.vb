@@ -50,7 +50,7 @@ Friend Class frmBarGraph
         Next i
         i = SetupData.LeftGraph.Channel
         ' Default to the first listed channel, kept when the saved channel is not enabled.
-        cboChannel0.SelectedIndex = 0
+        If cboChannel0.Items.Count > 0 Then cboChannel0.SelectedIndex = 0
         Dim index As Short = 0
 
         Dim loopTo As Short = cboChannel0.Items.Count - 1
@@ -60,7 +60,7 @@ Friend Class frmBarGraph
             End If
         Next index
         i = SetupData.RightGraph.Channel
-        cboChannel1.SelectedIndex = 0
+        If cboChannel1.Items.Count > 0 Then cboChannel1.SelectedIndex = 0
         Dim index0 As Short = 0
         Dim loopTo1 As Short = cboChannel1.Items.Count - 1
         For index0 = 0 To loopTo1 Step 1
