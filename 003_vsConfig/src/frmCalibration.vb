@@ -243,11 +243,15 @@ Friend Class frmCalibration
 
         g.Dispose()
 
+        Dim oldImage As Image = picCalGraph.Image
         picCalGraph.Image = New Bitmap(bmp)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        bmp.Dispose()
 
         Exit Sub
 L6:
-
+        If g IsNot Nothing Then g.Dispose()
+        If bmp IsNot Nothing Then bmp.Dispose()
 	End Sub
 	''' <summary>
 	''' Draws axes, ticks and labels, then sets XAxisScale and YAxisScale. DrawCalGraph reads those
@@ -355,8 +359,10 @@ L6:
 		Else
 			YAxisScale = 0
 		End If
+		fnt.Dispose()
 		Exit Sub
 L0: 
+		If fnt IsNot Nothing Then fnt.Dispose()
 	End Sub
 	''' <summary>
 	''' Asks for Y first. With a live reading and Manual ADC off, X is the channel's current count;
@@ -404,7 +410,8 @@ L0:
 	''' <summary>
 	''' Finds the last slot among 0 to 12 whose X is at least as large as every X before it.
 	''' Trailing zero slots left by a delete fall below that and are skipped, and ties go to the
-	''' later slot. The result is stored both here and in ChannelCal, where the regressions read it.
+	''' later slot unless it is empty (X and Y both 0). The result is stored both here and in
+	''' ChannelCal, where the regressions read it.
 	''' </summary>
 	Sub GetMaxBitPosition()
 		
@@ -413,7 +420,7 @@ L0:
 		HighestBitValue = ChannelCal(CurrentChannel).bv(0)
 		MaxBitPosition = 0
 		For ctr = 0 To 12
-			If ChannelCal(CurrentChannel).bv(ctr) >= HighestBitValue Then
+			If ctr = 0 OrElse ChannelCal(CurrentChannel).bv(ctr) > HighestBitValue OrElse (ChannelCal(CurrentChannel).bv(ctr) = HighestBitValue AndAlso (HighestBitValue <> 0 OrElse ChannelCal(CurrentChannel).cv(ctr) <> 0)) Then
 				HighestBitValue = ChannelCal(CurrentChannel).bv(ctr)
 				MaxBitPosition = ctr
 				ChannelCal(CurrentChannel).MaxBitPosition = ctr
@@ -622,6 +629,8 @@ L0:
     Sub LoadChannelData()
         On Error GoTo L2
 
+        SelectedChannel = CurrentChannel
+
         Dim ctr As Short
         Dim itmX As System.Windows.Forms.ListViewItem
 
@@ -791,6 +800,10 @@ L2:
                     ChannelCal(CurrentChannel).bv(Maxctr) = ImportData(LibraryChannel).bv(Maxctr)
                     ChannelCal(CurrentChannel).cv(Maxctr) = ImportData(LibraryChannel).cv(Maxctr)
                 Next
+                For Maxctr = ImportData(LibraryChannel).Count To 12
+                    ChannelCal(CurrentChannel).bv(Maxctr) = 0
+                    ChannelCal(CurrentChannel).cv(Maxctr) = 0
+                Next
                 ChannelCal(CurrentChannel).CalType = ImportData(LibraryChannel).Type
 
                 LoadChannelData()
@@ -941,6 +954,13 @@ L2:
             Loop
         End If
 
+        ' Clear the slots after the last pasted row
+        Do While pData <= 12
+            ChannelCal(CurrentChannel).bv(pData) = 0
+            ChannelCal(CurrentChannel).cv(pData) = 0
+            pData = pData + 1
+        Loop
+
         ' Reload data
         LoadChannelData()
 
@@ -964,11 +984,12 @@ L0:
         ' Take screenshot of the calibration graph and send output to printer
 
         Dim sz As Size = picCalGraph.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(sz.Width, sz.Height)
         Dim g As Graphics = Graphics.FromImage(memoryImage)
         ' CopyFromScreen takes the pixels currently on screen, so the graph must be visible and
         ' uncovered.
-        g.CopyFromScreen(Me.Location.X + picCalGraph.Location.X, Me.Location.Y + picCalGraph.Location.Y + 24, 0, 0, sz)
+        g.CopyFromScreen(picCalGraph.PointToScreen(Point.Empty), Point.Empty, sz)
         PrintDocument1.Print()
 
         g.Dispose()
