@@ -10,6 +10,8 @@ Friend Class frmChannels
 	''' up to 1023 channels, numbered 0 to 1022.
 	''' </summary>
 	Private ItemData(1023) As Short
+	' channel that was selected when the form opened, put back on cancel
+	Private OriginalChannel As Short
 	
 	
 	Public Sub LoadChannels()
@@ -74,6 +76,7 @@ LoadChannels_Error:
 	End Sub
 	
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		SelectedChannel = OriginalChannel
 		Me.Close()
 	End Sub
 	
@@ -114,6 +117,7 @@ LoadChannels_Error:
         ' note - this loads all enabled channels, Frmchannels never loads the configuration into Uci though, it just
         ' retrieves the channel numbers.
         SortKey = ""
+        OriginalChannel = SelectedChannel
         LoadChannels()
 
     End Sub
