@@ -104,7 +104,12 @@ Friend Class frmChlData
             End If
 NextChannel:
         Next 'I
-        lvwData.Items.Item(SelectedChannel).Selected = True
+        For Each tmpListItem In lvwData.Items
+            If CStr(tmpListItem.Tag) = CStr(SelectedChannel) Then
+                tmpListItem.Selected = True
+                Exit For
+            End If
+        Next
         If SortKey = "" Then
             stbData.Items(3).Text = "Filter: (None)"
         Else
