@@ -42,8 +42,12 @@ UsrError:
 
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        ReturnIndex = ItemData(lstChannels.SelectedIndex)
-        Me.Close()
+        If lstChannels.SelectedIndex >= 0 Then
+            ReturnIndex = ItemData(lstChannels.SelectedIndex)
+            Me.Close()
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        End If
     End Sub
 
     Private Sub frmChlDefID_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -71,8 +75,10 @@ UsrError:
     End Sub
 
     Private Sub lstChannels_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstChannels.DoubleClick
-        ReturnIndex = ItemData(lstChannels.SelectedIndex)
-        Me.Close()
+        If lstChannels.SelectedIndex >= 0 Then
+            ReturnIndex = ItemData(lstChannels.SelectedIndex)
+            Me.Close()
+        End If
     End Sub
 
 
@@ -91,8 +97,10 @@ UsrError:
             Case 17 'Ctrl
             Case 16 'Shift
             Case 13
-                ReturnIndex = ItemData(lstChannels.SelectedIndex)
-                Me.Close()
+                If lstChannels.SelectedIndex >= 0 Then
+                    ReturnIndex = ItemData(lstChannels.SelectedIndex)
+                    Me.Close()
+                End If
 
             Case 27 'Esc
 
