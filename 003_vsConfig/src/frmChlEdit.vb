@@ -27,6 +27,11 @@ Friend Class frmChlEdit
         Else
             chkAuto.CheckState = System.Windows.Forms.CheckState.Unchecked
         End If
+        If tmpChannel(SelectedChannel).Security_Renamed Then
+            chkSecurity.CheckState = System.Windows.Forms.CheckState.Checked
+        Else
+            chkSecurity.CheckState = System.Windows.Forms.CheckState.Unchecked
+        End If
 
         ' Load must fill these lists before EditChannel runs. An out-of-range value leaves the
         ' list unselected, and OK then saves SelectedIndex -1.
@@ -221,10 +226,10 @@ Friend Class frmChlEdit
     End Sub
 
     Private Sub txtscreen0_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtscreen0.Leave
-        Dim tmpText As Short
-        ' Assigning to a Short rounds first, so 100.4 becomes 100 and is kept, while 100.6 becomes
+        Dim tmpText As Double
+        ' The value is rounded first, so 100.4 becomes 100 and is kept, while 100.6 becomes
         ' 101 and is clamped. The box is held to 0 to 100 percent.
-        tmpText = Val(txtscreen0.Text)
+        tmpText = System.Math.Round(Val(txtscreen0.Text))
         If tmpText < 0 Then
             txtscreen0.Text = FormatDecimal(0)
         End If
@@ -234,8 +239,8 @@ Friend Class frmChlEdit
     End Sub
 
     Private Sub txtscreen1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtscreen1.Leave
-        Dim tmpText As Short
-        tmpText = Val(txtscreen1.Text)
+        Dim tmpText As Double
+        tmpText = System.Math.Round(Val(txtscreen1.Text))
         If tmpText < 0 Then
             txtscreen1.Text = FormatDecimal(0)
         End If
