@@ -62,6 +62,7 @@ LoadChannels_Error:
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 		Dim SelectedChn As Short
+		If cboChannel.SelectedIndex < 0 Then Exit Sub
 		SelectedChn = ItemData(cboChannel.SelectedIndex)
 		SetupData.Telltales(SelectedChannel).Channel = SelectedChn
 		' Config is rebuilt from zero, so any bit not set below is dropped. Example: Maximum, RPM
