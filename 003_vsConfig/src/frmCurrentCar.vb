@@ -81,6 +81,8 @@ Friend Class frmCurrentCar
 		
 ' On any error the tree keeps the nodes added so far.
 LoadTreeData_Error: 
+		If FileNum <> 0 Then FileClose(FileNum)
+		MsgBox("Unable to load car setups: " & Err.Description, MsgBoxStyle.Exclamation)
 		
 	End Sub
 	
@@ -99,6 +101,8 @@ LoadTreeData_Error:
 
             Case System.Windows.Forms.Keys.Enter
 
+                If Not tvwChannels.SelectedNode Is Nothing Then CarIndex = tvwChannels.SelectedNode.Tag
+                cmdOK.Enabled = (CarIndex <> -1)
                 cmdOK.PerformClick()
 
             Case System.Windows.Forms.Keys.Delete
