@@ -60,7 +60,7 @@ Friend Class frmDigital4
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
 		Dim n As Short
         Dim c As Short
-        ' Text that cannot be converted throws here, and the handler exits with no message.
+        ' Text that cannot be converted throws here, and the handler shows a message.
         ' Digital entries already assigned keep their new values, and CloseSetupFile is not
         ' called.
         On Error GoTo ErrHandler
@@ -142,7 +142,7 @@ Friend Class frmDigital4
         CloseSetupFile()
         Exit Sub
 ErrHandler:
-
+        MsgBox("Could not save: " & Err.Description, MsgBoxStyle.Exclamation, "Save")
     End Sub
 	
 	Private Sub cmdSysSpeed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
