@@ -6,6 +6,7 @@ Friend Class frmEditConvert
 	Private SelectedName As Short
 	Private ConvertCount As Short
 	Private BoolDirty As Boolean
+	Private PrintIndex As Short
 	Private Structure ConvertRecord
 		Dim eName As String
 		Dim cName As String
@@ -48,8 +49,10 @@ Friend Class frmEditConvert
 		Next iIndexC
 		BoolDirty = False
 		
+		Exit Sub
 ' An error jumps here with BoolDirty still set, so closing will still ask to save.
 ErrHandler: 
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Save Convert")
 		
 	End Sub
 	
@@ -67,10 +70,11 @@ ErrHandler:
 			lvwConvert.Items.Item(iIndexC).SubItems.Add(Convert(iIndexC).eName)
 			lvwConvert.Items.Item(iIndexC).SubItems.Add(LTrim(Convert(iIndexC).rate_Renamed))
 		Next iIndexC
-		' Rebuilding always resets the selection to the first entry, or to none when the list is
-		' empty.
+		' Rebuilding always resets the selection to the first entry, shown selected, or to none
+		' when the list is empty.
 		If ConvertCount > 0 Then
 			SelectedName = 0
+			lvwConvert.Items.Item(0).Selected = True
 		Else
 			SelectedName = -1
 		End If
@@ -219,8 +223,8 @@ ErrHandler:
     End Sub
     Public Sub mnuPrintSetup_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPrintSetup.Click
         With frmMDIForm.PageSetupDialog1
-            .PageSettings = New System.Drawing.Printing.PageSettings
-            .PrinterSettings = New System.Drawing.Printing.PrinterSettings
+            .PageSettings = PrintDocument1.DefaultPageSettings
+            .PrinterSettings = PrintDocument1.PrinterSettings
             ' Accepting page setup prints straight away.
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then Me.mnuPrint.PerformClick()
         End With
@@ -249,15 +253,27 @@ ErrHandler:
         YPos = 10
         e.Graphics.DrawString(HeadStr, myFont, System.Drawing.Brushes.Black, 10, YPos)
         YPos += 30
-        ' Every line is drawn on one page, 20 units apart, after a 30-unit gap below the heading.
-        For idxC = 0 To ConvertCount - 1
+        ' Lines are drawn 20 units apart, after a 30-unit gap below the heading; lines that do not
+        ' fit go on the next page.
+        For idxC = PrintIndex To ConvertCount - 1
+            If YPos + 20 > e.MarginBounds.Bottom And idxC > PrintIndex Then
+                PrintIndex = idxC
+                e.HasMorePages = True
+                Exit For
+            End If
             ConvStr = Convert(idxC).cName & " = " & Convert(idxC).eName & " @ " & Convert(idxC).rate_Renamed
             e.Graphics.DrawString(ConvStr, myFont, System.Drawing.Brushes.Black, 10, YPos)
             YPos += 20
         Next
+        If Not e.HasMorePages Then PrintIndex = 0
+        myFont.Dispose()
+        myBrush.Dispose()
 
         Exit Sub
 PrintErr:
+        PrintIndex = 0
+        If Not myFont Is Nothing Then myFont.Dispose()
+        If Not myBrush Is Nothing Then myBrush.Dispose()
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Printing")
         Exit Sub
     End Sub
