@@ -4,6 +4,7 @@ Friend Class frmImportCals
     Public Sub LoadChannels()
         On Error GoTo WasError
         lvwImport.Items.Clear() ' empty the list box
+        LibraryChannel = -1
         Dim i As Short
         For i = 0 To ImportHeader.Count - 1
             ' Prefix match on the name; an empty SortKey lets every channel through.
@@ -74,7 +75,10 @@ WasError:
         LoadChannels()
         Exit Sub
 WasError:
-
+        ImportHeader.Count = 0
+        LibraryChannel = -1
+        lvwImport.Items.Clear()
+        MsgBox("Unable to read this library sheet: " & Err.Description)
     End Sub
     Function GetCalType(ByVal t As Short) As String
         Select Case t
@@ -130,6 +134,7 @@ WasError:
                 Exit Sub
             End If
         Next i
+        LibraryChannel = -1
     End Sub
 
     Private Sub lvwImport_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles lvwImport.KeyDown
