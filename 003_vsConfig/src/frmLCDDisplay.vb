@@ -126,6 +126,7 @@ hell:
 
 		Exit Sub
 hell: 
+		MsgBox("The setup could not be saved: " & Err.Description, MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Public Sub UpdateDashPrecision()
@@ -288,11 +289,11 @@ hell:
 			Case 1
 				SetupData.NeutralLamp = 1
 			Case 2
-				SetupData.NeutralLamp = 1
+				SetupData.NeutralLamp = 2
+			Case 3
+				SetupData.NeutralLamp = 4
 			Case 4
-				SetupData.NeutralLamp = 1
-			Case 8
-				SetupData.NeutralLamp = 1
+				SetupData.NeutralLamp = 8
 		End Select
 	End Sub
 	
