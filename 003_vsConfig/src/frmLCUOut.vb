@@ -67,7 +67,7 @@ Friend Class frmLCUOut
             'Check if the item is selected
             If Index = CurrentChannel Then SelectedIndex = x.Index
             'Set the selected item on the list for highlighting
-            If SelectedIndex > 0 Then lvwADR2.Items.Item(SelectedIndex).Selected = True
+            If Index = CurrentChannel Then lvwADR2.Items.Item(SelectedIndex).Selected = True
         Next
         Exit Sub
 ErrorHandler:
