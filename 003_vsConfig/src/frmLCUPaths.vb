@@ -129,7 +129,7 @@ Friend Class frmLCUPaths
     End Sub
 	Private Sub txtPath_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPath9.Leave, txtPath8.Leave, txtPath7.Leave, txtPath6.Leave, txtPath5.Leave, txtPath4.Leave, txtPath3.Leave, txtPath2.Leave, txtPath1.Leave, txtPath0.Leave
 		' Any failure here, such as an invalid path, a missing drive or a denied MkDir, jumps to
-		' Oops and ends quietly, leaving the typed text in place.
+		' Oops, which reports the error and resets the box to the fixed folder.
 		On Error GoTo Oops
 		
 		Dim txtData As String
@@ -167,6 +167,8 @@ Friend Class frmLCUPaths
 		
 		Exit Sub
 Oops: 
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Create")
+		eventSender.text = "C:\Power to Win 9.0\Sample"
 		
 	End Sub
 End Class
