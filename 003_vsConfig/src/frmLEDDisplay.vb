@@ -166,7 +166,7 @@ Friend Class frmLEDDisplay
 	End Sub
 	
 	Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-		' Any error skips the remaining steps, including CloseSetupFile, and nothing is reported.
+		' Any error skips the remaining steps, including CloseSetupFile, and is reported to the user.
 		On Error GoTo PROC_ERR
 		
 		' Radio tags 0 to 2 become intensities 1, 6 and 15.
@@ -207,6 +207,7 @@ Friend Class frmLEDDisplay
 		
 		Exit Sub
 		PROC_ERR: 
+		MsgBox("Settings were not saved: " & Err.Description, MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Public Sub UpdateDashPrecision()
