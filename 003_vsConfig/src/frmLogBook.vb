@@ -48,7 +48,7 @@ Friend Class frmLogBook
 
         Dim NewItem As System.Windows.Forms.ListViewItem
         Dim Index As Short
-        Dim SelIndex As Short
+        Dim SelIndex As Short = -1
         Dim i As Short
 
         ' Any error ends the fill silently, keeping the rows added so far.
@@ -85,8 +85,8 @@ Friend Class frmLogBook
                 SelIndex = NewItem.Index
             End If
 
-            ' Row 0 is never selected here, since only SelIndex values above zero pass.
-            If SelIndex > 0 Then
+            ' SelIndex stays -1 until the selected channel's row has been added.
+            If SelIndex >= 0 Then
                 lvwLogBook.Items.Item(SelIndex).Selected = True
             End If
 
