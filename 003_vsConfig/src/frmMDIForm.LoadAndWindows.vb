@@ -277,6 +277,7 @@ ErrorHandler:
                     Seek((unit1), 1)
                     FilePut((unit1), s, -1)
                     FileClose(unit1)
+                    unit1 = 0
                 End If
             Next i
             OpenSetupFile()
@@ -285,6 +286,8 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        If (unit1 <> 0) Then FileClose(unit1)
+        If (ConstantChanged = True) Then OpenSetupFile()
         MsgBox("Error updating Constants", MsgBoxStyle.Exclamation, "Constants")
     End Sub
 
@@ -348,12 +351,15 @@ ErrorHandler:
                     Seek((unit), 1)
                     FilePut((unit), s, -1)
                     FileClose(unit)
+                    unit = 0
                 End If
             Next fileNo
             OpenSetupFile()
         End If
         Exit Sub
 ErrorHandler:
+        If (unit <> 0) Then FileClose(unit)
+        If (MathChanged = True) Then OpenSetupFile()
         MsgBox("Error updating Onboard Math", MsgBoxStyle.Exclamation, "Onboard Math")
     End Sub
 
