@@ -52,7 +52,7 @@ Friend Class frmMRTelem
 		Next i
 		' Sums over all 32 slots × 16 positions of the stored IDs, which already carry the length
 		' marker added in cmdSave, then reduces the sum to 16 bits.
-		GetTelemCRC = CShort(GetTelemCRC Mod 65536)
+		GetTelemCRC = GetTelemCRC Mod 65536
 NeedExit: 
 	End Function
 	Public Function LoadPackets() As Boolean
@@ -114,6 +114,7 @@ NeedExit:
 								Exit For
 							End If
 						Next k
+						If tmpByte Then Exit For
 					Next i
 					' A channel that found no room is switched off (255), and the function then
 					' returns False.
@@ -346,6 +347,7 @@ NeedExit:
 NeedExit:
     End Sub
     Private Sub DGMaps_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGMaps.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         SelectedChannel = CShort(DGMaps(1, e.RowIndex).Tag)
     End Sub
     Private Sub DGMaps_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGMaps.CellDoubleClick
