@@ -629,12 +629,16 @@ LoadError:
 CancelError:
         Select Case Err.Number
             ' Error 76 is "path not found". The current directory is reset and execution resumes
-            ' after the failing statement. Other errors leave the routine without a message.
+            ' after the failing statement. Other errors show a message, close the file and end the
+            ' export.
             Case 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
             Case 2
                 Exit Sub
+            Case Else
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Export Math")
+                If OutputFile > 0 Then FileClose(OutputFile)
         End Select
 
     End Sub
@@ -715,10 +719,13 @@ CancelError:
 CancelError:
         Select Case Err.Number
             Case 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
             Case 2
                 Exit Sub
+            Case Else
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Import Math")
+                If InputFile > 0 Then FileClose(InputFile)
         End Select
 
     End Sub
@@ -805,6 +812,8 @@ CancelError:
         frmMDIForm.PageSetupDialog1.PageSettings = New System.Drawing.Printing.PageSettings
         frmMDIForm.PageSetupDialog1.PrinterSettings = New System.Drawing.Printing.PrinterSettings
         If frmMDIForm.PageSetupDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            PrintDocument1.DefaultPageSettings = frmMDIForm.PageSetupDialog1.PageSettings
+            PrintDocument1.PrinterSettings = frmMDIForm.PageSetupDialog1.PrinterSettings
             mnuPrint.PerformClick()
         End If
     End Sub
@@ -832,10 +841,11 @@ CancelError:
         YPos = YPos + 30
 
         For I = 0 To TempMathChannels - 1
-            TextBuffer = RTrim(MathData(I).FullString)
+            TextBuffer = RTrim(TempMathData(I).Name) & "[" & Format(I, "000") & "] = " & TempMathData(I).MathString
             e.Graphics.DrawString(TextBuffer, FontDraw, System.Drawing.Brushes.Black, 10, YPos)
             YPos = YPos + 20
         Next I
+        FontDraw.Dispose()
 
         Exit Sub
 PrintError:

@@ -53,7 +53,7 @@ Friend Class frmOBMath
 
            For i = 0 To TempMathChannels - 1
 
-               ln = RTrim(MathData(i).FullString)
+               ln = RTrim(TempMathData(i).Name) & "[" & Format(i, "000") & "] = " & TempMathData(i).MathString
 
                e.Graphics.DrawString(ln, prtFont, Brushes.Black, 10, CType(NextLine, Single))
 
@@ -61,10 +61,13 @@ Friend Class frmOBMath
 
            Next i
 
+           prtFont.Dispose()
+
            Exit Sub
 
 PrintError:
 
+           If Not prtFont Is Nothing Then prtFont.Dispose()
            MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Printing")
 
        End Sub
@@ -80,15 +83,20 @@ PrintError:
 		
 		Dim i As Short
 		Dim OK As Boolean
+		Dim Valid As Boolean
 		
 		OK = False
 		
-		For i = 0 To 31
-               tmpChannel(192 + i).Enabled = False
-		Next i
+		Valid = (CurrentMathChannel = -1) OrElse ValidateString()
+		
+		If Valid Then
+			For i = 0 To 31
+	               tmpChannel(192 + i).Enabled = False
+			Next i
+		End If
 		
 		If CurrentMathChannel <> -1 Then
-			If ValidateString Then
+			If Valid Then
 				OBMathChannels = TempMathChannels
 				For i = 0 To OBMathChannels - 1
 					MathData(i) = TempMathData(i)
@@ -367,7 +375,7 @@ LoadChannelsErr:
 			End Select
 NextCharacter: 
 NextIteration: 
-		Loop While n < Len(ln)
+		Loop While n <= Len(ln)
 		
 		
 		' Only the overall balance of brackets is checked, not their order.
@@ -911,7 +919,7 @@ ValidateError:
 
                        i = ReturnArray(j)
 
-                       t = RTrim(MathData(i).Name) & " = " & RTrim(MathData(i).MathString)
+                       t = RTrim(TempMathData(i).Name) & " = " & RTrim(TempMathData(i).MathString)
 
                        PrintLine(FileNo, t)
 
@@ -930,11 +938,16 @@ ErrHandler:
 		Select Case Err.Number
 			
 			' Error 76 resets the current directory and resumes at the next statement. Any
-			' other error ends the export without a message.
+			' other error shows a message, closes the file and ends the export.
 			Case 76 'Path not found
 				
-				CurDir(My.Application.Info.DirectoryPath)
+				ChDir(My.Application.Info.DirectoryPath)
 				Resume Next
+				
+			Case Else
+				
+				MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Export Math")
+				If FileNo > 0 Then FileClose(FileNo)
 				
 		End Select
 
@@ -1036,7 +1049,7 @@ EndOfRead:
 
                            Next m
 
-                           If NewMath Then
+                           If NewMath And TempMathChannels <= 31 Then
 
                                ' New imported channels take the next slot, 192 +
                                ' TempMathChannels, and are written to the configuration at once.
@@ -1076,9 +1089,14 @@ ErrHandler:
 
                Case 76 'Path not found
 
-                   CurDir(My.Application.Info.DirectoryPath)
+                   ChDir(My.Application.Info.DirectoryPath)
 
                    Resume Next
+
+               Case Else
+
+                   MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Import Math")
+                   If FileNo > 0 Then FileClose(FileNo)
 
            End Select
 
@@ -1151,7 +1169,11 @@ ErrHandler:
 
 
            ' Page settings are reset each time, and OK prints at once.
-           If PageSetupDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then mnuPrint.PerformClick()
+           If PageSetupDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+               PrintDocument1.DefaultPageSettings = PageSetupDialog1.PageSettings
+               PrintDocument1.PrinterSettings = PageSetupDialog1.PrinterSettings
+               mnuPrint.PerformClick()
+           End If
 
 	End Sub
 	
