@@ -59,8 +59,8 @@ Friend Class frmOscilloscope
 				g.DrawLine(Pens.Black, tic_X, TOPMARGIN, tic_X, picScope.Height - BOTTOMMARGIN)
 				For hidx = 1 To NUMBERDIVISIONS * 5
 
-					g.DrawLine(Pens.Gray, tic_X - 3, hidx * (nIncrementY / 5), tic_X + 3, hidx * (nIncrementY / 5))
-					g.DrawLine(Pens.Gray, hidx * (nIncrementX / 5), tic_Y - 3, hidx * (nIncrementX / 5), tic_Y + 3)
+					g.DrawLine(Pens.Gray, tic_X - 3, TOPMARGIN + hidx * (nIncrementY / 5), tic_X + 3, TOPMARGIN + hidx * (nIncrementY / 5))
+					g.DrawLine(Pens.Gray, LEFTMARGIN + hidx * (nIncrementX / 5), tic_Y - 3, LEFTMARGIN + hidx * (nIncrementX / 5), tic_Y + 3)
 
 				Next hidx
 
@@ -71,9 +71,13 @@ Friend Class frmOscilloscope
 
 		Next vidx
 
+		GridPen.Dispose()
 		g.Dispose()
 
+		Dim OldImage As Image = picScope.Image
 		picScope.Image = New Bitmap(MyBM)
+		MyBM.Dispose()
+		If OldImage IsNot Nothing Then OldImage.Dispose()
 
 	End Sub
 
@@ -113,7 +117,7 @@ Friend Class frmOscilloscope
 
 	End Sub
 	Private Sub frmOscilloscope_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
-		' Any error before the timer is enabled ends Load silently, leaving the scope idle. An
+		' Any error before the timer is enabled ends Load with a message, leaving the scope idle. An
 		' example is a stored setting outside a scroll bar's range.
 		On Error GoTo myerror
 		'Initialize configuration
@@ -172,6 +176,7 @@ Friend Class frmOscilloscope
 		Exit Sub
 
 myerror:
+		MsgBox(Err.Description)
 
 	End Sub
 	Private Sub frmOscilloscope_FormClosed(ByVal eventSender As Object, ByVal eventArgs As FormClosedEventArgs) Handles MyBase.FormClosed
@@ -232,6 +237,17 @@ myerror:
 
 		' The line is drawn on the control, not into picScope.Image.
 		g.DrawLine(Pens.Blue, LastX, LastY0, NewX, NewY0)
+
+		'Get signal from channel 2
+		If optGND1.Checked = True Then
+			ch1 = 0 + VOffset(1)
+		Else
+			Dim reading2 As Integer = USBComm.GetChannelValue(ID2)
+			ch1 = CSng(reading2 * 5) / 4096 + VOffset(1)
+		End If
+		NewY1 = CSng(picScope.Height - TOPMARGIN - BOTTOMMARGIN) / (VoltOptions(updVolts2.Value) * CSng(NUMBERDIVISIONS))
+		NewY1 = (picScope.Height - BOTTOMMARGIN) - (NewY1 * ch1)
+		g.DrawLine(Pens.Red, LastX, LastY1, NewX, NewY1)
 
 		LastX = NewX
 		LastY0 = NewY0
