@@ -47,7 +47,8 @@ Friend Class frmOutputs
 		Dim n As Short
 		Dim j As Short
 		Dim k As Short
-		Dim x As Short
+		Dim x As Short = -1
+		Dim aux As String
 		
 		On Error GoTo ErrHandler
 		lvwOutput.Items.Clear()
@@ -60,12 +61,15 @@ Friend Class frmOutputs
             lvwOutput.Items.Item(n).Tag = i
 			lvwOutput.Items.Item(n).ImageIndex = GetIconIndex(j)
 			lvwOutput.Items.Item(i).SubItems.Add(Trim(tmpChannel(j).Units))
+			aux = ""
 			For k = 8 To 15 Step 1
 				' Bits 8 to 15 map to Aux 1 to 8; for example &H200 (bit 9) shows "Aux 2".
 				If SetupData.Outputs(i).Config_Renamed And System.Math.Pow(2, k) Then
-					lvwOutput.Items.Item(i).SubItems.Add("Aux " & k - 7)
+					If aux <> "" Then aux = aux & ", "
+					aux = aux & "Aux " & k - 7
 				End If
 			Next 
+			lvwOutput.Items.Item(i).SubItems.Add(aux)
 			lvwOutput.Items.Item(i).SubItems.Add(FormatDecimal(CSng(SetupData.Outputs(i).Threshold)))
 			' A stored 1500 shows as 1.5.
 			lvwOutput.Items.Item(i).SubItems.Add(FormatDecimal(CDbl(SetupData.Outputs(i).MaskTime / 1000)))
@@ -90,11 +94,12 @@ Friend Class frmOutputs
                 x = n
             End If
 		Next 
-        ' x stays 0 when output 0 is current, so the first row is never selected here.
-        If x > 0 Then lvwOutput.Items.Item(x).Selected = True
+        ' x stays -1 when no row matches the current output, so nothing is selected then.
+        If x >= 0 Then lvwOutput.Items.Item(x).Selected = True
 		Exit Sub
 		
 ErrHandler: 
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Private Sub lvwOutput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwOutput.Click
