@@ -167,8 +167,11 @@ ErrorHandler:
         ' Only error 76 resumes. Any other error ends the import at this point.
         Select Case Err.Number
             Case 76   '       File Not Found
-                CurDir(My.Application.Info.DirectoryPath) 'App.path
+                ChDir(My.Application.Info.DirectoryPath) 'App.path
                 Resume Next
+            Case Else
+                If nFile > 0 Then FileClose(nFile)
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Qualify Mode")
         End Select
 
     End Sub
