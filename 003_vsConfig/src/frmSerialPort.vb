@@ -143,7 +143,7 @@ Friend Class frmSerialPort
 			Case 18
 				optBaud4.Checked = True
 			Case 12
-				optBaud4.Checked = True
+				optBaud5.Checked = True
 			Case Else
 				optBaud2.Checked = True
 		End Select
