@@ -107,9 +107,9 @@ ErrHandler:
             Else
                 mnuPaste.Enabled = False
             End If
-            ' Show takes screen coordinates, so the form position is added to the grid and mouse
-            ' offsets.
-            mnuEditShift.Show(Me.Left + DGMaps.Location.X + e.Location.X, Me.Top + DGMaps.Location.Y + e.Location.Y)
+            ' Show takes screen coordinates, so the mouse position is converted from grid to screen
+            ' coordinates.
+            mnuEditShift.Show(DGMaps.PointToScreen(e.Location))
         End If
     End Sub
     Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCut.Click
