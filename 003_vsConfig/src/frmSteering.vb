@@ -155,9 +155,9 @@ DisplayError:
         ' Index follows the optInt tags 0 to 2. Any other value leaves SegmentOnColor at 0.
         Select Case Index
             Case 0
-                SegmentOnColor = System.Drawing.Color.Red.ToArgb * 0.7
+                SegmentOnColor = System.Drawing.Color.FromArgb(CInt(System.Drawing.Color.Red.R * 0.7), 0, 0).ToArgb
             Case 1
-                SegmentOnColor = System.Drawing.Color.Red.ToArgb * 0.85
+                SegmentOnColor = System.Drawing.Color.FromArgb(CInt(System.Drawing.Color.Red.R * 0.85), 0, 0).ToArgb
             Case 2
                 SegmentOnColor = System.Drawing.Color.Red.ToArgb
         End Select
@@ -171,7 +171,7 @@ DisplayError:
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        ' An error ends the save quietly, and CloseSetupFile is not called.
+        ' An error ends the save with a message, and CloseSetupFile is not called.
         On Error GoTo SaveError
         'Get Brightness
         If optInt0.Checked Then
@@ -211,7 +211,7 @@ DisplayError:
         Call CloseSetupFile()
         Exit Sub
 SaveError:
-
+        MsgBox("The setup could not be saved: " & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
     Public Sub UpdateDashPrecision()
         Dim I As Short
