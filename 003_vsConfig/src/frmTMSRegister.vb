@@ -40,8 +40,8 @@ Friend Class frmTMSRegister
 		Dim Temp As Short
 
 		' Ambient pressure is stored in tenths of psi, e.g. 14.7 becomes 147; text that is not a
-		' number gives 0, and values above 3276.7 overflow the Short.
-		Temp = Val(Me.txtPressure.Text) * 10
+		' number gives 0, and values above 3276.7 are held at the Short's maximum.
+		Temp = Math.Min(Math.Max(Val(Me.txtPressure.Text) * 10, 0), Short.MaxValue)
 
 		If Temp < 0 Then Temp = 0
 
@@ -119,7 +119,7 @@ Friend Class frmTMSRegister
 	Sub LoadChannelData()
 
 		Dim lvItem As System.Windows.Forms.ListViewItem
-		Dim index As Short = Nothing
+		Dim index As Short = -1
 		Dim i As Short
 		Dim Temp As String
 		Dim Temp2 As Single
@@ -163,7 +163,7 @@ Friend Class frmTMSRegister
 
 		Next i
 
-		If index > 0 Then Me.lvwTMS.Items(index).Selected = True
+		If index >= 0 Then Me.lvwTMS.Items(index).Selected = True
 
 Done:
 
