@@ -132,7 +132,7 @@ Friend Class frmTelltales
     Public Sub LoadChannelData()
 
         Dim ListIndex As Short
-        Dim CurrentSelection As Short
+        Dim CurrentSelection As Short = -1
 
         ' Any error ends the rebuild without a message, leaving the rows added so far.
         On Error GoTo ErrorHandler
@@ -170,7 +170,7 @@ Friend Class frmTelltales
             End If
         Next ListIndex
 
-        If CurrentSelection > 0 Then
+        If CurrentSelection >= 0 Then
             lvwTell.Items.Item(CurrentSelection).Selected = True
         End If
         Exit Sub
