@@ -24,6 +24,7 @@ Friend Class frmTMSEdit
             .ID1 = CVByte(Val(txtID1.Text))
             .ID2 = CVByte(Val(txtID2.Text))
             .ID3 = CVByte(Val(txtID3.Text))
+            .Offset = CVByte(Val(cboOffset.Text) + 128)
         End With
         tmsData(CurrentCar - 1).Data(SelectedChannel).Type = cboType.SelectedIndex
         ChannelChanged = True
@@ -77,7 +78,7 @@ Friend Class frmTMSEdit
         Loop While k <= 4
 
         ' Stays selected when the stored offset matches no item.
-        cboOffset.SelectedIndex = 5
+        cboOffset.SelectedIndex = 4
 
         For V = 0 To cboOffset.Items.Count - 1
             ' Items hold the text "-4" to "4" and are compared with the stored value less 128, so
