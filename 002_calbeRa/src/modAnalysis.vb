@@ -1417,7 +1417,7 @@ err_GetLapDistances:
                         Next
                     Case 4 'Upper London Extension calibration
                         For i = 0 To lCV
-                            If (pRawData(i) >= Folder(FID).File(ID).Channel(ch).bv(pMaximum)) Then pCalData(i) = Folder(FID).File(ID).Channel(ch).cv(pMaximum) + pOffset
+                            If (pRawData(i) >= Folder(FID).File(ID).Channel(ch).bv(pMaximum)) Then pCalData(i) = Folder(FID).File(ID).Channel(ch).cv(pMaximum) + pOffset : Continue For
                             ' Step table: a value takes cv of the lower bin with no interpolation.
                             ' bv(j + 1) is read for j up to MaxBitPosition, so MaxBitPosition must
                             ' stay below 12.

@@ -194,6 +194,7 @@ Module modConfig
                     Case CalibrationType.ctBitBreakpoint
                         If v >= SetupData.Calibration(ch).bv(SetupData.Calibration(ch).MaxBitPosition) Then
                             CalibrateValue = SetupData.Calibration(ch).cv(SetupData.Calibration(ch).MaxBitPosition) + SetupData.Calibration(ch).Offset
+                            Exit Select
                         End If
                         ' Bit breakpoint does not interpolate. It returns cv(i1) for the first i1
                         ' where v <= bv(i1+1), so the output steps from value to value.
@@ -428,7 +429,7 @@ SaveFileError:
         FileOpen(DefFile, FileName, OpenMode.Binary)
         ' ECU definitions are written to their RecordNumber slots. The loop does not reload the
         ' configuration afterwards.
-        For rec_num = 128 To 192
+        For rec_num = 128 To 191
             RecNum = tmpChannel(rec_num).RecordNumber
             DefOffset = (Len(cHeader)) 'determine position in file (variable rec num)
             FilePosition = DefOffset + (RecNum * Len(aRecord)) + 1
@@ -663,7 +664,7 @@ SaveFileError:
         Dim destF As String
 
         If Not DirExists(LibsDirectory) Then
-            MkDir("C:\Power to Win 9.0\Libs")
+            MkDir(LibsDirectory)
         End If
         On Error GoTo Err_CommonDialog1_Save
         frmMDIForm.CMDialog1Save.OverwritePrompt = True
@@ -684,7 +685,7 @@ Err_CommonDialog1_Save:
             ' Error 76 (path not found) resumes at the next statement. Any other error ends the
             ' sub with no message.
             Case 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
         End Select
     End Sub
@@ -702,18 +703,19 @@ Err_CommonDialog1_Save:
         If frmMDIForm.CMDialog1Open.ShowDialog() = Windows.Forms.DialogResult.OK Then
             srcF = frmMDIForm.CMDialog1Open.FileName
             SetupFileName = SetupDirectory & "\@LCU" & CurrentCar & ".Cal"
-            Kill(SetupFileName)
-            FileCopy(srcF, SetupFileName)
+            File.Copy(srcF, SetupFileName, True)
             OpenSetupFile()
         End If
         Exit Sub
 Err_CommonDialog1_Open:
         Select Case Err.Number
-            ' Error 76 resumes at the next statement. Any other error, including one from Kill or
-            ' FileCopy, ends the import with no message.
+            ' Error 76 resumes at the next statement. Any other error, including one from the
+            ' copy, is shown and ends the import.
             Case 76
-                CurDir(My.Application.Info.DirectoryPath)
+                ChDir(My.Application.Info.DirectoryPath)
                 Resume Next
+            Case Else
+                MsgBox("Error : " & Err.Description, MsgBoxStyle.Exclamation, "Import Setup")
         End Select
     End Sub
     Public Sub OpenSetupFile() 'open and validate current setup file.  create file if not present
