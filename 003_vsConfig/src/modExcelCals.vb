@@ -113,7 +113,7 @@ Module modExcelCals
         Dim i As Short
         On Error GoTo err_handler
         ExcelFileName = path & "\Libs\" & ExcelLibraryName
-        If ExcelFileName <> "" Then
+        If FileExists(ExcelFileName) Then
             If Not ExcelLoaded Then
                 xl = CreateObject("excel.application")
                 ExcelVersion = xl.Version & " - " & xl.Path
@@ -145,12 +145,19 @@ err_handler:
             ' Once the user ticks the option, later open failures in this session show nothing.
             If Alert.DontAsk Then ExcelDoNotWarn = True
         End If
+        If Not ExcelLoaded AndAlso xl IsNot Nothing Then
+            xl.Quit()
+            ws = Nothing
+            wb = Nothing
+            xl = Nothing
+        End If
     End Sub
     Public Function WriteToExcel(ByVal row As Short, ByVal col As Short, ByVal txt As String, ByVal fg As Boolean) As Boolean
         On Error GoTo err_handler
         ra = ws.Cells(row, col)
         ra.Value = txt
         ra.Font.Bold = fg
+        WriteToExcel = True
         Exit Function
 err_handler:
     End Function
