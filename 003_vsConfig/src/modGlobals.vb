@@ -1056,6 +1056,7 @@ PROC_ERR:
 
         ' -- Open the file
         fileHandle = lopen(FileName, READAPI)
+        If fileHandle = -1 Then Return (" --- ")
 
         ' -- Get time and date of creation
         lngReturn = GetFileTime(fileHandle, lpCreationTime, lpLastAccesTime, lpLastWriteTime)
@@ -1375,11 +1376,11 @@ PROC_ERR:
 
         On Error GoTo PROC_ERR
 
-        If ((Math.Abs(num) >= 0.0!) And (Math.Abs(num) <= 9.9999!)) Then
+        If ((Math.Abs(num) >= 0.0!) And (Math.Abs(num) < 10.0!)) Then
             tmp = Format(num, "0.000")
-        ElseIf ((Math.Abs(num) >= 10.0!) And (Math.Abs(num) <= 99.9999!)) Then
+        ElseIf ((Math.Abs(num) >= 10.0!) And (Math.Abs(num) < 100.0!)) Then
             tmp = Format(num, "00.00")
-        ElseIf ((Math.Abs(num) >= 100.0!) And (Math.Abs(num) <= 999.9999!)) Then
+        ElseIf ((Math.Abs(num) >= 100.0!) And (Math.Abs(num) < 1000.0!)) Then
             tmp = Format(num, "000.0")
         ElseIf ((Math.Abs(num) >= 1000.0!) And (Math.Abs(num) <= 99999.0!)) Then
             tmp = Format(num, "#")
@@ -1420,7 +1421,7 @@ PROC_ERR:
             ' raises an error and returns " --- ".
             tmp = Space((3 - Len(tmp)) * 2) & tmp & ":" & Format(tmsec / 1000, "00.000")
         Else
-            tmp = Space(4) & tmp & ":00.000"
+            tmp = Space((3 - Len(tmp)) * 2) & tmp & ":00.000"
         End If
 
         Return (tmp)
@@ -1435,11 +1436,17 @@ PROC_ERR:
 
         ' Ping raises an exception, rather than returning False, when no network connection is
         ' available.
-        If My.Computer.Network.Ping("www.google.com") Then
-            MsgBox("You are currently connected to the Internet", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Internet")
-        Else
+        Try
+            If My.Computer.Network.Ping("www.google.com") Then
+                MsgBox("You are currently connected to the Internet", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Internet")
+                Return True
+            Else
+                MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Internet")
+            End If
+        Catch ex As Exception
             MsgBox("You are currently not connected to the Internet", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Internet")
-        End If
+        End Try
+        Return False
 
     End Function
 
