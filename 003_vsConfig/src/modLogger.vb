@@ -523,7 +523,7 @@ Module modLogger
             DefHeader = tHeader.DefHeader
             DefVersion = tHeader.DefVersion
             DefRecordCount = (LOF(fnum) - Len(tHeader)) / Len(ChannelDef(i))
-            DefRecordCount = DefRecordCount + 1024
+            DefRecordCount = DefRecordCount + 768
             ReDim ChannelDef(DefRecordCount)
             i = 0
             For index As Short = 0 To 255
@@ -572,6 +572,7 @@ Module modLogger
         End If
         Exit Function
 bad:
+        FileClose(fnum)
         Return False
     End Function
     Public Sub SetDefaults(ByVal j As Short)
