@@ -178,6 +178,7 @@ badLoad:
                 Next
                 FileClose(fileNum)
             Else
+                FileClose(fileNum)
                 MsgBox("Invalid Constant definitions file", MsgBoxStyle.Exclamation, "Load Constants")
             End If
         End If
@@ -261,6 +262,7 @@ badLoad:
         Next
         Exit Sub
 badConvert:
+        MsgBox("Error converting math definitions", MsgBoxStyle.Exclamation, "Convert Math")
     End Sub
 
     'Sub to load math channels in channels array
@@ -292,9 +294,9 @@ badConvert:
                 For Count = 0 To 31
                     If Not EOF(fileNum) Then
                         Input(fileNum, Status)
-                        ' Empty lines are not counted, but Count still moves to the next slot.
+                        ' Empty lines are not counted and take no slot, though Count still advances.
                         If Status <> "" Then
-                            MathData(Count).FullString = RTrim(Status)
+                            MathData(OBMathChannels).FullString = RTrim(Status)
                             OBMathChannels += 1
                         End If
                     Else
@@ -588,7 +590,7 @@ badReplaceConstants:
         Dim fileNum As Short
         Dim OutTxt As String
         Dim Index As Short
-        If Not DirExists(MathDirectory) Then MkDir("C:\Power to Win 9.0\Math")
+        If Not DirExists(MathDirectory) Then MkDir(MathDirectory)
         'Create file names and delete previous versions
         fileNum = FreeFile()
         Filename = MathDirectory & "\OBCONST" & CurrentCar & ".DEF"
@@ -609,7 +611,7 @@ badReplaceConstants:
         Dim OutTxt As String
         Dim Index As Short
 
-        If Not DirExists(MathDirectory) Then MkDir("C:\Power to Win 9.0\Math")
+        If Not DirExists(MathDirectory) Then MkDir(MathDirectory)
         fileNum = FreeFile()
         Filename = MathDirectory & "\OBMATH.DEF"
         If FileExists(Filename) Then Kill(Filename)
@@ -644,6 +646,7 @@ badReplaceConstants:
             NumericIndex += 1
         Else
             MsgBox("Numeric Index maximum exceeded", MsgBoxStyle.Exclamation, "Postfix Math")
+            Throw New OverflowException("Numeric Index maximum exceeded")
         End If
     End Function
 End Module
