@@ -361,6 +361,7 @@ Module modPrint
 ' Any runtime error on a page jumps here and ends that page silently. If it happens before
 ' HasMorePages is set, the job stops after this page.
 PrintError:
+        If fnt IsNot Nothing Then fnt.Dispose()
 
     End Sub
 
