@@ -92,6 +92,13 @@ Public Class DialogTests
         ' The name of an existing group, in any case, replaces that group.
         save("OVAL")
         Assert.Equal(n, NumberGroups)
+        ' With RPM alone shown no group is made, and the groups are saved and read back whole.
+        Folder(FID).File(0).LapData(0).Channel(1).Displayed = False
+        save("Single")
+        Assert.Equal(n, NumberGroups)
+        Main.SaveChannelGroups()
+        Main.ReadChannelGroups()
+        Assert.Equal(n, NumberGroups)
     End Sub
 
     <Fact>

@@ -40,11 +40,25 @@ Public Class ToolTests
             Assert.NotNull(m.picGraph.Image)
             If v.Item3 = 0 Then Assert.Contains("Max :  " & Format(corner, "0.00"), m.lblStatistics.Text)
         Next
+        ' Frequency: the 0 Hz bin of lateral G's spectrum is the mean of the transformed samples.
+        With Folder(FID).File(0).LapData(0).Channel(2)
+            Dim first = CInt(Folder(FID).File(0).StartTime * Folder(FID).File(0).Channel(2).Frequency)
+            Assert.Equal(CDbl(.CalData.Skip(first).Take(2 * UBound(.FFTData)).Average()), CDbl(.FFTData(0)), 3)
+        End With
         ' An open view is brought forward, not opened twice.
         m.mnuGraph.PerformClick()
         Assert.Equal({6, 0}, {m.tabGraphs.TabCount, m.tabGraphs.SelectedIndex})
         ' XY: gyro as the X axis; lateral G = v/g * gyro (rad) in the corners, 0 on the straights.
         m.tabGraphs.SelectedIndex = 3 : Raise("tabGraphs_SelectedIndexChanged")
+        ' A filter typed into the channel list that matches no channel leaves nothing to choose: OK keeps the list open.
+        Answering(Sub() m.mnuSelectXAxis.PerformClick(), Sub(f)
+                                                              Dim c = DirectCast(f, frmChannels)
+                                                              GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c.lstChannels, {New KeyEventArgs(Keys.Q)})
+                                                              Assert.Equal(0, c.lstChannels.Items.Count)
+                                                              c.cmdOK.PerformClick()
+                                                              Assert.True(c.Visible)
+                                                              c.cmdCancel.PerformClick()
+                                                          End Sub)
         Answering(Sub() m.mnuSelectXAxis.PerformClick(), Sub(f)
                                                               DirectCast(f, frmChannels).lstChannels.SelectedIndex = 3
                                                               DirectCast(f, frmChannels).cmdOK.PerformClick()
@@ -453,6 +467,10 @@ Public Class ToolTests
                 Assert.Equal({c.Item1, CStr(rows), "1", CStr(c.Item2)}, {name, CStr(head(1)), CStr(head(2)), CStr(CSng(v(at10s)))})
             Next
         End Using
+        ' Binary again over the same file, with lateral G hidden: the file holds the RPM block only.
+        Folder(FID).File(CID).LapData(0).Channel(2).Displayed = False
+        Answering(Sub() Main.mnuUserExport.PerformClick(), Sub(f) Answering(Sub() PickFile(file(2), 2)(f), Press("OK")))
+        Assert.Equal(1023 + 128 + 4 * rows, CInt(New FileInfo(file(2)).Length))
     End Sub
 
     <Fact>
@@ -461,6 +479,7 @@ Public Class ToolTests
         TestData.Load("C:\Power to Win 9.0\Data\OVAL0.DAT") ' as the file dialog names it on Windows
         Dim source = Path.Combine(Boot.AppFolder, "Data", "OVAL0.DAT"), track = Path.Combine(Boot.AppFolder, "Track")
         ' The subset: the outing with RPM and lateral G only, in another folder, under its name.
+        File.Copy(source, Path.Combine(track, "OVAL0.DAT"), True) ' an older, longer file of that name
         Answering(Sub() Main.mnuSubset.PerformClick(), Sub(f)
             Dim e = DirectCast(f, frmSubset)
             e.txtPath.Text = "C:\Power to Win 9.0\Track"
@@ -474,6 +493,7 @@ Public Class ToolTests
             CalibrateChannel(1, 0, 1)
             Assert.Equal(30 ^ 2 / TestData.Radius / 9.80665, .LapData(0).Channel(1).CalData.Max(), 2)
             Assert.Equal(TestData.Beacons().Length, CInt(.LapCount))
+            Assert.Equal(CLng(.StartOfConstants - 1), New FileInfo(Path.Combine(track, "OVAL0.DAT")).Length) ' nothing of the older file is left after the data
         End With
         ' The setup file is the outing's header, the logger setup it was recorded with.
         CID = 0 : Folder(FID).CurrentID = 0
@@ -582,6 +602,13 @@ Public Class ToolTests
         Dim c = Global.calbeRa.My.MyProject.Forms.frmChassis
         Assert.True(c.Visible And ChassisVisible)
         Assert.EndsWith(" 903", c.lblEngine.Text) ' the default displacement
+        ' The setup's wheel rate: a 300 lb/in spring, upright and halfway out to the tyre, gives 300 * 0.5 ^ 2 = 75 at the wheel.
+        Answering(Sub() c.mnuEdit.PerformClick(), Sub(f)
+            Dim s = DirectCast(f, frmChassisSetup)
+            s.txtCornerWeight.Text = "800" : s.txtSpringAngle.Text = "0" : s.txtSringCenter.Text = "10" : s.txtTireCenter.Text = "20" : s.txtSpringRate.Text = "300"
+            Assert.Equal(FormatDecimal(75), s.txtWheelRate.Text)
+            s.cmdCancel.PerformClick()
+        End Sub)
         ' Live display at full speed: from the window's start, 100 ms a tick, the cursor following.
         c.mnuFullSpeed.PerformClick()
         Assert.True(Main.Timer2.Enabled)

@@ -205,6 +205,23 @@ Public Class TrackTests
         Assert.Equal(splits, SplitSegments.Take(6))
         Assert.Equal(5S, Saved(file).THSplitCount)
         Assert.Equal(splits, Saved(file).THSplitSegments.Take(6))
+        ' Another split added at 4000, then the one at 3000 moved to 3500 (right-click near it, Edit): saved, none is lost.
+        edit(Sub(t)
+                 Answering(Sub() t.cmdAdd.PerformClick(), Sub(d)
+                                                              DirectCast(d, frmDataIn).txtDataIn.Text = "4000"
+                                                              DirectCast(d, frmDataIn).cmdOK.PerformClick()
+                                                          End Sub)
+                 Dim p = TrackData(3100)
+                 GetType(frmTrackSplits).GetMethod("picTrkSplit_MouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t,
+                     {t.picTrkSplit, New MouseEventArgs(MouseButtons.Right, 1, CInt(TrackStartX + p.TPXPos * PixelsPerMeter), CInt(TrackStartY + p.TPYPos * PixelsPerMeter), 0)})
+                 Answering(Sub() t.mnuEditSplit.PerformClick(), Sub(d)
+                                                                   DirectCast(d, frmDataIn).txtDataIn.Text = "3500"
+                                                                   DirectCast(d, frmDataIn).cmdOK.PerformClick()
+                                                               End Sub)
+                 t.cmdSave.PerformClick()
+             End Sub)
+        splits = {0, 3500, 4000, markers(1), markers(2), markers(3), TrackDistance}
+        Assert.Equal(splits, Saved(file).THSplitSegments.Take(7))
         ' Cleared, then cancelled: the splits are as they were.
         edit(Sub(t)
                  Assert.Equal("Edit Splits", Answering(Sub() t.cmdClear.PerformClick(), Press("Yes")))
@@ -316,6 +333,10 @@ Public Class TrackTests
             Assert.Equal({BandColor(0), BandColor(3)}, {Pixel(Main.picGraph.Image, 3000), Pixel(Main.picGraph.Image, 10000)})
             Main.mnuTrackBands.PerformClick()
             Assert.False(DoBanding)
+            ' Sixteen entries (four channels, four methods, every segment): each segment shows all sixteen values.
+            For i = 0 To 15 : eData(n).Report(i).Channel = {"Lateral G", "Speed", "RPM", "Gyro"}(i Mod 4) : eData(n).Report(i).Method = CShort(i \ 4) : eData(n).Report(i).Where = 2 : Next
+            Raise("tabGraphs_SelectedIndexChanged")
+            Assert.Equal(16 * TrackSegments, Main.SplitCursor.Panel1.Controls.Cast(Of Control).Count(Function(c) c.Name.StartsWith("Data")))
             ' Closed, the report is no longer active and its tab is free.
             Main.mnuTrackClose.PerformClick()
             Assert.Equal({"", "False"}, {CStr(Main.tabGraphs.TabPages(0).Tag), CStr(eData(n).Active)})

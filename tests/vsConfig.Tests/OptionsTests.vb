@@ -73,6 +73,7 @@ Public Class OptionsTests
                                                       t.txtID2.Text = "300"
                                                       t.txtID3.Text = "78"
                                                       t.cboType.SelectedIndex = 3
+                                                      t.cboOffset.SelectedIndex = 6
                                                       t.cmdOK.PerformClick()
                                                   End Sub)
                                shown = d.lvwTMS.Items(5).SubItems(1).Text & " " & d.lvwTMS.Items(5).SubItems(2).Text
@@ -84,6 +85,7 @@ Public Class OptionsTests
         LoadTMSData()
         With tmsData(CurrentCar - 1).Data(5)
             Assert.Equal({12, 34, 255, 78, 3}, {CInt(.ID0), .ID1, .ID2, .ID3, .Type})
+            Assert.Equal(130, CInt(.Offset))
         End With
         Assert.Equal(128 + 10 * 512, New FileInfo(Path.Combine(Boot.AppFolder, "Setup", "TMSREG.DEF")).Length)
     End Sub

@@ -73,6 +73,20 @@ Public Class SetupEditorTests
         Assert.Equal({5001, 5002}, saved.Select(Function(r) CInt(r.AlarmRPM)))
         Assert.Equal({15.5!, 25.5!}, saved.Select(Function(r) r.Alarms(3).Threshold))
         Assert.Equal({"HOT1", "HOT2"}, saved.Select(Function(r) RTrim(r.Alarms(3).Label)))
+        ' A channel picked in the editor and then cancelled is not saved.
+        CarTests.Answer(Of frmAlarms)(Menu(Main.mnuSystemAlarms),
+                                      Sub(d)
+                                          d.lvwAlarm.Items(3).Selected = True
+                                          d.lvwAlarm.Items(3).Focused = True
+                                          CarTests.Raise(d.lvwAlarm, "Click", EventArgs.Empty)
+                                          CarTests.Answer(Of frmAlarmEdit)(Sub() CarTests.Raise(d.lvwAlarm, "DoubleClick", EventArgs.Empty),
+                                                                           Sub(a)
+                                                                               PickChannel(Sub() a.cmdBrowse.PerformClick(), 0)
+                                                                               a.cmdCancel.PerformClick()
+                                                                           End Sub)
+                                          d.cmdSave.PerformClick()
+                                      End Sub)
+        Assert.Equal(saved(1).Alarms(3).Channel, CarTests.Cal(CurrentCar).Alarms(3).Channel)
     End Sub
 
     <Fact>
@@ -178,10 +192,13 @@ Public Class SetupEditorTests
         Dim saved = Saves(Of frmLCDDisplay)(Sub(d, n)
                                                 d.cboRPM.SelectedIndex = 1
                                                 d.txtShift.Text = "8000"
+                                                d.mnuRed.PerformClick()
                                                 picked = PickChannel(Sub() CarTests.Raise(d.SevenSegmentAnalog1, "DoubleClick", EventArgs.Empty), 3)
                                                 d.cmdSave.PerformClick()
                                             End Sub, Menu(Main.LCDDashToolStripMenuItem))(0)
         Assert.Equal({20S, 79S}, {saved.StartRPM, saved.ShiftPoint})
         Assert.Equal(picked, RTrim(tmpChannel(saved.Page(0).Channel(0)).Label))
+        ' The red neutral lamp is stored as its bit value 8, as the LED and SWD dashes store it.
+        Assert.Equal(8S, saved.NeutralLamp)
     End Sub
 End Class

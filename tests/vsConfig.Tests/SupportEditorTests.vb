@@ -167,6 +167,8 @@ Public Class SupportEditorTests
         Dim rec = records.Take(saved.TelemetryChannels).Single(Function(r) r.ChannelID = ch)
         Assert.Equal({5, CInt(tmpChannel(ch).DataLength)}, {CInt(rec.SampleRate), CInt(rec.DataLength)})
         Assert.Contains(saved.MRTelemetry.SelectMany(Function(p) p.ChannelID), Function(id) (id And 1023) = ch AndAlso id > 1023)
+        ' At 5 Hz the channel is placed once in every fifth packet, so in at most 7 of the 32.
+        Assert.InRange(saved.MRTelemetry.Sum(Function(p) p.ChannelID.Count(Function(id) (id And 1023) = ch AndAlso id > 1023)), 1, 7)
         Assert.Equal(288, CInt(saved.TelemetryBaud))
         Assert.Equal({"O", "9191"}, {GetSetting("Power to Win 9.0\Telemetry", "ComSettings", "Parity"), GetSetting("Power to Win 9.0\Telemetry", "Multicast", "Port")})
     End Sub
@@ -243,6 +245,9 @@ Public Class SupportEditorTests
                                                                               Sub(e)
                                                                                   e.txtChlUnits.Text = "kPa"
                                                                                   e.txtscale1.Text = "250"
+                                                                                  e.txtscreen0.Text = "40000"
+                                                                                  CarTests.Raise(e.txtscreen0, "Leave", EventArgs.Empty)
+                                                                                  Assert.Equal(FormatDecimal(100), e.txtscreen0.Text)
                                                                                   CarTests.Answer(Of frmChlColor)(Sub() e.cmdColor.PerformClick(), Sub(c)
                                                                                                                                                       CarTests.Raise(c.picColor7, "Click", EventArgs.Empty)
                                                                                                                                                       c.cmdOK.PerformClick()
@@ -300,5 +305,12 @@ Public Class SupportEditorTests
                                           d.mnuExit.PerformClick()
                                       End Sub)
         Assert.Equal({"[Export Math Channels]", "Flow_Rate = " & ch & " * 2", "Quarter = Flow_Rate / 4"}, File.ReadAllLines(export))
+        ' A blank line in the math file takes no slot: both channels load and are saved again.
+        Dim mathFile = Path.Combine(AppFolder, "Math", "OBMATH.DEF")
+        File.WriteAllLines(mathFile, {"[Onboard Math Definitions]", "Flow_Rate[000] = " & ch & " * 2", "", "Quarter[001] = Flow_Rate / 4"})
+        LoadMathChannels()
+        ProcessMathStrings()
+        CarTests.Answer(Of frmOBMath)(Sub() form.mnuOBMath.PerformClick(), Sub(d) d.mnuSave.PerformClick())
+        Assert.Equal({"[Onboard Math Definitions]", "Flow_Rate[000] = " & ch & " * 2", "Quarter[001] = Flow_Rate / 4"}, File.ReadAllLines(mathFile))
     End Sub
 End Class
