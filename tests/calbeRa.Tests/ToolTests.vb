@@ -21,7 +21,7 @@ Public Class ToolTests
     End Sub
 
     ''' <summary>Answers the number prompt (frmDataIn) with v.</summary>
-    Private Shared Function Value(v As String) As Action(Of Form)
+    Friend Shared Function Value(v As String) As Action(Of Form)
         Return Sub(f)
                    DirectCast(f, frmDataIn).txtDataIn.Text = v
                    DirectCast(f, frmDataIn).cmdOK.PerformClick()

@@ -195,10 +195,7 @@ Public Class TrackTests
         Dim edit = Sub(act As Action(Of frmTrackSplits)) Answering(Sub() Main.mnuEditSplits.PerformClick(), Sub(f) act(DirectCast(f, frmTrackSplits)))
         ' A split added at 3000 (typed in at the cursor), saved with the lap end into the map.
         edit(Sub(t)
-                 Answering(Sub() t.cmdAdd.PerformClick(), Sub(d)
-                                                              DirectCast(d, frmDataIn).txtDataIn.Text = "3000"
-                                                              DirectCast(d, frmDataIn).cmdOK.PerformClick()
-                                                          End Sub)
+                 Answering(Sub() t.cmdAdd.PerformClick(), ToolTests.Value("3000"))
                  t.cmdSave.PerformClick()
              End Sub)
         Dim splits = {0, 3000, markers(1), markers(2), markers(3), TrackDistance}
@@ -207,17 +204,11 @@ Public Class TrackTests
         Assert.Equal(splits, Saved(file).THSplitSegments.Take(6))
         ' Another split added at 4000, then the one at 3000 moved to 3500 (right-click near it, Edit): saved, none is lost.
         edit(Sub(t)
-                 Answering(Sub() t.cmdAdd.PerformClick(), Sub(d)
-                                                              DirectCast(d, frmDataIn).txtDataIn.Text = "4000"
-                                                              DirectCast(d, frmDataIn).cmdOK.PerformClick()
-                                                          End Sub)
+                 Answering(Sub() t.cmdAdd.PerformClick(), ToolTests.Value("4000"))
                  Dim p = TrackData(3100)
                  GetType(frmTrackSplits).GetMethod("picTrkSplit_MouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t,
                      {t.picTrkSplit, New MouseEventArgs(MouseButtons.Right, 1, CInt(TrackStartX + p.TPXPos * PixelsPerMeter), CInt(TrackStartY + p.TPYPos * PixelsPerMeter), 0)})
-                 Answering(Sub() t.mnuEditSplit.PerformClick(), Sub(d)
-                                                                   DirectCast(d, frmDataIn).txtDataIn.Text = "3500"
-                                                                   DirectCast(d, frmDataIn).cmdOK.PerformClick()
-                                                               End Sub)
+                 Answering(Sub() t.mnuEditSplit.PerformClick(), ToolTests.Value("3500"))
                  t.cmdSave.PerformClick()
              End Sub)
         splits = {0, 3500, 4000, markers(1), markers(2), markers(3), TrackDistance}
