@@ -26,9 +26,9 @@ Friend Class frmCANCal
             ChannelID = Folder(FID).File(CID).Channel(I).ChannelID
             ' J advances only for channels 224 to 255, because only those channels have grid rows.
             If ChannelID >= 224 And ChannelID <= 255 Then
-                Folder(FID).File(CID).Channel(I).Slope = DGMaps.Item(1, J).Value
-                Folder(FID).File(CID).Channel(I).Intercept = DGMaps.Item(2, J).Value
-                Folder(FID).File(CID).Channel(I).CalType = DGMaps.Item(3, J).Value
+                Folder(FID).File(CID).Channel(I).Slope = Val(DGMaps.Item(1, J).Value)
+                Folder(FID).File(CID).Channel(I).Intercept = Val(DGMaps.Item(2, J).Value)
+                Folder(FID).File(CID).Channel(I).CalType = Val(DGMaps.Item(3, J).Value)
                 J = J + 1
             End If
 

@@ -23,8 +23,8 @@ Friend Class frmECUCal
         For cnt = 0 To Folder(FID).File(CID).StandardChannels - 1
         Select Case Folder(FID).File(CID).Channel(cnt).ChannelID
             Case 128 To 191
-                Folder(FID).File(CID).Channel(cnt).Slope = DGMaps(1, nc).Value
-                Folder(FID).File(CID).Channel(cnt).Intercept = DGMaps(2, nc).Value
+                Folder(FID).File(CID).Channel(cnt).Slope = Val(DGMaps(1, nc).Value)
+                Folder(FID).File(CID).Channel(cnt).Intercept = Val(DGMaps(2, nc).Value)
                 nc = nc + 1
         End Select
     Next

@@ -244,7 +244,7 @@ NextI:
                     I = I + 1
 NextY:
             End Select
-            If I >= Len(TextIn) Then Exit Do
+            If I > Len(TextIn) Then Exit Do
         Loop
         ' Only the net count is checked: every "(" adds one and every ")" subtracts one, and the
         ' total must end at zero.
@@ -696,6 +696,7 @@ CancelError:
                         If RTrim(TempLabels(I)) = RTrim(TempMathData(K).Name) Then
                             If MsgBox("Channel  """ & TempLabels(I) & """  exists. Overwrite existing channel ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Import Math") = MsgBoxResult.Yes Then
                                 TempMathData(K).MathString = TempMath(I)
+                                If K = CurrentMathChannel Then txtMath.Text = TempMath(I)
                             End If
                             FoundIt = False
                             Exit For
@@ -707,6 +708,11 @@ CancelError:
                         TempMathChannels = TempMathChannels + 1
                     End If
                 Next I
+                ' With no channel shown before, the first channel is shown, as the load does.
+                If CurrentMathChannel = -1 Then
+                    CurrentMathChannel = 0
+                    LoadMathChannel()
+                End If
                 BoolDirty = True
             Else
                 MsgBox("Invalid math definitions file", MsgBoxStyle.Exclamation, "Import Math")

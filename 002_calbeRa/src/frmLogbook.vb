@@ -70,11 +70,11 @@ Friend Class frmLogbook
 
         'Totalizers
         Distance = Folder(FID).File(CID).TotalDistance + Folder(FID).File(CID).LastDistance
-        ' Bit 0 of MetricUnits picks km; Distance is divided by 1600 for km or 5280 for miles, so
-        ' 5280 shows "1.00" miles.
+        ' Bit 0 of MetricUnits picks km; Distance is in metres or feet, divided by 1000 for km or
+        ' 5280 for miles, so 5280 shows "1.00" miles.
         If Folder(FID).File(CID).MetricUnits And 1 Then
             lblDistance.Text = "Engine has run for " & _
-            Format(Distance / 1600, "0.00") & " km, Total Revs : " & _
+            Format(Distance / 1000, "0.00") & " km, Total Revs : " & _
             Folder(FID).File(CID).TotalRevs & _
             ", Max RPM : " & Folder(FID).File(CID).MaximumRPM
         Else

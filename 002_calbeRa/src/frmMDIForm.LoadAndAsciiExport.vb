@@ -246,9 +246,9 @@ PROC_ERR:
             ZStart = CInt(Folder(FID).File(CID).StartTime * Folder(FID).File(Outing).Channel(Channel).Frequency)
             ZEnd = CInt(Folder(FID).File(CID).EndTime * Folder(FID).File(Outing).Channel(Channel).Frequency)
             For j = ZStart To ZEnd
-                ' This undoes the scaling of ZStart and ZEnd and then divides by 1000. With
-                ' StartTime 1.5 and Frequency 200, ZStart is 300 and the first time value is 300 /
-                ' 200 / 1000 = 0.0015.
+                ' Frequency is samples per millisecond, so this undoes the scaling of ZStart and
+                ' ZEnd into milliseconds and divides by 1000 for seconds. With StartTime 1500 and
+                ' Frequency 0.2, ZStart is 300 and the first time value is 300 / 0.2 / 1000 = 1.5.
                 i = j / Folder(FID).File(Outing).Channel(Channel).Frequency / 1000
                 Write(LapNumber, i)
                 For n = 0 To Folder(FID).File(Outing).TotalChannels - 1

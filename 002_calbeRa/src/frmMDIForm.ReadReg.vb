@@ -144,11 +144,10 @@ Partial Friend Class frmMDIForm
         ExcelReportName = GetSetting("Power to Win 9.0\Analysis", "Reports", "Template", "C:\Power to Win 9.0\Reports\Report.xls")
         ExcelPathName = GetSetting("Power to Win 9.0\Analysis", "Reports", "AppPath", "C:\Program Files\Microsoft Office 15\root\office15\EXCEL.EXE")
 
-        MainSplitterSize = GetSetting("Power to Win 9.0\Analysis", "Display", "MainSplitterSize", "225")
         ' SplitterDistance throws if the stored value does not fit the container's current size
-        ' and panel minimums. That sends control to the handler, so the track location, start/end
-        ' times and EGT settings are then never read. Keep the splitter lines after any setting
-        ' that must always load.
+        ' and panel minimums. Such a splitter keeps its size, and the settings below still load.
+        On Error Resume Next
+        MainSplitterSize = GetSetting("Power to Win 9.0\Analysis", "Display", "MainSplitterSize", "225")
         SplitMain.SplitterDistance = MainSplitterSize
         FolderSplitterSize = GetSetting("Power to Win 9.0\Analysis", "Display", "FolderSplitterSize", "489")
         SplitFolder.SplitterDistance = FolderSplitterSize
@@ -156,6 +155,7 @@ Partial Friend Class frmMDIForm
         SplitGraph.SplitterDistance = GraphSplitterSize
         CursorSplitterSize = GetSetting("Power to Win 9.0\Analysis", "Display", "CursorSplitterSize", "850")
         SplitCursor.SplitterDistance = CursorSplitterSize
+        On Error GoTo bad_registry_data
 
         TrackLocation.Top = GetSetting("Power to Win 9.0\Analysis", "Track", "TrackTop", "600")                    'Current track location and size
         TrackLocation.Left = GetSetting("Power to Win 9.0\Analysis", "Track", "TrackLeft", "800")

@@ -525,7 +525,7 @@ err_dostandard:
             ' read in to temp storage, then insert into main array
 
             ' grab the number of samples
-            NumValues = Folder(FID).File(CID).Channel(ch).SamplesPerPacket
+            NumValues = Folder(FID).File(ID).Channel(ch).SamplesPerPacket
             ' are there any other channels that are different frequencies?
 
             i = 0 'start at the first sample
@@ -538,12 +538,12 @@ err_dostandard:
                     ' Each packet adds NumValues samples. Example: 4 per packet puts packet p at
                     ' samples 4p to 4p + 3, so pRawData must hold TotalPackets * NumValues
                     ' samples.
-                    For p = 0 To Folder(FID).File(CID).TotalPackets - 1
+                    For p = 0 To Folder(FID).File(ID).TotalPackets - 1
                         FileGet(fNumber, pltRawData, FilePosition)
                         Array.Copy(pltRawData, 0, pRawData, i, NumValues)
                         i = i + NumValues
                         ' problem for channels that do not read every packet
-                        FilePosition = FilePosition + Folder(FID).File(CID).BytesPerPacket
+                        FilePosition = FilePosition + Folder(FID).File(ID).BytesPerPacket
                     Next p
                 Case 2
                     ReDim pitRawData(NumValues - 1)
@@ -903,7 +903,7 @@ err_corr:
                 Case 0 'hanning
                     ManipulatedArray(k) = ManipulatedArray(k) * (0.54 - 0.46 * Cos(6.2831854 * k / nmln))
                 Case 1 'blackman
-                    ManipulatedArray(k) = ManipulatedArray(k) * (0.42 - 0.5 * Cos(6.2831854 * k / nmln) + 0.08 * Cos(6.2831854 * k / nmln))
+                    ManipulatedArray(k) = ManipulatedArray(k) * (0.42 - 0.5 * Cos(6.2831854 * k / nmln) + 0.08 * Cos(2 * 6.2831854 * k / nmln))
                 Case 2 'hamming
                     ManipulatedArray(k) = ManipulatedArray(k) * (0.5 - 0.5 * Cos(6.2831854 * k / nmln))
                 Case 3 'rectangular, none
@@ -1014,7 +1014,7 @@ err_lowpass:
                 Case 0 'hanning
                     ManipulatedArray1(k) = ManipulatedArray1(k) * (0.54 - 0.46 * Cos(6.2831854 * k / nmln))
                 Case 1 'blackman
-                    ManipulatedArray1(k) = ManipulatedArray1(k) * (0.42 - 0.5 * Cos(6.2831854 * k / nmln) + 0.08 * Cos(6.2831854 * k / nmln))
+                    ManipulatedArray1(k) = ManipulatedArray1(k) * (0.42 - 0.5 * Cos(6.2831854 * k / nmln) + 0.08 * Cos(2 * 6.2831854 * k / nmln))
                 Case 2 'hamming
                     ManipulatedArray1(k) = ManipulatedArray1(k) * (0.5 - 0.5 * Cos(6.2831854 * k / nmln))
                 Case 3 'rectangular, none
@@ -1048,7 +1048,7 @@ err_lowpass:
                 Case 0 'hanning
                     ManipulatedArray2(k) = ManipulatedArray2(k) * (0.54 - 0.46 * Cos(6.2831854 * k / nmln))
                 Case 1 'blackman
-                    ManipulatedArray2(k) = ManipulatedArray2(k) * (0.42 - 0.5 * Cos(6.2831854 * k / nmln) + 0.08 * Cos(6.2831854 * k / nmln))
+                    ManipulatedArray2(k) = ManipulatedArray2(k) * (0.42 - 0.5 * Cos(6.2831854 * k / nmln) + 0.08 * Cos(2 * 6.2831854 * k / nmln))
                 Case 2 'hamming
                     ManipulatedArray2(k) = ManipulatedArray2(k) * (0.5 - 0.5 * Cos(6.2831854 * k / nmln))
                 Case 3 'rectangular, none
@@ -2312,6 +2312,7 @@ err_processchan:
         ' far.
         Dim j, k, i, LocalMax, LocalWindow As Integer
         Dim temp As Single
+        Dim RawData() As Single
 
         LocalMax = UBound(pCalData)
         ' The window is two samples per FilterPoints. Example: FilterPoints 5 gives a 10-sample
@@ -2319,6 +2320,9 @@ err_processchan:
         LocalWindow = CShort(Folder(FID).File(ID).Channel(ch).FilterPoints * 2) 'two points per window
         ' No smoothing happens when the window is not shorter than the data.
         If LocalWindow < LocalMax Then
+            ' Sample j is the mean of samples j to j + LocalWindow - 1, read from RawData because
+            ' pCalData is overwritten as it goes. The last samples repeat the final one.
+            RawData = pCalData.Clone()
             For i = 0 To LocalWindow - 1
                 temp = temp + pCalData(i)
             Next i
@@ -2326,16 +2330,16 @@ err_processchan:
 
             For j = 1 To LocalMax - LocalWindow
 
-                temp = temp + pCalData(j + LocalWindow) - pCalData(j - 1)
+                temp = temp + RawData(j + LocalWindow - 1) - RawData(j - 1)
                 pCalData(j) = temp / LocalWindow
 
 
             Next j
-            k = 0
+            k = 1
 
-            For j = LocalMax - LocalWindow To LocalMax
+            For j = LocalMax - LocalWindow + 1 To LocalMax
 
-                temp = temp + pCalData(j + LocalWindow - k) - pCalData(j - 1)
+                temp = temp + RawData(j + LocalWindow - k) - RawData(j - 1)
                 pCalData(j) = temp / LocalWindow
                 k = k + 1
 

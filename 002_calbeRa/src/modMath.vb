@@ -281,9 +281,9 @@ ErrorHandler:
             For i = 0 To MathChannels - 1
 
                 Temp = MathData(i).Converted
-                ' Each pass starts from 1 and lowers the rate to the slowest channel found in that
-                ' pass.
-                Folder(FID).File(ID).MathFn(i).SampleRate = 1
+                ' Pass 0 starts from 1, and each pass lowers the rate to the slowest channel found,
+                ' so pass 1 keeps the rate of the recorded channels.
+                If start = 0 Then Folder(FID).File(ID).MathFn(i).SampleRate = 1
 
                 mch = 1
 
@@ -692,9 +692,8 @@ ErrorHandler:
                 Next i
             Case "ACos"
                 For i = 0 To Samples - 1
-                    ' ACos is built from Atan. When x = 0 the division gives infinity and the
-                    ' result is π/2; when |x| > 1 the square root gives NaN.
-                    MathCV(i, StackIndex - 1) = Math.Atan(Math.Sqrt(1 - Math.Pow(MathCV(i, StackIndex - 1), 2)) / MathCV(i, StackIndex - 1))
+                    ' The result is 0 to π; when |x| > 1 it is NaN.
+                    MathCV(i, StackIndex - 1) = Math.Acos(MathCV(i, StackIndex - 1))
                 Next i
             Case "ASin"
                 For i = 0 To Samples - 1
@@ -747,8 +746,13 @@ ErrorHandler:
 
                             n = UBound(Folder(FID).File(Folder(FID).DatumID).LapData(Folder(FID).DatumLap).Channel(channel).CalData)
 
+                            ' Samples past the end of the datum lap have no datum value and are 0.
                             For i = 0 To Samples - 1
-                                MathCV(i, StackIndex - 1) = MathCV(i, StackIndex - 1) - Folder(FID).File(Folder(FID).DatumID).LapData(Folder(FID).DatumLap).Channel(channel).CalData(i * Scale)
+                                If CInt(i * Scale) <= n Then
+                                    MathCV(i, StackIndex - 1) = MathCV(i, StackIndex - 1) - Folder(FID).File(Folder(FID).DatumID).LapData(Folder(FID).DatumLap).Channel(channel).CalData(i * Scale)
+                                Else
+                                    MathCV(i, StackIndex - 1) = 0
+                                End If
                             Next i
 
                         Else
