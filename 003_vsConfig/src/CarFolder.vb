@@ -216,7 +216,7 @@ ErrHandler:
 
             Next j
 
-            .cboCar.SelectedIndex = CurrentCarIndex - 1
+            If .cboCar.Items.Count > 0 Then .cboCar.SelectedIndex = CurrentCarIndex - 1
 
         End With
 

@@ -15,6 +15,8 @@ Friend Class frmChlOBMath
 	End Sub
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+		' An empty list has no channel to return; the dialog stays open.
+		If lstChannels.SelectedIndex < 0 Then Exit Sub
 		SelectedChannel = ItemData(lstChannels.SelectedIndex)
 		Me.DialogResult = System.Windows.Forms.DialogResult.OK
 	End Sub
@@ -80,6 +82,7 @@ LoadChannels_Error:
 	End Sub
 	
 	Private Sub lstChannels_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstChannels.DoubleClick
+		If lstChannels.SelectedIndex < 0 Then Exit Sub
 		SelectedChannel = ItemData(lstChannels.SelectedIndex)
 		Me.DialogResult = System.Windows.Forms.DialogResult.OK
 	End Sub
@@ -103,8 +106,10 @@ LoadChannels_Error:
 			Case System.Windows.Forms.Keys.ControlKey
 			Case System.Windows.Forms.Keys.ShiftKey
 			Case System.Windows.Forms.Keys.Return
-				SelectedChannel = ItemData(lstChannels.SelectedIndex)
-				Me.DialogResult = System.Windows.Forms.DialogResult.OK
+				If lstChannels.SelectedIndex >= 0 Then
+					SelectedChannel = ItemData(lstChannels.SelectedIndex)
+					Me.DialogResult = System.Windows.Forms.DialogResult.OK
+				End If
 			Case System.Windows.Forms.Keys.Escape
 			Case System.Windows.Forms.Keys.Back
 				If Len(SortKey) > 0 Then

@@ -5,8 +5,8 @@ Friend Class frmECUCal
 		Dim J As Short
 
 		For J = 0 To 63
-			SetupData.ECUCal(J).EScale = DGMaps.Item(1, J).Value
-			SetupData.ECUCal(J).EOffset = DGMaps.Item(2, J).Value
+			SetupData.ECUCal(J).EScale = Val(DGMaps.Item(1, J).Value)
+			SetupData.ECUCal(J).EOffset = Val(DGMaps.Item(2, J).Value)
 			' Security and MaxRate are cleared for every channel on OK, edited or not.
 			SetupData.ECUCal(J).Security_Renamed = 0
             SetupData.ECUCal(J).MaxRate = 0

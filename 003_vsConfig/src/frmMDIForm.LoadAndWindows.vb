@@ -85,12 +85,16 @@ Partial Friend Class frmMDIForm
         mnuLockLayout.Checked = LayoutLocked
         SetLayoutLocks()
 
+        ' A stored splitter size that does not fit the window throws; that splitter keeps its size
+        ' and the rest of startup still runs.
+        On Error Resume Next
         MainSplitterSize = GetSetting("Power to Win 9.0\Setup", "Display", "MainSplitterSize", "220")
         SplitMain.SplitterDistance = MainSplitterSize
 
         ' The graph splitter is stored under the MapSplitterSize key.
         GraphSplitterSize = GetSetting("Power to Win 9.0\Setup", "Display", "MapSplitterSize", "675")
         SplitGraph.SplitterDistance = GraphSplitterSize
+        On Error GoTo ErrorHandler
 
         stbMain.Items(1).Text = "Def : " & DefVersion
         stbMain.Items(2).Text = "Level : " & VB.Format(HardwareLevel, "0.0")

@@ -1038,6 +1038,7 @@ EndOfRead:
                                    If MsgBox("Channel  " & Chr(34) & TempLabels(ch) & Chr(34) & "  exists. Overwrite existing channel ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Import Math") = MsgBoxResult.Yes Then
 
                                        TempMathData(m).MathString = TempMath(ch)
+                                       If m = CurrentMathChannel Then txtMath.Text = TempMath(ch)
 
                                    End If
 
@@ -1067,6 +1068,11 @@ EndOfRead:
 
                        Next n
 
+                       ' With no channel shown before, the first channel is shown, as the load does.
+                       If CurrentMathChannel = -1 Then
+                           CurrentMathChannel = 0
+                           LoadMathChannel()
+                       End If
                        BoolDirty = True
 
                    End If

@@ -230,9 +230,9 @@ Module modConfig
 
             Case 128 To 191 'ECU Raw Args
                 CalibrateValue = v * SetupData.ECUCal(ch - 128).EScale + SetupData.ECUCal(ch - 128).EOffset
-            Case 192 To 207
+            Case 192 To 223
                 CalibrateValue = v
-            Case 208 To 254 'ECU Extended Args
+            Case 224 To 255 'ECU Extended Args
                 CalibrateValue = v * SetupData.ECUExp(ch - 224).EScale + SetupData.ECUExp(ch - 224).EOffset
         End Select
         Exit Function

@@ -634,9 +634,9 @@ ua:
         Dim StartChannel As Short
         Dim Pos As Short
         Dim ind2 As Short
-        Dim Count As Short
+        Dim Count As Integer
         Dim Output As String
-        Dim Scale As Short
+        Dim Scale As Integer
         Dim PercentComplete As Integer
         Data = ""
         On Error GoTo ua
@@ -755,8 +755,6 @@ ua:
         Next
         MessageText = "Processing file - " & ExtractName(FileName)
         PercentComplete = TotalSamples / 20
-        ' Count is a Short, so more than 32767 source rows raise an overflow that ends in the
-        ' error handler.
         For Count = 0 To TotalSamples - 1 Step 1
             For StartChannel = 0 To ChannelCount - 1 Step 1
                 Input(DataFile, Buffer)
