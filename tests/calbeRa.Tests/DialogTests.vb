@@ -130,6 +130,16 @@ Public Class DialogTests
             Assert.Equal({1, 4}, {Folder(FID).File(id).Channel(1).FilterType, Folder(FID).File(id).Channel(1).FilterPoints})
         Next
         Assert.False(Folder(FID).File(1).LapData(0).Channel(1).Loaded) ' read again, filtered, when next drawn
+        ' The moving average: each sample is the mean of the 8 from it on, here across lateral G's step into a corner.
+        With Folder(FID).File(1)
+            CalibrateChannel(1, 0, 2)
+            Dim raw = .LapData(0).Channel(2).CalData.ToArray(), edge = Array.FindIndex(raw, Function(v) v <> raw(0))
+            .Channel(2).FilterType = 1 : .Channel(2).FilterPoints = 4 : .LapData(0).Channel(2).Loaded = False
+            CalibrateChannel(1, 0, 2)
+            For Each i In {edge - 4, raw.Length - 9}
+                Assert.Equal(raw.Skip(i).Take(8).Average(), .LapData(0).Channel(2).CalData(i), 3)
+            Next
+        End With
     End Sub
 
     <Fact>

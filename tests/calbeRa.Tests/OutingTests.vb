@@ -31,7 +31,7 @@ Public Class OutingTests
 
     <Fact>
     Sub ARacepakOutingLoadsItsChannels()
-        TestData.LoadOval(0)
+        TestData.LoadOval(0, 1)
         Main.mnuDeleteOuting.PerformClick()
         Dim file = TestData.WriteDdf("OVAL.ddf"), dir = DataDirectory
         Try
@@ -51,6 +51,10 @@ Public Class OutingTests
                 For k = 0 To 2 * (TestData.Beacons().Last() \ TestData.SampleMs) - 1 Step 97
                     Assert.Equal(TestData.Values(k * TestData.SampleMs / 2)(4), d(k), 0.1)
                 Next
+                ' It reads the same while another outing is current.
+                CID = 1 : .LapData(0).Channel(1).Loaded = False
+                CalibrateChannel(0, 0, 1)
+                Assert.Equal(d, .LapData(0).Channel(1).CalData)
             End With
         Finally
             DataDirectory = dir ' (the file dialog moved it)

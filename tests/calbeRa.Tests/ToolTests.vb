@@ -359,7 +359,7 @@ Public Class ToolTests
                   h.SampleRate(3).ChannelID = 130 : h.ECUCal(2).EScale = 0.1
               End Sub)
         Assert.Equal({0.1F, 0.1F}, {Folder(FID).File(CID).Channel(1).Slope, Folder(FID).File(CID).Channel(3).Slope})
-        Dim edit = Function(slope As Double, type As Integer) As Action(Of Form)
+        Dim edit = Function(slope As Object, type As Integer) As Action(Of Form)
                        Return Sub(f)
                                   Dim g = f.Controls.Find("DGMaps", True).Cast(Of DataGridView).Single()
                                   g(1, 0).Value = slope : g(2, 0).Value = 5
@@ -367,6 +367,9 @@ Public Class ToolTests
                                   f.Controls.Find("cmdOK", True).Cast(Of Button).Single().PerformClick()
                               End Sub
                    End Function
+        ' Text that is no number is taken as 0 rather than failing the OK.
+        Answering(Sub() Main.mnuECUCalibration.PerformClick(), edit("none", -1))
+        Answering(Sub() Main.mnuCANCalibration.PerformClick(), edit("none", -1))
         Answering(Sub() Main.mnuECUCalibration.PerformClick(), edit(0.2, -1))
         Answering(Sub() Main.mnuCANCalibration.PerformClick(), edit(0.3, 1))
         TestData.Load()
@@ -390,6 +393,9 @@ Public Class ToolTests
                 End Sub, Sub(x)
                     DirectCast(x, frmMathScales).txtChlUnits.Text = "mph" : DirectCast(x, frmMathScales).cmdOK.PerformClick()
                 End Sub)
+                ' An undefined last letter is warned of.
+                e.txtMath.Text = "Speed * Q"
+                Assert.Equal("Validate Math", Answering(Sub() e.mnuValidate.PerformClick(), Reply(DialogResult.OK)))
                 e.txtMath.Text = "Speed * 2"
                 e.mnuValidate.PerformClick()
                 Answering(Sub() e.mnuExport.PerformClick(), PickFile(export))
@@ -415,11 +421,19 @@ Public Class ToolTests
                 Assert.Equal(e(0), e.Last() - e(UBound(e) - 1), 3)
                 Assert.Equal(TestData.LapLength / 0.0254, .LapData(0).Channel(t + 1).CalData.Last(), 60.0)
             End With
-            ' An imported file adds its channels to the list.
-            File.WriteAllLines(export, {"[Export Math Channels]", "Triple_Speed = Speed * 3"})
+            ' An imported file adds its channels to the list, and overwrites the one shown when asked.
+            File.WriteAllLines(export, {"[Export Math Channels]", "Double_Speed = Speed * 4", "Triple_Speed = Speed * 3"})
             Answering(Sub() Main.mnuDefineMath.PerformClick(), Sub(f)
-                Answering(Sub() DirectCast(f, frmEditMath).mnuImport.PerformClick(), PickFile(export))
+                AnsweringInTurn(Sub() DirectCast(f, frmEditMath).mnuImport.PerformClick(), PickFile(export), Press("Yes"))
                 DirectCast(f, frmEditMath).mnuSave.PerformClick()
+            End Sub)
+            Assert.Equal({"Double_Speed = Speed * 4", "Triple_Speed = Speed * 3"}, MathData.Take(MathChannels).Select(Function(d) RTrim(d.Name) & " = " & d.MathString))
+            ' Imported into an emptied list, they are saved too.
+            Answering(Sub() Main.mnuDefineMath.PerformClick(), Sub(f)
+                Dim e = DirectCast(f, frmEditMath)
+                e.mnuDelete.PerformClick() : e.mnuDelete.PerformClick()
+                Answering(Sub() e.mnuImport.PerformClick(), PickFile(export))
+                e.mnuSave.PerformClick()
             End Sub)
             Assert.Equal({"Double_Speed", "Triple_Speed"}, MathData.Take(MathChannels).Select(Function(d) RTrim(d.Name)))
         Finally
@@ -593,6 +607,12 @@ Public Class ToolTests
         Assert.Equal({"0", "RPM", "20", "16384", CStr(Int(share * 40 / 4) * 4)}, row(m.lvwMemory, 0).Take(3).Concat(row(m.lvwMemory, 0).Skip(5).Take(2)))
         Assert.Equal({"70", "Distance", CStr(Int(share * 80 / 4) * 4)}, {row(m.lvwMemory, 4)(0), row(m.lvwMemory, 4)(1), row(m.lvwMemory, 4)(6)})
         m.Close()
+        ' A metric engine file counts metres.
+        Patch(Sub(ByRef h As modLogger.SetupRecord)
+                  h.MetricUnits = 1 : h.TotalDistance = 2000
+              End Sub)
+        Global.calbeRa.My.MyProject.Forms.frmLogbook = Nothing ' a new window reads it
+        Answering(Sub() Main.mnuLogBook.PerformClick(), Sub(f) Assert.Equal("Engine has run for 2.00 km, Total Revs : 123456, Max RPM : 7100", DirectCast(f, frmLogbook).lblDistance.Text))
     End Sub
 
     <Fact>
