@@ -393,7 +393,8 @@ Public Class ToolTests
                 End Sub, Sub(x)
                     DirectCast(x, frmMathScales).txtChlUnits.Text = "mph" : DirectCast(x, frmMathScales).cmdOK.PerformClick()
                 End Sub)
-                ' An undefined last letter is warned of.
+                ' An undefined last letter is warned of (with warnings on).
+                MathDoNotWarn = False
                 e.txtMath.Text = "Speed * Q"
                 Assert.Equal("Validate Math", Answering(Sub() e.mnuValidate.PerformClick(), Reply(DialogResult.OK)))
                 e.txtMath.Text = "Speed * 2"
@@ -436,6 +437,21 @@ Public Class ToolTests
                 e.mnuSave.PerformClick()
             End Sub)
             Assert.Equal({"Double_Speed", "Triple_Speed"}, MathData.Take(MathChannels).Select(Function(d) RTrim(d.Name)))
+            ' ACos of a negative value is past a right angle; Delta to a shorter datum lap is 0 past its end.
+            Folder(FID).DatumID = CID : Folder(FID).DatumLap = 2
+            File.WriteAllLines(export, {"[Export Math Channels]", "Angle = ACos (Speed / Speed - 1.5)", "Speed_Delta = Delta (Speed)"})
+            Answering(Sub() Main.mnuDefineMath.PerformClick(), Sub(f)
+                Answering(Sub() DirectCast(f, frmEditMath).mnuImport.PerformClick(), PickFile(export))
+                DirectCast(f, frmEditMath).mnuSave.PerformClick()
+            End Sub)
+            CalibrateChannel(CID, 2, 1) ' the datum lap's speed, as drawn
+            CalibrateChannel(CID, 0, n + 2) : CalibrateChannel(CID, 0, n + 3)
+            With Folder(FID).File(CID).LapData(0)
+                Assert.Equal({"Angle", "Speed_Delta"}, {RTrim(Folder(FID).File(CID).Channel(n + 2).Label), RTrim(Folder(FID).File(CID).Channel(n + 3).Label)})
+                Assert.Equal(2 * Math.PI / 3, .Channel(n + 2).CalData(10), 3)
+                Assert.Equal((30 - 34) / 0.44704, .Channel(n + 3).CalData(10), 0)
+                Assert.Equal(0, .Channel(n + 3).CalData.Last())
+            End With
         Finally
             ' The shipped channel file and no math channels, for the other tests.
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "Setup", "CHANNEL.DSC"), Path.Combine(setup, "CHANNEL.DSC"), True)
