@@ -118,6 +118,17 @@ Public Class CarTests
                      Assert.Equal(1, form.cboCar.Items.Count)
                      Assert.Equal("Delete Current Car", Answer(Of Form)(Sub() form.mnuDeleteCar.PerformClick(), Boot.Reply(DialogResult.OK)))
                      Assert.True(File.Exists(CarFile(1)))
+                     ' Deleting the only car file left empties the list.
+                     File.Copy(CarFile(1), CarFile(2))
+                     LoadCarData()
+                     form.cboCar.SelectedIndex = 1
+                     File.Move(CarFile(1), CarFile(1) & ".kept")
+                     Try
+                         Answer(Of Form)(Sub() form.mnuDeleteCar.PerformClick(), Boot.Reply(DialogResult.Yes))
+                         Assert.Equal(0, form.cboCar.Items.Count)
+                     Finally
+                         File.Move(CarFile(1) & ".kept", CarFile(1))
+                     End Try
                  End Sub, 2)
     End Sub
 

@@ -107,7 +107,15 @@ Public Class DialogTests
             titles = InTurn(Sub() form.mnuConvert_1.PerformClick(), Choose(Path.Combine(data, "log.csv")))
             Assert.Equal({"Import CSV"}, titles)
             AssertCnv(Path.Combine(data, "log.CNV"), 6, {31, 32, 33}, 300)
+
+            ' An ASC log of more rows than a Short counts (33000 at 10 Hz) converts too.
+            WriteLog(Path.Combine(data, "long.ASC"), {"1,", "2,", "Setup 9.0,", "0,", "3300,", "Practice,", "Car 7,", "Track,", "Elapsed Time,Speed,", "s,mph"}.
+                               Concat(Enumerable.Range(0, 33000).Select(Function(i) (i / 10).ToString("0.0") & "," & i)))
+            Assert.Equal({"Import ASC"}, InTurn(Sub() form.mnuConvert_0.PerformClick(), Choose(Path.Combine(data, "long.ASC"))))
+            AssertCnv(Path.Combine(data, "long.CNV"), 7, Enumerable.Range(0, 16500).Select(Function(i) CSng(2 * i)).ToArray(), 3300000)
         Finally
+            File.Delete(Path.Combine(data, "long.ASC"))
+            File.Delete(Path.Combine(data, "long.CNV"))
             File.WriteAllBytes(dsc, defs)
             ReadConfiguration()
             ForgetNameMap()

@@ -49,8 +49,15 @@ Public Class EventTests
                                                                                  e.chkEnable.Checked = True
                                                                                  e.cmdOK.PerformClick()
                                                                              End Sub)
+                                    ' Extended ECU channel 255 with a falling calibration is marked as falling (bit 2).
+                                    SetupData.ECUExp(31).EScale = -1
+                                    EditRow(Of frmChlTelltale)(d.lvwTell, 4, Sub(e)
+                                                                                 e.cboChannel.SelectedItem = tmpChannel(255).Label
+                                                                                 e.cmdOK.PerformClick()
+                                                                             End Sub)
                                     d.cmdSave.PerformClick()
                                 End Sub)
+        Assert.Equal({255, 2}, {CInt(CarTests.Cal(CurrentCar).Telltales(4).Channel), CarTests.Cal(CurrentCar).Telltales(4).Config_Renamed And 2})
         Dim saved = CarTests.Cal(CurrentCar).Telltales(3)
         Assert.Equal(chosen, RTrim(tmpChannel(saved.Channel).Label))
         Assert.Equal(6000, CInt(saved.EnableRPM))

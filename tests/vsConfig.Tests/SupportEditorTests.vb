@@ -41,10 +41,12 @@ Public Class SupportEditorTests
                                       Sub(d)
                                           d.DGMaps.Item(1, 5).Value = 2.5
                                           d.DGMaps.Item(2, 5).Value = -7
+                                          d.DGMaps.Item(1, 6).Value = "1.5x" ' typed text reads as far as it is a number
                                           d.cmdOK.PerformClick()
                                       End Sub)
         Dim saved = CarTests.Cal(CurrentCar).ECUCal(5)
         Assert.Equal({2.5!, -7.0!}, {saved.EScale, saved.EOffset})
+        Assert.Equal(1.5!, CarTests.Cal(CurrentCar).ECUCal(6).EScale)
     End Sub
 
     <Fact>
@@ -301,6 +303,13 @@ Public Class SupportEditorTests
         Assert.Equal("Quarter", RTrim(ChannelDef(193).Label))
         CarTests.Answer(Of frmOBMath)(Sub() form.mnuOBMath.PerformClick(),
                                       Sub(d)
+                                          ' A typed letter that no channel starts with empties the pick list: OK then keeps it open.
+                                          CarTests.Answer(Of frmChlOBMath)(Sub() d.cmdChannel.PerformClick(), Sub(c)
+                                                                                                                  CarTests.Raise(c.lstChannels, "KeyDown", New KeyEventArgs(Keys.Z))
+                                                                                                                  c.cmdOK.PerformClick()
+                                                                                                                  Assert.True(c.Visible)
+                                                                                                                  c.cmdCancel.PerformClick()
+                                                                                                              End Sub)
                                           DialogTests.InTurn(Sub() d.mnuExport.PerformClick(), AddressOf PickAll, Sub(f) CarTests.Choose(f, export))
                                           d.mnuExit.PerformClick()
                                       End Sub)
@@ -312,5 +321,22 @@ Public Class SupportEditorTests
         ProcessMathStrings()
         CarTests.Answer(Of frmOBMath)(Sub() form.mnuOBMath.PerformClick(), Sub(d) d.mnuSave.PerformClick())
         Assert.Equal({"[Onboard Math Definitions]", "Flow_Rate[000] = " & ch & " * 2", "Quarter[001] = Flow_Rate / 4"}, File.ReadAllLines(mathFile))
+        ' Imported with no channel defined, the channel is shown and saved; overwritten, it shows the new formula.
+        File.WriteAllLines(mathFile, {"[Onboard Math Definitions]"})
+        LoadMathChannels()
+        ProcessMathStrings()
+        Dim shown As New List(Of String)
+        CarTests.Answer(Of frmOBMath)(Sub() form.mnuOBMath.PerformClick(),
+                                      Sub(d)
+                                          File.WriteAllLines(import, {"[Export Math Channels]", "Twice = " & ch & " * 2"})
+                                          DialogTests.InTurn(Sub() d.mnuImport.PerformClick(), Sub(f) CarTests.Choose(f, import), AddressOf PickAll)
+                                          shown.Add(d.txtMath.Text)
+                                          File.WriteAllLines(import, {"[Export Math Channels]", "Twice = " & ch & " * 3"})
+                                          DialogTests.InTurn(Sub() d.mnuImport.PerformClick(), Sub(f) CarTests.Choose(f, import), AddressOf PickAll, Boot.Reply(DialogResult.Yes))
+                                          shown.Add(d.txtMath.Text)
+                                          d.mnuSave.PerformClick()
+                                      End Sub)
+        Assert.Equal({ch & " * 2", ch & " * 3"}, shown)
+        Assert.Equal({"[Onboard Math Definitions]", "Twice[000] = " & ch & " * 3"}, File.ReadAllLines(mathFile))
     End Sub
 End Class
