@@ -590,9 +590,9 @@ ua:
         frmDownload.Label1.Text = "Saving Data"
         frmDownload.Refresh()
         If InitializeHeader() Then
-            ' Output keeps the path before the first "CSV" and adds CNV, e.g. run.csv becomes
+            ' Output keeps the path before the last "CSV" and adds CNV, e.g. run.csv becomes
             ' run.CNV.
-            Scale = InStr(UCase(FileName), "CSV")
+            Scale = InStrRev(UCase(FileName), "CSV")
             Output = Left(FileName, (Scale - 1)) & "CNV"
             ' FilePut in Binary mode overwrites in place without shortening the file. An older,
             ' longer output is deleted first so none of its bytes remain at the end.

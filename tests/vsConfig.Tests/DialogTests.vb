@@ -89,6 +89,7 @@ Public Class DialogTests
     Sub AscAndCsvLogsConvertToCnvFilesTheOutingReaderTakes()
         Dim form = Boot.Start()
         Dim data = Path.Combine(Boot.AppFolder, "Data"), dsc = Path.Combine(Boot.AppFolder, "Setup", "CHANNEL.DSC")
+        Dim csvLogs = Path.Combine(data, "csv logs")
         Dim defs = File.ReadAllBytes(dsc)
         ForgetNameMap()
         Try
@@ -102,11 +103,13 @@ Public Class DialogTests
             Assert.Equal("Elapsed Time", RTrim(ChannelDef(DefRecordCount - 1).Label))
 
             ' The CSV's Speed column is now in the name map, so only the file is asked for; the rate is the file's (10 Hz).
-            WriteLog(Path.Combine(data, "log.csv"), {"Log", "Logger", "Driver X", "2020-01-02 10:00", "-", "Scan Rate(Hz): 10", "-", "-", "Note 1", "Note 2", "-",
+            ' Its output goes beside it, though the folder's name holds "csv" too.
+            Directory.CreateDirectory(csvLogs)
+            WriteLog(Path.Combine(csvLogs, "log.csv"), {"Log", "Logger", "Driver X", "2020-01-02 10:00", "-", "Scan Rate(Hz): 10", "-", "-", "Note 1", "Note 2", "-",
                                "Scan#,Scan Time,Speed", "1,0.0,31", "2,0.1,32", "3,0.2,33"})
-            titles = InTurn(Sub() form.mnuConvert_1.PerformClick(), Choose(Path.Combine(data, "log.csv")))
+            titles = InTurn(Sub() form.mnuConvert_1.PerformClick(), Choose(Path.Combine(csvLogs, "log.csv")))
             Assert.Equal({"Import CSV"}, titles)
-            AssertCnv(Path.Combine(data, "log.CNV"), 6, {31, 32, 33}, 300)
+            AssertCnv(Path.Combine(csvLogs, "log.CNV"), 6, {31, 32, 33}, 300)
 
             ' An ASC log of more rows than a Short counts (33000 at 10 Hz) converts too.
             WriteLog(Path.Combine(data, "long.ASC"), {"1,", "2,", "Setup 9.0,", "0,", "3300,", "Practice,", "Car 7,", "Track,", "Elapsed Time,Speed,", "s,mph"}.
@@ -116,6 +119,7 @@ Public Class DialogTests
         Finally
             File.Delete(Path.Combine(data, "long.ASC"))
             File.Delete(Path.Combine(data, "long.CNV"))
+            If Directory.Exists(csvLogs) Then Directory.Delete(csvLogs, True)
             File.WriteAllBytes(dsc, defs)
             ReadConfiguration()
             ForgetNameMap()
